@@ -1,0 +1,4 @@
+Partial Class ufrmYssyspz
+    Inherits RALBETRA.ufrmMore
+
+End Class

@@ -1,0 +1,69 @@
+Partial Class ufrmyssyskm
+    Inherits ufrmTabOne
+
+    Friend WithEvents delCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents insCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents tcDet As System.Windows.Forms.TabControl
+    Friend WithEvents tabData As System.Windows.Forms.TabPage
+    Private WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents DsMain As dsLibrary
+    Friend WithEvents tvData As System.Windows.Forms.TreeView
+    Friend WithEvents chkView As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlCheck As System.Windows.Forms.Panel
+    Friend WithEvents picSH As System.Windows.Forms.PictureBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtSHGH As System.Windows.Forms.TextBox
+    Friend WithEvents txtSHDAT As System.Windows.Forms.TextBox
+    Friend WithEvents txtSHNAM As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents TextBox38 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox36 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox37 As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtSHZT As System.Windows.Forms.TextBox
+    Friend WithEvents chkISXJLL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISCKWL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISWLWL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISGYSWL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISRYWL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISBMWL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISKHWL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISWLHS As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISDJXJ As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISRJZ As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISYHKM As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISXJKM As System.Windows.Forms.CheckBox
+    Friend WithEvents chkISSJHS As System.Windows.Forms.CheckBox
+    Friend WithEvents txtMEMO As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents chkISQMTH As System.Windows.Forms.CheckBox
+    Friend WithEvents img As System.Windows.Forms.ImageList
+    Friend WithEvents cmbTYPID As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbTYPBH As System.Windows.Forms.ComboBox
+    Friend WithEvents txtDAT01 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtDAT05 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents dgvMain As System.Windows.Forms.DataGridView
+    Private WithEvents adpMain As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents tabStandard As System.Windows.Forms.TabPage
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents dgv1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents btnDelrow1 As System.Windows.Forms.Button
+    Friend WithEvents btnGW As System.Windows.Forms.Button
+
+    Friend WithEvents pnlMaster As System.Windows.Forms.Panel
+    Friend WithEvents btnXsj As System.Windows.Forms.Button
+
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+End Class
