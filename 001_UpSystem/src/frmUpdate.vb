@@ -1,5 +1,5 @@
-Imports MicoSystem
-Imports MicoSystem.sysUtils
+Imports JalsaVio
+Imports JalsaVio.sysUtils
 Imports Microsoft.Win32
 
 Public Class frmUpdate

@@ -65,14 +65,14 @@ Partial Class ufrmFormat
         Me.pnlToolBar = New System.Windows.Forms.Panel
         Me.btnClose = New System.Windows.Forms.Button
         Me.btnAdd = New System.Windows.Forms.Button
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter
-        Me.delCommand = New System.Data.OleDb.OleDbCommand
-        Me.insCommand = New System.Data.OleDb.OleDbCommand
-        Me.selCommand = New System.Data.OleDb.OleDbCommand
-        Me.updCommand = New System.Data.OleDb.OleDbCommand
-        Me.adpMain = New System.Data.OleDb.OleDbDataAdapter
-        Me.OleDbCommand3 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbCommand4 = New System.Data.OleDb.OleDbCommand
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter
+        Me.delCommand = New SqlOleDb.OleDbCommand
+        Me.insCommand = New SqlOleDb.OleDbCommand
+        Me.selCommand = New SqlOleDb.OleDbCommand
+        Me.updCommand = New SqlOleDb.OleDbCommand
+        Me.adpMain = New SqlOleDb.OleDbDataAdapter
+        Me.OleDbCommand3 = New SqlOleDb.OleDbCommand
+        Me.OleDbCommand4 = New SqlOleDb.OleDbCommand
         Me.pnlclient.SuspendLayout()
         Me.pnlMainPanel.SuspendLayout()
         Me.Panel1.SuspendLayout()
@@ -536,14 +536,14 @@ Partial Class ufrmFormat
         'delCommand
         '
         Me.delCommand.CommandText = "DELETE FROM TBSYSUSER" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (GRPID = ?) AND (YHID = ?)"
-        Me.delCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("GRPID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("YHID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.delCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("GRPID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New SqlOleDb.OleDbParameter("YHID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'insCommand
         '
         Me.insCommand.CommandText = "INSERT INTO TBSYSUSER" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "      (GRPID, YHID, YHNAM, YHBM, ISUSRTRT, YHGH, ISGRPTRT)" &
     "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "VALUES (?,?,?,?,?,?,?)"
         Me.insCommand.CommandTimeout = 0
-        Me.insCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("GRPID", System.Data.OleDb.OleDbType.BigInt, 8, "GRPID"), New System.Data.OleDb.OleDbParameter("YHID", System.Data.OleDb.OleDbType.BigInt, 8, "YHID"), New System.Data.OleDb.OleDbParameter("YHNAM", System.Data.OleDb.OleDbType.LongVarWChar, 30, "YHNAM"), New System.Data.OleDb.OleDbParameter("YHBM", System.Data.OleDb.OleDbType.VarChar, 30, "YHBM"), New System.Data.OleDb.OleDbParameter("ISUSRTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New System.Data.OleDb.OleDbParameter("YHGH", System.Data.OleDb.OleDbType.VarChar, 12, "YHGH"), New System.Data.OleDb.OleDbParameter("ISGRPTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISGRPTRT")})
+        Me.insCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("GRPID", SqlOleDb.OleDbType.BigInt, 8, "GRPID"), New SqlOleDb.OleDbParameter("YHID", SqlOleDb.OleDbType.BigInt, 8, "YHID"), New SqlOleDb.OleDbParameter("YHNAM", SqlOleDb.OleDbType.LongVarWChar, 30, "YHNAM"), New SqlOleDb.OleDbParameter("YHBM", SqlOleDb.OleDbType.VarChar, 30, "YHBM"), New SqlOleDb.OleDbParameter("ISUSRTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New SqlOleDb.OleDbParameter("YHGH", SqlOleDb.OleDbType.VarChar, 12, "YHGH"), New SqlOleDb.OleDbParameter("ISGRPTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISGRPTRT")})
         '
         'selCommand
         '
@@ -554,7 +554,7 @@ Partial Class ufrmFormat
         '
         Me.updCommand.CommandText = "UPDATE TBSYSUSER" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET ISUSRTRT = ?, ISGRPTRT = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (GRPID = ?) AND (YHID = ?)"
         Me.updCommand.CommandTimeout = 0
-        Me.updCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("ISUSRTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New System.Data.OleDb.OleDbParameter("ISGRPTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISGRPTRT"), New System.Data.OleDb.OleDbParameter("Original_GRPID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("Original_YHID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.updCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("ISUSRTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New SqlOleDb.OleDbParameter("ISGRPTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISGRPTRT"), New SqlOleDb.OleDbParameter("Original_GRPID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New SqlOleDb.OleDbParameter("Original_YHID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'adpMain
         '
@@ -573,7 +573,7 @@ Partial Class ufrmFormat
         Me.OleDbCommand4.CommandText = "UPDATE    TBSYSFORMAT" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET              ISREAD = ?, ISHIDE = ?, COLHEAD = ?, COLDISPLAYXH = ?, COLW" &
     "IDTH = ?, COLFROZEN = ?, COLSHOW = ?, ISMUST = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE     (SYSBH = ?)"
         Me.OleDbCommand4.CommandTimeout = 0
-        Me.OleDbCommand4.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("ISREAD", System.Data.OleDb.OleDbType.[Boolean], 1, "ISREAD"), New System.Data.OleDb.OleDbParameter("ISHIDE", System.Data.OleDb.OleDbType.[Boolean], 1, "ISHIDE"), New System.Data.OleDb.OleDbParameter("COLHEAD", System.Data.OleDb.OleDbType.LongVarWChar, 30, "COLHEAD"), New System.Data.OleDb.OleDbParameter("COLDISPLAYXH", System.Data.OleDb.OleDbType.[Integer], 4, "COLDISPLAYXH"), New System.Data.OleDb.OleDbParameter("COLWIDTH", System.Data.OleDb.OleDbType.[Integer], 4, "COLWIDTH"), New System.Data.OleDb.OleDbParameter("COLFROZEN", System.Data.OleDb.OleDbType.[Boolean], 1, "COLFROZEN"), New System.Data.OleDb.OleDbParameter("COLSHOW", System.Data.OleDb.OleDbType.[Boolean], 1, "COLSHOW"), New System.Data.OleDb.OleDbParameter("ISMUST", System.Data.OleDb.OleDbType.[Boolean], 1, "ISMUST"), New System.Data.OleDb.OleDbParameter("Original_SYSBH", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
+        Me.OleDbCommand4.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("ISREAD", SqlOleDb.OleDbType.[Boolean], 1, "ISREAD"), New SqlOleDb.OleDbParameter("ISHIDE", SqlOleDb.OleDbType.[Boolean], 1, "ISHIDE"), New SqlOleDb.OleDbParameter("COLHEAD", SqlOleDb.OleDbType.LongVarWChar, 30, "COLHEAD"), New SqlOleDb.OleDbParameter("COLDISPLAYXH", SqlOleDb.OleDbType.[Integer], 4, "COLDISPLAYXH"), New SqlOleDb.OleDbParameter("COLWIDTH", SqlOleDb.OleDbType.[Integer], 4, "COLWIDTH"), New SqlOleDb.OleDbParameter("COLFROZEN", SqlOleDb.OleDbType.[Boolean], 1, "COLFROZEN"), New SqlOleDb.OleDbParameter("COLSHOW", SqlOleDb.OleDbType.[Boolean], 1, "COLSHOW"), New SqlOleDb.OleDbParameter("ISMUST", SqlOleDb.OleDbType.[Boolean], 1, "ISMUST"), New SqlOleDb.OleDbParameter("Original_SYSBH", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
         '
         'ufrmFormat
         '
@@ -636,15 +636,15 @@ Partial Class ufrmFormat
     Friend WithEvents btnAdd As System.Windows.Forms.Button
     Friend WithEvents lbID As System.Windows.Forms.Label
     Friend WithEvents lbPREVID As System.Windows.Forms.Label
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents delCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents insCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents delCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents insCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents selCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents updCommand As SqlOleDb.OleDbCommand
     Friend WithEvents DsMain As System.Data.DataSet
-    Friend WithEvents adpMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adpMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand3 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As SqlOleDb.OleDbCommand
     Friend WithEvents cmsPop As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents tsmi1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmi2 As System.Windows.Forms.ToolStripMenuItem

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 
 Public Class ufrmFormat
     ''' <summary>

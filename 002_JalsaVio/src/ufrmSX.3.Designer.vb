@@ -48,15 +48,15 @@ Partial Class ufrmSX
     Friend WithEvents btnADDUSER As System.Windows.Forms.Button
     Friend WithEvents Label101 As System.Windows.Forms.Label
     Friend WithEvents Label100 As System.Windows.Forms.Label
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand10 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand10 As SqlOleDb.OleDbCommand
     Friend WithEvents btnSav6 As System.Windows.Forms.Button
-    Friend WithEvents adtEMP As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand5 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtEMP As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand2 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand1 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand5 As SqlOleDb.OleDbCommand
     Friend WithEvents Label103 As System.Windows.Forms.Label
     Friend WithEvents Label105 As System.Windows.Forms.Label
     Friend WithEvents Label106 As System.Windows.Forms.Label

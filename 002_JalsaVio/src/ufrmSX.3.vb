@@ -1,6 +1,6 @@
 Imports Microsoft.Office.Interop
 Imports Microsoft.Office.Interop.Excel.XlPaperSize
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports Microsoft.Win32
 Imports System.Timers
 Partial Public Class ufrmSX

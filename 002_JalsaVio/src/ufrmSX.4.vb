@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Partial Public Class ufrmSX
     Inherits ufrmCommon
 

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports Microsoft.Office.Interop
 
 Partial Public Class ufrmSX

@@ -61,7 +61,7 @@ prs0:
         Dim SqlStr As String = readValue(dgvSMS.CurrentRow.Cells("SYSBH").Value, "")
         SqlStr = IIf(SqlStr = "", "0", SqlStr)
         SqlStr = "select EMPNAM,EMPID,BH,ITEMID,EMPNO,isnull(ALLOW,0) ALLOW,DEPTID,DEPT,SJH from tbsyssmsd where BH=0" & readValue(SqlStr.Trim, "")
-        Dim ada As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(SqlStr, pubConn)
+        Dim ada As SqlOleDb.OleDbDataAdapter = New SqlOleDb.OleDbDataAdapter(SqlStr, pubConn)
         ada.Fill(dsTmp, "TBSYSSMSD")
 
     End Sub

@@ -372,14 +372,14 @@ Partial Class ufrmSX
         Me.ListView6 = New System.Windows.Forms.ListView
         Me.lvLimit = New System.Windows.Forms.ListView
         Me.ListView8 = New System.Windows.Forms.ListView
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter
-        Me.OleDbCommand1 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbCommand10 = New System.Data.OleDb.OleDbCommand
-        Me.adtEMP = New System.Data.OleDb.OleDbDataAdapter
-        Me.OleDbCommand2 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbCommand3 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbCommand4 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbCommand5 = New System.Data.OleDb.OleDbCommand
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter
+        Me.OleDbCommand1 = New SqlOleDb.OleDbCommand
+        Me.OleDbCommand10 = New SqlOleDb.OleDbCommand
+        Me.adtEMP = New SqlOleDb.OleDbDataAdapter
+        Me.OleDbCommand2 = New SqlOleDb.OleDbCommand
+        Me.OleDbCommand3 = New SqlOleDb.OleDbCommand
+        Me.OleDbCommand4 = New SqlOleDb.OleDbCommand
+        Me.OleDbCommand5 = New SqlOleDb.OleDbCommand
         Me.tcMain.SuspendLayout()
         Me.tab1.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -3881,7 +3881,7 @@ Partial Class ufrmSX
         '
         Me.OleDbCommand10.CommandText = "UPDATE TBSYSSMS" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET FLAG = ?, XTFLAG = ?, SJFLAG = ?, TITLE = ?, ISGB = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (SYSBH = ?)"
         Me.OleDbCommand10.CommandTimeout = 0
-        Me.OleDbCommand10.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("FLAG", System.Data.OleDb.OleDbType.[Boolean], 1, "FLAG"), New System.Data.OleDb.OleDbParameter("XTFLAG", System.Data.OleDb.OleDbType.[Boolean], 1, "XTFLAG"), New System.Data.OleDb.OleDbParameter("SJFLAG", System.Data.OleDb.OleDbType.[Boolean], 1, "SJFLAG"), New System.Data.OleDb.OleDbParameter("TITLE", System.Data.OleDb.OleDbType.LongVarWChar, 50, "TITLE"), New System.Data.OleDb.OleDbParameter("ISGB", System.Data.OleDb.OleDbType.[Boolean], 1, "ISGB"), New System.Data.OleDb.OleDbParameter("Original_SYSBH", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
+        Me.OleDbCommand10.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("FLAG", SqlOleDb.OleDbType.[Boolean], 1, "FLAG"), New SqlOleDb.OleDbParameter("XTFLAG", SqlOleDb.OleDbType.[Boolean], 1, "XTFLAG"), New SqlOleDb.OleDbParameter("SJFLAG", SqlOleDb.OleDbType.[Boolean], 1, "SJFLAG"), New SqlOleDb.OleDbParameter("TITLE", SqlOleDb.OleDbType.LongVarWChar, 50, "TITLE"), New SqlOleDb.OleDbParameter("ISGB", SqlOleDb.OleDbType.[Boolean], 1, "ISGB"), New SqlOleDb.OleDbParameter("Original_SYSBH", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
         '
         'adtEMP
         '
@@ -3896,13 +3896,13 @@ Partial Class ufrmSX
         '
         Me.OleDbCommand2.CommandText = "DELETE FROM TBSYSSMSD" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (ITEMID = ?)"
         Me.OleDbCommand2.CommandTimeout = 0
-        Me.OleDbCommand2.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("ITEMID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ITEMID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.OleDbCommand2.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("ITEMID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ITEMID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'OleDbCommand3
         '
         Me.OleDbCommand3.CommandText = "INSERT INTO TBSYSSMSD" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "      (BH, EMPID, EMPNAM, EMPNO, DEPT, DEPTID, SJH, ALLOW)" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "VALUES (?,?,?,?,?,?,?,?)"
         Me.OleDbCommand3.CommandTimeout = 0
-        Me.OleDbCommand3.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("BH", System.Data.OleDb.OleDbType.BigInt, 8, "BH"), New System.Data.OleDb.OleDbParameter("EMPID", System.Data.OleDb.OleDbType.BigInt, 8, "EMPID"), New System.Data.OleDb.OleDbParameter("EMPNAM", System.Data.OleDb.OleDbType.LongVarWChar, 20, "EMPNAM"), New System.Data.OleDb.OleDbParameter("EMPNO", System.Data.OleDb.OleDbType.LongVarWChar, 20, "EMPNO"), New System.Data.OleDb.OleDbParameter("DEPT", System.Data.OleDb.OleDbType.LongVarWChar, 20, "DEPT"), New System.Data.OleDb.OleDbParameter("DEPTID", System.Data.OleDb.OleDbType.BigInt, 8, "DEPTID"), New System.Data.OleDb.OleDbParameter("SJH", System.Data.OleDb.OleDbType.VarChar, 11, "SJH"), New System.Data.OleDb.OleDbParameter("ALLOW", System.Data.OleDb.OleDbType.[Boolean], 1, "ALLOW")})
+        Me.OleDbCommand3.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("BH", SqlOleDb.OleDbType.BigInt, 8, "BH"), New SqlOleDb.OleDbParameter("EMPID", SqlOleDb.OleDbType.BigInt, 8, "EMPID"), New SqlOleDb.OleDbParameter("EMPNAM", SqlOleDb.OleDbType.LongVarWChar, 20, "EMPNAM"), New SqlOleDb.OleDbParameter("EMPNO", SqlOleDb.OleDbType.LongVarWChar, 20, "EMPNO"), New SqlOleDb.OleDbParameter("DEPT", SqlOleDb.OleDbType.LongVarWChar, 20, "DEPT"), New SqlOleDb.OleDbParameter("DEPTID", SqlOleDb.OleDbType.BigInt, 8, "DEPTID"), New SqlOleDb.OleDbParameter("SJH", SqlOleDb.OleDbType.VarChar, 11, "SJH"), New SqlOleDb.OleDbParameter("ALLOW", SqlOleDb.OleDbType.[Boolean], 1, "ALLOW")})
         '
         'OleDbCommand4
         '
@@ -3913,7 +3913,7 @@ Partial Class ufrmSX
         '
         Me.OleDbCommand5.CommandText = "UPDATE TBSYSSMSD" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET ALLOW = ?, SJH = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (ITEMID = ?)"
         Me.OleDbCommand5.CommandTimeout = 0
-        Me.OleDbCommand5.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("ALLOW", System.Data.OleDb.OleDbType.[Boolean], 1, "ALLOW"), New System.Data.OleDb.OleDbParameter("SJH", System.Data.OleDb.OleDbType.VarChar, 11, "SJH"), New System.Data.OleDb.OleDbParameter("Original_ITEMID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ITEMID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.OleDbCommand5.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("ALLOW", SqlOleDb.OleDbType.[Boolean], 1, "ALLOW"), New SqlOleDb.OleDbParameter("SJH", SqlOleDb.OleDbType.VarChar, 11, "SJH"), New SqlOleDb.OleDbParameter("Original_ITEMID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ITEMID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'ufrmSX
         '

@@ -1,7 +1,7 @@
 Imports JalsaVio.mdlPublic
 Imports JalsaVio.mdlFunction
 Imports JalsaVio.mdlCommon
-Imports System.Data.OleDb
+Imports SqlOleDb
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class ufrmSX
     Inherits ufrmCommon

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Public Class ufrmShowsel
     Inherits JalsaVio.ufrmCommon
     Private strDest, strSour, strWhe As String

@@ -1,5 +1,5 @@
 Imports JalsaVio.sysUtils
-Imports System.Data.OleDb
+Imports SqlOleDb
 
 Public Class BudgetStatusForm
 #Region "重新加载"
@@ -503,7 +503,7 @@ Public Class BudgetStatusForm
             ExecSQL(Str, False, pubRead2, True, pubComm2)
             Str = "select SYSID,SUBID,LEV,ISUP from tbysdept"
             pubComm2.CommandText = Str
-            Dim adt As System.Data.OleDb.OleDbCommand
+            Dim adt As SqlOleDb.OleDbCommand
             adt = adtMain.SelectCommand
             adtMain.SelectCommand = pubComm2
             If Not Me.DsMain.Tables.Item("tbDept") Is Nothing Then

@@ -401,7 +401,7 @@ Public Class PettyCashSettlementForm
         strNumber = readValue(dgvView.CurrentRow.Cells("YER").Value, "")
         Dim isempnoExpression As String = readValue(dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         isempnoExpression = IIf(isempnoExpression = "", "0", isempnoExpression)
-        Dim adpb As OleDb.OleDbCommand
+        Dim adpb As SqlOleDb.OleDbCommand
         adpMain.SelectCommand.CommandText = "SELECT * FROM vTbysjsd WHERE ISNULL(LEFTDAY,0)=1 "
         If readValue(dgvView.CurrentRow.Cells("HSTYP").Value, "") = "A" Then
             adpb = adpMain.SelectCommand
@@ -473,7 +473,7 @@ Public Class PettyCashSettlementForm
         strNumber = yuefen
         isempnoExpression = readValue(dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         isempnoExpression = IIf(isempnoExpression = "", "0", isempnoExpression)
-        Dim adpb As OleDb.OleDbCommand
+        Dim adpb As SqlOleDb.OleDbCommand
         adpMain.SelectCommand.CommandText = "SELECT * FROM vTbysjsd WHERE ISNULL(LEFTDAY,0)=1 "
         If readValue(dgvView.CurrentRow.Cells("HSTYP").Value, "") = "A" Then
             adpb = adpMain.SelectCommand
@@ -518,7 +518,7 @@ Public Class PettyCashSettlementForm
         strNumber = yuefen
         isempnoExpression = readValue(dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         isempnoExpression = IIf(isempnoExpression = "", "0", isempnoExpression)
-        Dim adpb As OleDb.OleDbCommand
+        Dim adpb As SqlOleDb.OleDbCommand
         adpMain.SelectCommand.CommandText = "SELECT * FROM vTbysjsd WHERE ISNULL(LEFTDAY,0)=1 "
         If readValue(dgvView.CurrentRow.Cells("HSTYP").Value, "") = "A" Then
             adpb = adpMain.SelectCommand
@@ -548,7 +548,7 @@ Public Class PettyCashSettlementForm
         strNumber = readValue(dgvView.CurrentRow.Cells("YER").Value, "")
         isempnoExpression = readValue(dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         isempnoExpression = IIf(isempnoExpression = "", "0", isempnoExpression)
-        Dim adpb As OleDb.OleDbCommand
+        Dim adpb As SqlOleDb.OleDbCommand
         adpMain.SelectCommand.CommandText = "SELECT * FROM vTbysjsd WHERE ISNULL(LEFTDAY,0)=1 "
         If readValue(dgvView.CurrentRow.Cells("HSTYP").Value, "") = "A" Then
             adpb = adpMain.SelectCommand
@@ -580,7 +580,7 @@ Public Class PettyCashSettlementForm
         strNumber = readValue(dgvView.CurrentRow.Cells("YER").Value, "")
         isempnoExpression = readValue(dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         isempnoExpression = IIf(isempnoExpression = "", "0", isempnoExpression)
-        Dim adpb As OleDb.OleDbCommand
+        Dim adpb As SqlOleDb.OleDbCommand
         adpMain.SelectCommand.CommandText = "SELECT * FROM vTbysjsd WHERE ISNULL(LEFTDAY,0)=1 "
         If readValue(dgvView.CurrentRow.Cells("HSTYP").Value, "") = "A" Then
             adpb = adpMain.SelectCommand

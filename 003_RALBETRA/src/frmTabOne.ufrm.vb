@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio.sysUtils
 Imports Microsoft.Reporting.WinForms
 Imports JalsaVio
@@ -10,7 +10,7 @@ Partial Public Class ufrmTabOne
         Friend FormKind As Short                      '表单类型 1 主表在上面 2 主表在下面
         Friend MultiChkBox As Boolean
         Friend StrbhControl As Control
-        Friend MainAdpt As System.Data.OleDb.OleDbDataAdapter
+        Friend MainAdpt As SqlOleDb.OleDbDataAdapter
         Friend Mainsel, Limitwhe, Firstwhe, Buildwhe, Buildord, BuildwheDet, PrintRepName As String
         Friend HJ1_Stat, HJ2_Stat, HJ3_Stat, HJ4_Stat, HJ5_Stat As Control
         Friend HJ1_GH, HJ2_GH, HJ3_GH, HJ4_GH, HJ5_GH As Control

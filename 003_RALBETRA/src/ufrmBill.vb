@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio.sysUtils
 
 Public Class ufrmBill
@@ -251,19 +251,19 @@ Public Class ufrmBill
 
         parEmpno.ParameterName = "@did"
         parEmpno.Size = 20
-        parEmpno.OleDbType = OleDb.OleDbType.BigInt
+        parEmpno.OleDbType = SqlOleDb.OleDbType.BigInt
         parEmpno.Direction = ParameterDirection.Input
         parEmpno.Value = strEmpno
 
         parPno.ParameterName = "@pno"
         parPno.Size = 20
-        parPno.OleDbType = OleDb.OleDbType.VarChar
+        parPno.OleDbType = SqlOleDb.OleDbType.VarChar
         parPno.Direction = ParameterDirection.Input
         parPno.Value = txtBH.Text.Trim
 
         parStr.ParameterName = "@str"
         parStr.Size = 30
-        parStr.OleDbType = OleDb.OleDbType.VarChar
+        parStr.OleDbType = SqlOleDb.OleDbType.VarChar
         parStr.Direction = ParameterDirection.Output
         parStr.Value = ""
 
@@ -293,19 +293,19 @@ Public Class ufrmBill
 
         parEmpno.ParameterName = "@did"
         parEmpno.Size = 20
-        parEmpno.OleDbType = OleDb.OleDbType.BigInt
+        parEmpno.OleDbType = SqlOleDb.OleDbType.BigInt
         parEmpno.Direction = ParameterDirection.Input
         parEmpno.Value = vSYSBH
 
         parPno.ParameterName = "@pno"
         parPno.Size = 20
-        parPno.OleDbType = OleDb.OleDbType.VarChar
+        parPno.OleDbType = SqlOleDb.OleDbType.VarChar
         parPno.Direction = ParameterDirection.Input
         parPno.Value = txtBH.Text.Trim
 
         parStr.ParameterName = "@str"
         parStr.Size = 30
-        parStr.OleDbType = OleDb.OleDbType.VarChar
+        parStr.OleDbType = SqlOleDb.OleDbType.VarChar
         parStr.Direction = ParameterDirection.Output
         parStr.Value = ""
 

@@ -24,10 +24,10 @@ Partial Class ufrmClient
     Friend WithEvents col2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents col As System.Windows.Forms.ColumnHeader
     Friend WithEvents col3 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand1 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand2 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As SqlOleDb.OleDbCommand
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents lbTop As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label

@@ -1,5 +1,5 @@
 Imports JalsaVio.sysUtils
-Imports System.Data.OleDb
+Imports SqlOleDb
 Partial Public Class ufrmClient
     Inherits ufrmTabOne
     Friend Overrides Function oSavData() As Boolean

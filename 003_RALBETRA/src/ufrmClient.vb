@@ -1,20 +1,20 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio
 Imports Microsoft.Reporting.WinForms
 
 Partial Public Class ufrmClient
     Inherits ufrmTabOne
 
-    Friend WithEvents adpDet1 As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand5 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand6 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand7 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand8 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents adpDet2 As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand9 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand10 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand11 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand12 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adpDet1 As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand5 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand6 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand7 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand8 As SqlOleDb.OleDbCommand
+    Friend WithEvents adpDet2 As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand9 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand10 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand11 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand12 As SqlOleDb.OleDbCommand
     Friend WithEvents btnDelnow As System.Windows.Forms.Button
     Friend WithEvents Label47 As System.Windows.Forms.Label
     Friend WithEvents Label46 As System.Windows.Forms.Label
@@ -22,7 +22,7 @@ Partial Public Class ufrmClient
     Friend WithEvents Label44 As System.Windows.Forms.Label
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As SqlOleDb.OleDbCommand
     Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox

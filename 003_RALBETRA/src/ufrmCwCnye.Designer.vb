@@ -21,11 +21,11 @@ Partial Class ufrmCwCnye
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ufrmCwCnye))
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter()
-        Me.OleDbCommand2 = New System.Data.OleDb.OleDbCommand()
-        Me.OleDbCommand1 = New System.Data.OleDb.OleDbCommand()
-        Me.selCommand = New System.Data.OleDb.OleDbCommand()
-        Me.updCommand = New System.Data.OleDb.OleDbCommand()
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter()
+        Me.OleDbCommand2 = New SqlOleDb.OleDbCommand()
+        Me.OleDbCommand1 = New SqlOleDb.OleDbCommand()
+        Me.selCommand = New SqlOleDb.OleDbCommand()
+        Me.updCommand = New SqlOleDb.OleDbCommand()
         Me.DsMain = New RALBETRA.dsLibrary()
         Me.img = New System.Windows.Forms.ImageList(Me.components)
         Me.chkHide = New System.Windows.Forms.CheckBox()
@@ -43,8 +43,8 @@ Partial Class ufrmCwCnye
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.adpMain = New System.Data.OleDb.OleDbDataAdapter()
-        Me.OleDbCommand5 = New System.Data.OleDb.OleDbCommand()
+        Me.adpMain = New SqlOleDb.OleDbDataAdapter()
+        Me.OleDbCommand5 = New SqlOleDb.OleDbCommand()
         Me.pnlHint = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -229,7 +229,7 @@ Partial Class ufrmCwCnye
         Me.updCommand.CommandText = "UPDATE TBYSSYSXM" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET DAT01 = ?, DAT02 = ?, DAT03 = ?, DAT04 = ?, DAT05 = ?, DAT06 = ?, DAT34 = ?, " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "      DAT35 = ?, DAT36 = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (SYSBH = ?) AND (SHJG = 0)" & _
     ""
         Me.updCommand.CommandTimeout = 0
-        Me.updCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("DAT01", System.Data.OleDb.OleDbType.[Currency], 8, "DAT01"), New System.Data.OleDb.OleDbParameter("DAT02", System.Data.OleDb.OleDbType.[Currency], 8, "DAT02"), New System.Data.OleDb.OleDbParameter("DAT03", System.Data.OleDb.OleDbType.[Currency], 8, "DAT03"), New System.Data.OleDb.OleDbParameter("DAT04", System.Data.OleDb.OleDbType.[Currency], 8, "DAT04"), New System.Data.OleDb.OleDbParameter("DAT05", System.Data.OleDb.OleDbType.[Currency], 8, "DAT05"), New System.Data.OleDb.OleDbParameter("DAT06", System.Data.OleDb.OleDbType.[Currency], 8, "DAT06"), New System.Data.OleDb.OleDbParameter("DAT34", System.Data.OleDb.OleDbType.[Currency], 8, "DAT34"), New System.Data.OleDb.OleDbParameter("DAT35", System.Data.OleDb.OleDbType.[Currency], 8, "DAT35"), New System.Data.OleDb.OleDbParameter("DAT36", System.Data.OleDb.OleDbType.[Currency], 8, "DAT36"), New System.Data.OleDb.OleDbParameter("Original_SYSBH", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
+        Me.updCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("DAT01", SqlOleDb.OleDbType.[Currency], 8, "DAT01"), New SqlOleDb.OleDbParameter("DAT02", SqlOleDb.OleDbType.[Currency], 8, "DAT02"), New SqlOleDb.OleDbParameter("DAT03", SqlOleDb.OleDbType.[Currency], 8, "DAT03"), New SqlOleDb.OleDbParameter("DAT04", SqlOleDb.OleDbType.[Currency], 8, "DAT04"), New SqlOleDb.OleDbParameter("DAT05", SqlOleDb.OleDbType.[Currency], 8, "DAT05"), New SqlOleDb.OleDbParameter("DAT06", SqlOleDb.OleDbType.[Currency], 8, "DAT06"), New SqlOleDb.OleDbParameter("DAT34", SqlOleDb.OleDbType.[Currency], 8, "DAT34"), New SqlOleDb.OleDbParameter("DAT35", SqlOleDb.OleDbType.[Currency], 8, "DAT35"), New SqlOleDb.OleDbParameter("DAT36", SqlOleDb.OleDbType.[Currency], 8, "DAT36"), New SqlOleDb.OleDbParameter("Original_SYSBH", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
         '
         'DsMain
         '
@@ -769,11 +769,11 @@ Partial Class ufrmCwCnye
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand2 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand1 As SqlOleDb.OleDbCommand
+    Friend WithEvents selCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents updCommand As SqlOleDb.OleDbCommand
     Friend WithEvents DsMain As dsLibrary
     Friend WithEvents img As System.Windows.Forms.ImageList
     Friend WithEvents chkHide As System.Windows.Forms.CheckBox
@@ -789,8 +789,8 @@ Partial Class ufrmCwCnye
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents adpMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand5 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adpMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand5 As SqlOleDb.OleDbCommand
     Friend WithEvents pnlHint As System.Windows.Forms.Panel
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents btn0 As System.Windows.Forms.Button

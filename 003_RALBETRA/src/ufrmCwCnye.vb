@@ -569,24 +569,24 @@ Public Class ufrmCwCnye
             Exit Sub
         End If
 
-        Dim p2 As New OleDb.OleDbParameter
+        Dim p2 As New SqlOleDb.OleDbParameter
         p2.ParameterName = "@YER"
         p2.Size = 20
-        p2.OleDbType = OleDb.OleDbType.VarChar
+        p2.OleDbType = SqlOleDb.OleDbType.VarChar
         p2.Direction = System.Data.ParameterDirection.Input
         p2.Value = strNumber
 
-        Dim p1 As New OleDb.OleDbParameter
+        Dim p1 As New SqlOleDb.OleDbParameter
         p1.ParameterName = "@ZHID"
         p1.Size = 20
-        p1.OleDbType = OleDb.OleDbType.VarChar
+        p1.OleDbType = SqlOleDb.OleDbType.VarChar
         p1.Direction = System.Data.ParameterDirection.Input
         p1.Value = zhId
 
-        Dim p0 As New OleDb.OleDbParameter
+        Dim p0 As New SqlOleDb.OleDbParameter
         p0.ParameterName = "@EMPBH"
         p0.Size = 20
-        p0.OleDbType = OleDb.OleDbType.Integer
+        p0.OleDbType = SqlOleDb.OleDbType.Integer
         p0.Direction = System.Data.ParameterDirection.Input
         p0.Value = pubEmpId
 
@@ -653,24 +653,24 @@ Public Class ufrmCwCnye
         Dim zhId As String = sysUtils.readValue(Me.dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         zhId = IIf(zhId = "", "0", zhId)
 
-        Dim p2 As New OleDb.OleDbParameter
+        Dim p2 As New SqlOleDb.OleDbParameter
         p2.ParameterName = "@YER"
         p2.Size = 20
-        p2.OleDbType = OleDb.OleDbType.VarChar
+        p2.OleDbType = SqlOleDb.OleDbType.VarChar
         p2.Direction = System.Data.ParameterDirection.Input
         p2.Value = strNumber
 
-        Dim p1 As New OleDb.OleDbParameter
+        Dim p1 As New SqlOleDb.OleDbParameter
         p1.ParameterName = "@ZHID"
         p1.Size = 20
-        p1.OleDbType = OleDb.OleDbType.VarChar
+        p1.OleDbType = SqlOleDb.OleDbType.VarChar
         p1.Direction = System.Data.ParameterDirection.Input
         p1.Value = zhId
 
-        Dim p0 As New OleDb.OleDbParameter
+        Dim p0 As New SqlOleDb.OleDbParameter
         p0.ParameterName = "@EMPBH"
         p0.Size = 20
-        p0.OleDbType = OleDb.OleDbType.Integer
+        p0.OleDbType = SqlOleDb.OleDbType.Integer
         p0.Direction = System.Data.ParameterDirection.Input
         p0.Value = pubEmpId
 
@@ -728,24 +728,24 @@ Public Class ufrmCwCnye
         Dim zhId As String = sysUtils.readValue(Me.dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         zhId = IIf(zhId = "", "0", zhId)
 
-        Dim p2 As New OleDb.OleDbParameter
+        Dim p2 As New SqlOleDb.OleDbParameter
         p2.ParameterName = "@YER"
         p2.Size = 20
-        p2.OleDbType = OleDb.OleDbType.VarChar
+        p2.OleDbType = SqlOleDb.OleDbType.VarChar
         p2.Direction = System.Data.ParameterDirection.Input
         p2.Value = strNumber
 
-        Dim p1 As New OleDb.OleDbParameter
+        Dim p1 As New SqlOleDb.OleDbParameter
         p1.ParameterName = "@ZHID"
         p1.Size = 20
-        p1.OleDbType = OleDb.OleDbType.VarChar
+        p1.OleDbType = SqlOleDb.OleDbType.VarChar
         p1.Direction = System.Data.ParameterDirection.Input
         p1.Value = zhId
 
-        Dim p0 As New OleDb.OleDbParameter
+        Dim p0 As New SqlOleDb.OleDbParameter
         p0.ParameterName = "@EMPBH"
         p0.Size = 20
-        p0.OleDbType = OleDb.OleDbType.Integer
+        p0.OleDbType = SqlOleDb.OleDbType.Integer
         p0.Direction = System.Data.ParameterDirection.Input
         p0.Value = pubEmpId
 
@@ -781,24 +781,24 @@ Public Class ufrmCwCnye
         Dim zhId As String = sysUtils.readValue(Me.dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         zhId = IIf(zhId = "", "0", zhId)
 
-        Dim p2 As New OleDb.OleDbParameter
+        Dim p2 As New SqlOleDb.OleDbParameter
         p2.ParameterName = "@YER"
         p2.Size = 20
-        p2.OleDbType = OleDb.OleDbType.VarChar
+        p2.OleDbType = SqlOleDb.OleDbType.VarChar
         p2.Direction = System.Data.ParameterDirection.Input
         p2.Value = strNumber
 
-        Dim p1 As New OleDb.OleDbParameter
+        Dim p1 As New SqlOleDb.OleDbParameter
         p1.ParameterName = "@ZHID"
         p1.Size = 20
-        p1.OleDbType = OleDb.OleDbType.VarChar
+        p1.OleDbType = SqlOleDb.OleDbType.VarChar
         p1.Direction = System.Data.ParameterDirection.Input
         p1.Value = zhId
 
-        Dim p0 As New OleDb.OleDbParameter
+        Dim p0 As New SqlOleDb.OleDbParameter
         p0.ParameterName = "@EMPBH"
         p0.Size = 20
-        p0.OleDbType = OleDb.OleDbType.Integer
+        p0.OleDbType = SqlOleDb.OleDbType.Integer
         p0.Direction = System.Data.ParameterDirection.Input
         p0.Value = pubEmpId
 
@@ -840,26 +840,26 @@ Public Class ufrmCwCnye
         Dim zhId As String = sysUtils.readValue(Me.dgvView.CurrentRow.Cells("E3ITEM").Value, "")
         zhId = IIf(zhId = "", "0", zhId)
 
-        Dim p2 As New OleDb.OleDbParameter
+        Dim p2 As New SqlOleDb.OleDbParameter
         p2.ParameterName = "@YER"
         p2.Size = 20
-        p2.OleDbType = OleDb.OleDbType.VarChar
+        p2.OleDbType = SqlOleDb.OleDbType.VarChar
         p2.Direction = System.Data.ParameterDirection.Input
         ' An empty @YER is what separates the all-months view from the single-month calls. The
         ' journals are then ordered by YER before ITEM so each month's entries stay together.
         p2.Value = ""
 
-        Dim p1 As New OleDb.OleDbParameter
+        Dim p1 As New SqlOleDb.OleDbParameter
         p1.ParameterName = "@ZHID"
         p1.Size = 20
-        p1.OleDbType = OleDb.OleDbType.VarChar
+        p1.OleDbType = SqlOleDb.OleDbType.VarChar
         p1.Direction = System.Data.ParameterDirection.Input
         p1.Value = zhId
 
-        Dim p0 As New OleDb.OleDbParameter
+        Dim p0 As New SqlOleDb.OleDbParameter
         p0.ParameterName = "@EMPBH"
         p0.Size = 20
-        p0.OleDbType = OleDb.OleDbType.Integer
+        p0.OleDbType = SqlOleDb.OleDbType.Integer
         p0.Direction = System.Data.ParameterDirection.Input
         p0.Value = pubEmpId
 

@@ -1,5 +1,5 @@
 Imports JalsaVio
-Imports System.Data.OleDb
+Imports SqlOleDb
 
 Public Class ufrmDept
     Private Sub modNode(ByVal nodMod As TreeNode)

@@ -1,6 +1,6 @@
 Imports JalsaVio
 Imports JalsaVio.sysUtils
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports System.Drawing.Drawing2D
 Imports Microsoft.Reporting.WinForms
 

@@ -2,7 +2,7 @@ Imports System
 Imports System.Windows.Forms
 Imports System.Drawing
 Imports system.Data
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio
 Partial Public Class ufrmFindOne
     Inherits JalsaVio.ufrmCommon

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports System.Drawing.Printing
 Imports Microsoft.Reporting.WinForms
 Imports JalsaVio

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports System.Drawing.Printing
 Imports System.Data.SqlClient
 Imports JalsaVio.MutiLanguage

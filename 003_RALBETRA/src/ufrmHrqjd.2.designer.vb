@@ -39,11 +39,11 @@ Partial Class ufrmHrqjd
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents txtBH As System.Windows.Forms.TextBox
     Friend WithEvents DsMain As dsLibrary
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents delCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents insCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents delCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents insCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents selCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents updCommand As SqlOleDb.OleDbCommand
     Friend WithEvents txtNR As System.Windows.Forms.TextBox
     Friend WithEvents txtNJTS As System.Windows.Forms.TextBox
     Friend WithEvents txtQT As System.Windows.Forms.TextBox

@@ -2,7 +2,7 @@ Imports JalsaVio
 Imports System.Windows.Forms.DataGridView
 Imports System.Data
 Imports System.Data.SqlClient
-Imports System.Data.OleDb
+Imports SqlOleDb
 
 
 Partial Public Class ufrmHrqjd

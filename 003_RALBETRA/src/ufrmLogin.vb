@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio
 Imports Microsoft.Win32
 Imports JalsaVio.sysUtils

@@ -42,7 +42,7 @@ Partial Class ufrmMore
         Me.lbBH = New System.Windows.Forms.Label
         Me.txtBH = New System.Windows.Forms.TextBox
         Me.DsMain = New RALBETRA.dsLibrary
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter
         Me.Label33 = New System.Windows.Forms.Label
         Me.Label34 = New System.Windows.Forms.Label
         Me.tabDetfind = New System.Windows.Forms.TabPage
@@ -473,7 +473,7 @@ Partial Class ufrmMore
     Protected Friend WithEvents tabMain As System.Windows.Forms.TabPage
     Protected Friend WithEvents pnlDetbottom As System.Windows.Forms.Panel
     Protected Friend WithEvents pnlDettop As System.Windows.Forms.Panel
-    Protected Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
+    Protected Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
     Protected Friend WithEvents lbBH As System.Windows.Forms.Label
     Protected Friend WithEvents txtBH As System.Windows.Forms.TextBox
     Friend WithEvents Label34 As System.Windows.Forms.Label

@@ -1,5 +1,5 @@
 Option Explicit On
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio
 Imports JalsaVio.sysUtils
 Public Class ufrmMore

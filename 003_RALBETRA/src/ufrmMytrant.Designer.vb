@@ -79,14 +79,14 @@ Partial Class ufrmMytrant
         Me.pnlToolBar = New System.Windows.Forms.Panel()
         Me.btnClose = New System.Windows.Forms.Button()
         Me.btnAdd = New System.Windows.Forms.Button()
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter()
-        Me.delCommand = New System.Data.OleDb.OleDbCommand()
-        Me.insCommand = New System.Data.OleDb.OleDbCommand()
-        Me.selCommand = New System.Data.OleDb.OleDbCommand()
-        Me.updCommand = New System.Data.OleDb.OleDbCommand()
-        Me.adpMain = New System.Data.OleDb.OleDbDataAdapter()
-        Me.OleDbCommand3 = New System.Data.OleDb.OleDbCommand()
-        Me.OleDbCommand4 = New System.Data.OleDb.OleDbCommand()
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter()
+        Me.delCommand = New SqlOleDb.OleDbCommand()
+        Me.insCommand = New SqlOleDb.OleDbCommand()
+        Me.selCommand = New SqlOleDb.OleDbCommand()
+        Me.updCommand = New SqlOleDb.OleDbCommand()
+        Me.adpMain = New SqlOleDb.OleDbDataAdapter()
+        Me.OleDbCommand3 = New SqlOleDb.OleDbCommand()
+        Me.OleDbCommand4 = New SqlOleDb.OleDbCommand()
         Me.pnlclient.SuspendLayout()
         Me.pnlMainPanel.SuspendLayout()
         Me.Panel1.SuspendLayout()
@@ -764,14 +764,14 @@ Partial Class ufrmMytrant
         '
         Me.delCommand.CommandText = "DELETE FROM TBSYSUSER" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (GRPID = ?) AND (YHID = ?)"
         Me.delCommand.CommandTimeout = 0
-        Me.delCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("GRPID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("YHID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.delCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("GRPID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New SqlOleDb.OleDbParameter("YHID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'insCommand
         '
         Me.insCommand.CommandText = "INSERT INTO TBSYSUSER" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "      (GRPID, YHID, YHNAM, Y" & _
             "HBM, ISUSRTRT, YHGH, ISGRPTRT)" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "VALUES (?,?,?,?,?,?,?)"
         Me.insCommand.CommandTimeout = 0
-        Me.insCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("GRPID", System.Data.OleDb.OleDbType.BigInt, 8, "GRPID"), New System.Data.OleDb.OleDbParameter("YHID", System.Data.OleDb.OleDbType.BigInt, 8, "YHID"), New System.Data.OleDb.OleDbParameter("YHNAM", System.Data.OleDb.OleDbType.LongVarWChar, 30, "YHNAM"), New System.Data.OleDb.OleDbParameter("YHBM", System.Data.OleDb.OleDbType.VarChar, 30, "YHBM"), New System.Data.OleDb.OleDbParameter("ISUSRTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New System.Data.OleDb.OleDbParameter("YHGH", System.Data.OleDb.OleDbType.VarChar, 12, "YHGH"), New System.Data.OleDb.OleDbParameter("ISGRPTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISGRPTRT")})
+        Me.insCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("GRPID", SqlOleDb.OleDbType.BigInt, 8, "GRPID"), New SqlOleDb.OleDbParameter("YHID", SqlOleDb.OleDbType.BigInt, 8, "YHID"), New SqlOleDb.OleDbParameter("YHNAM", SqlOleDb.OleDbType.LongVarWChar, 30, "YHNAM"), New SqlOleDb.OleDbParameter("YHBM", SqlOleDb.OleDbType.VarChar, 30, "YHBM"), New SqlOleDb.OleDbParameter("ISUSRTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New SqlOleDb.OleDbParameter("YHGH", SqlOleDb.OleDbType.VarChar, 12, "YHGH"), New SqlOleDb.OleDbParameter("ISGRPTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISGRPTRT")})
         '
         'selCommand
         '
@@ -783,7 +783,7 @@ Partial Class ufrmMytrant
         Me.updCommand.CommandText = "UPDATE TBSYSUSER" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET ISUSRTRT = ?, ISGRPTRT = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (GRPID = ?) AND (" & _
             "YHID = ?)"
         Me.updCommand.CommandTimeout = 0
-        Me.updCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("ISUSRTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New System.Data.OleDb.OleDbParameter("ISGRPTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "ISGRPTRT"), New System.Data.OleDb.OleDbParameter("Original_GRPID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("Original_YHID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.updCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("ISUSRTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISUSRTRT"), New SqlOleDb.OleDbParameter("ISGRPTRT", SqlOleDb.OleDbType.[Boolean], 1, "ISGRPTRT"), New SqlOleDb.OleDbParameter("Original_GRPID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPID", System.Data.DataRowVersion.Original, Nothing), New SqlOleDb.OleDbParameter("Original_YHID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "YHID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'adpMain
         '
@@ -801,7 +801,7 @@ Partial Class ufrmMytrant
         '
         Me.OleDbCommand4.CommandText = resources.GetString("OleDbCommand4.CommandText")
         Me.OleDbCommand4.CommandTimeout = 0
-        Me.OleDbCommand4.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("NEW", System.Data.OleDb.OleDbType.[Boolean], 1, "NEW"), New System.Data.OleDb.OleDbParameter("SAV", System.Data.OleDb.OleDbType.[Boolean], 1, "SAV"), New System.Data.OleDb.OleDbParameter("DEL", System.Data.OleDb.OleDbType.[Boolean], 1, "DEL"), New System.Data.OleDb.OleDbParameter("PRT", System.Data.OleDb.OleDbType.[Boolean], 1, "PRT"), New System.Data.OleDb.OleDbParameter("CHK", System.Data.OleDb.OleDbType.[Boolean], 1, "CHK"), New System.Data.OleDb.OleDbParameter("LOOK", System.Data.OleDb.OleDbType.[Boolean], 1, "LOOK"), New System.Data.OleDb.OleDbParameter("SETUP", System.Data.OleDb.OleDbType.[Boolean], 1, "SETUP"), New System.Data.OleDb.OleDbParameter("SAVF", System.Data.OleDb.OleDbType.[Boolean], 1, "SAVF"), New System.Data.OleDb.OleDbParameter("ONEPAGE", System.Data.OleDb.OleDbType.[Boolean], 1, "ONEPAGE"), New System.Data.OleDb.OleDbParameter("DATA1", System.Data.OleDb.OleDbType.[Boolean], 1, "DATA1"), New System.Data.OleDb.OleDbParameter("DATA2", System.Data.OleDb.OleDbType.[Boolean], 1, "DATA2"), New System.Data.OleDb.OleDbParameter("REFRESH", System.Data.OleDb.OleDbType.[Boolean], 1, "REFRESH"), New System.Data.OleDb.OleDbParameter("EXPCEL", System.Data.OleDb.OleDbType.[Boolean], 1, "EXPCEL"), New System.Data.OleDb.OleDbParameter("FIND", System.Data.OleDb.OleDbType.[Boolean], 1, "FIND"), New System.Data.OleDb.OleDbParameter("FINDADV", System.Data.OleDb.OleDbType.[Boolean], 1, "FINDADV"), New System.Data.OleDb.OleDbParameter("UCHK", System.Data.OleDb.OleDbType.[Boolean], 1, "UCHK"), New System.Data.OleDb.OleDbParameter("SHOW", System.Data.OleDb.OleDbType.[Boolean], 1, "SHOW"), New System.Data.OleDb.OleDbParameter("SYSLOG", System.Data.OleDb.OleDbType.[Boolean], 1, "SYSLOG"), New System.Data.OleDb.OleDbParameter("SYSLOCK", System.Data.OleDb.OleDbType.[Boolean], 1, "SYSLOCK"), New System.Data.OleDb.OleDbParameter("PRCLOCK", System.Data.OleDb.OleDbType.[Boolean], 1, "PRCLOCK"), New System.Data.OleDb.OleDbParameter("ALLEDT", System.Data.OleDb.OleDbType.[Boolean], 1, "ALLEDT"), New System.Data.OleDb.OleDbParameter("CELLTRT", System.Data.OleDb.OleDbType.[Boolean], 1, "CELLTRT"), New System.Data.OleDb.OleDbParameter("Original_ISGRP", System.Data.OleDb.OleDbType.Integer, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ISGRP", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("Original_GRPUSRID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPUSRID", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("Original_MODBH", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "MODBH", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("Original_TRTID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "TRTID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.OleDbCommand4.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("NEW", SqlOleDb.OleDbType.[Boolean], 1, "NEW"), New SqlOleDb.OleDbParameter("SAV", SqlOleDb.OleDbType.[Boolean], 1, "SAV"), New SqlOleDb.OleDbParameter("DEL", SqlOleDb.OleDbType.[Boolean], 1, "DEL"), New SqlOleDb.OleDbParameter("PRT", SqlOleDb.OleDbType.[Boolean], 1, "PRT"), New SqlOleDb.OleDbParameter("CHK", SqlOleDb.OleDbType.[Boolean], 1, "CHK"), New SqlOleDb.OleDbParameter("LOOK", SqlOleDb.OleDbType.[Boolean], 1, "LOOK"), New SqlOleDb.OleDbParameter("SETUP", SqlOleDb.OleDbType.[Boolean], 1, "SETUP"), New SqlOleDb.OleDbParameter("SAVF", SqlOleDb.OleDbType.[Boolean], 1, "SAVF"), New SqlOleDb.OleDbParameter("ONEPAGE", SqlOleDb.OleDbType.[Boolean], 1, "ONEPAGE"), New SqlOleDb.OleDbParameter("DATA1", SqlOleDb.OleDbType.[Boolean], 1, "DATA1"), New SqlOleDb.OleDbParameter("DATA2", SqlOleDb.OleDbType.[Boolean], 1, "DATA2"), New SqlOleDb.OleDbParameter("REFRESH", SqlOleDb.OleDbType.[Boolean], 1, "REFRESH"), New SqlOleDb.OleDbParameter("EXPCEL", SqlOleDb.OleDbType.[Boolean], 1, "EXPCEL"), New SqlOleDb.OleDbParameter("FIND", SqlOleDb.OleDbType.[Boolean], 1, "FIND"), New SqlOleDb.OleDbParameter("FINDADV", SqlOleDb.OleDbType.[Boolean], 1, "FINDADV"), New SqlOleDb.OleDbParameter("UCHK", SqlOleDb.OleDbType.[Boolean], 1, "UCHK"), New SqlOleDb.OleDbParameter("SHOW", SqlOleDb.OleDbType.[Boolean], 1, "SHOW"), New SqlOleDb.OleDbParameter("SYSLOG", SqlOleDb.OleDbType.[Boolean], 1, "SYSLOG"), New SqlOleDb.OleDbParameter("SYSLOCK", SqlOleDb.OleDbType.[Boolean], 1, "SYSLOCK"), New SqlOleDb.OleDbParameter("PRCLOCK", SqlOleDb.OleDbType.[Boolean], 1, "PRCLOCK"), New SqlOleDb.OleDbParameter("ALLEDT", SqlOleDb.OleDbType.[Boolean], 1, "ALLEDT"), New SqlOleDb.OleDbParameter("CELLTRT", SqlOleDb.OleDbType.[Boolean], 1, "CELLTRT"), New SqlOleDb.OleDbParameter("Original_ISGRP", SqlOleDb.OleDbType.Integer, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ISGRP", System.Data.DataRowVersion.Original, Nothing), New SqlOleDb.OleDbParameter("Original_GRPUSRID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "GRPUSRID", System.Data.DataRowVersion.Original, Nothing), New SqlOleDb.OleDbParameter("Original_MODBH", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "MODBH", System.Data.DataRowVersion.Original, Nothing), New SqlOleDb.OleDbParameter("Original_TRTID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "TRTID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'ufrmMytrant
         '
@@ -872,15 +872,15 @@ Partial Class ufrmMytrant
     Friend WithEvents btnAdd As System.Windows.Forms.Button
     Friend WithEvents lbID As System.Windows.Forms.Label
     Friend WithEvents lbPREVID As System.Windows.Forms.Label
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents delCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents insCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents delCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents insCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents selCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents updCommand As SqlOleDb.OleDbCommand
     Friend WithEvents DsMain As dsLibrary
-    Friend WithEvents adpMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adpMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand3 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As SqlOleDb.OleDbCommand
     Friend WithEvents cmsPop As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents tsmi1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmi2 As System.Windows.Forms.ToolStripMenuItem

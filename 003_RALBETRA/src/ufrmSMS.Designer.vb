@@ -66,10 +66,10 @@ Partial Class ufrmSMS
         Me.btnTZ = New System.Windows.Forms.Button
         Me.txtTZ = New System.Windows.Forms.TextBox
         Me.Label10 = New System.Windows.Forms.Label
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter
-        Me.selCommand = New System.Data.OleDb.OleDbCommand
-        Me.connection = New System.Data.OleDb.OleDbConnection
-        Me.updCommand = New System.Data.OleDb.OleDbCommand
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter
+        Me.selCommand = New SqlOleDb.OleDbCommand
+        Me.connection = New SqlOleDb.OleDbConnection
+        Me.updCommand = New SqlOleDb.OleDbCommand
         Me.tabMain.SuspendLayout()
         Me.tab1.SuspendLayout()
         Me.pnlClient1.SuspendLayout()
@@ -586,7 +586,7 @@ Partial Class ufrmSMS
         Me.updCommand.CommandText = "UPDATE TBSYSSMSD" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET ALLOW = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (ITEMID = ?)"
         Me.updCommand.CommandTimeout = 0
         Me.updCommand.Connection = Me.connection
-        Me.updCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("ALLOW", System.Data.OleDb.OleDbType.[Boolean], 1, "ALLOW"), New System.Data.OleDb.OleDbParameter("Original_ITEMID", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ITEMID", System.Data.DataRowVersion.Original, Nothing)})
+        Me.updCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("ALLOW", SqlOleDb.OleDbType.[Boolean], 1, "ALLOW"), New SqlOleDb.OleDbParameter("Original_ITEMID", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "ITEMID", System.Data.DataRowVersion.Original, Nothing)})
         '
         'ufrmSMS
         '
@@ -635,11 +635,11 @@ Partial Class ufrmSMS
     Friend WithEvents btnSav1 As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents selCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents updCommand As SqlOleDb.OleDbCommand
     Friend WithEvents DsMain As RALBETRA.dsLibrary
-    Friend WithEvents connection As System.Data.OleDb.OleDbConnection
+    Friend WithEvents connection As SqlOleDb.OleDbConnection
     Friend WithEvents btnSend As System.Windows.Forms.Button
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents txtCZMM As System.Windows.Forms.TextBox

@@ -133,7 +133,7 @@ Public Class ufrmSMS
     ''' holding pubConn open keeps it open.
     ''' </summary>
     Private Sub execParamSql(ByVal sql As String, ByVal ParamArray values() As Object)
-        Dim cmd As New OleDb.OleDbCommand(sql, pubConn)
+        Dim cmd As New SqlOleDb.OleDbCommand(sql, pubConn)
         Dim opened As Boolean = False
         For Each v As Object In values
             cmd.Parameters.AddWithValue("?", v)
@@ -289,13 +289,13 @@ Public Class ufrmSMS
 #Region "发布通知"
     '发布通知
     Private Sub btnTZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTZ.Click
-        Dim myParatyp As OleDb.OleDbParameter
-        Dim myParaoTion As OleDb.OleDbParameter
-        Dim myParaAuthUnit As OleDb.OleDbParameter
+        Dim myParatyp As SqlOleDb.OleDbParameter
+        Dim myParaoTion As SqlOleDb.OleDbParameter
+        Dim myParaAuthUnit As SqlOleDb.OleDbParameter
         Dim ex As Exception
         Dim intMax As Long
         Dim mySql, STR As String
-        Dim dr As OleDb.OleDbDataReader
+        Dim dr As SqlOleDb.OleDbDataReader
 
         If (txtTZ.Text.Trim = "") Then
             MessageBox.Show(readValue("通知的内容不能为空", ShowTyp))
@@ -324,30 +324,30 @@ Public Class ufrmSMS
             ' other value is inlined.
             execParamSql(mySql, txtTZ.Text.Trim)
 
-            myParatyp = New System.Data.OleDb.OleDbParameter
+            myParatyp = New SqlOleDb.OleDbParameter
             myParatyp.ParameterName = "@sysbh"
             myParatyp.Size = 20
-            myParatyp.OleDbType = System.Data.OleDb.OleDbType.BigInt
+            myParatyp.OleDbType = SqlOleDb.OleDbType.BigInt
             myParatyp.Direction = ParameterDirection.Input
             myParatyp.Value = 0
 
-            myParaoTion = New System.Data.OleDb.OleDbParameter
+            myParaoTion = New SqlOleDb.OleDbParameter
             myParaoTion.ParameterName = "@empid"
             myParaoTion.Size = 20
-            myParaoTion.OleDbType = System.Data.OleDb.OleDbType.Integer
+            myParaoTion.OleDbType = SqlOleDb.OleDbType.Integer
             myParaoTion.Direction = ParameterDirection.Input
             myParaoTion.Value = pubEmpId
 
-            myParaAuthUnit = New System.Data.OleDb.OleDbParameter
+            myParaAuthUnit = New SqlOleDb.OleDbParameter
             myParaAuthUnit.ParameterName = "@str"
-            myParaAuthUnit.OleDbType = System.Data.OleDb.OleDbType.VarChar
+            myParaAuthUnit.OleDbType = SqlOleDb.OleDbType.VarChar
             myParaAuthUnit.Direction = ParameterDirection.Output
             myParaAuthUnit.Size = 30
             myParaAuthUnit.Value = ""
 
             ' spSMS gets sysbh 0 and the current employee's id, and the output @str is not read
             ' afterwards.
-            exeProc("spSMS", False, New System.Data.OleDb.OleDbParameter() {myParatyp, myParaoTion, myParaAuthUnit})
+            exeProc("spSMS", False, New SqlOleDb.OleDbParameter() {myParatyp, myParaoTion, myParaAuthUnit})
 
             '发出通知
             pubStrTmp3 = readValue(getFieldValue("tbsyssmslog", "count(itemid)", "where (isnull(isxtold,0)=0) and (isnull(issjold,0)=0) and (empid=0" + pubEmpId + ") and (dat=convert(varchar,getdate(),23)) and isnull(hj,0)=0 "), "")

@@ -1,6 +1,6 @@
 Imports JalsaVio.frmCommon
 Imports JalsaVio.sysUtils
-Imports System.Data.OleDb
+Imports SqlOleDb
 
 
 Imports JalsaVio

@@ -35,11 +35,11 @@ Partial Class ufrmType
         Me.SHOW = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.EXP = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DsLibrary1 = New RALBETRA.dsLibrary()
-        Me.selcommandMain = New System.Data.OleDb.OleDbCommand()
-        Me.inscommandMain = New System.Data.OleDb.OleDbCommand()
-        Me.upcommandMain = New System.Data.OleDb.OleDbCommand()
-        Me.delcommandMain = New System.Data.OleDb.OleDbCommand()
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter()
+        Me.selcommandMain = New SqlOleDb.OleDbCommand()
+        Me.inscommandMain = New SqlOleDb.OleDbCommand()
+        Me.upcommandMain = New SqlOleDb.OleDbCommand()
+        Me.delcommandMain = New SqlOleDb.OleDbCommand()
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter()
         Me.pnlToolBar.SuspendLayout()
         Me.pnlBottom.SuspendLayout()
         CType(Me.dgvData, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -221,18 +221,18 @@ Partial Class ufrmType
         '
         Me.inscommandMain.CommandText = "INSERT INTO TBSYSTYP" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                      (SHOW, KIND, VAL, MEMO, BH, EXP)" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "VALUES     (?,?,?,?,?,?)"
         Me.inscommandMain.CommandTimeout = 0
-        Me.inscommandMain.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("SHOW", System.Data.OleDb.OleDbType.LongVarWChar, 60, "SHOW"), New System.Data.OleDb.OleDbParameter("KIND", System.Data.OleDb.OleDbType.LongVarWChar, 30, "KIND"), New System.Data.OleDb.OleDbParameter("VAL", System.Data.OleDb.OleDbType.LongVarWChar, 50, "VAL"), New System.Data.OleDb.OleDbParameter("MEMO", System.Data.OleDb.OleDbType.LongVarWChar, 60, "MEMO"), New System.Data.OleDb.OleDbParameter("BH", System.Data.OleDb.OleDbType.VarChar, 20, "BH"), New System.Data.OleDb.OleDbParameter("EXP", System.Data.OleDb.OleDbType.LongVarWChar, 60, "EXP")})
+        Me.inscommandMain.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("SHOW", SqlOleDb.OleDbType.LongVarWChar, 60, "SHOW"), New SqlOleDb.OleDbParameter("KIND", SqlOleDb.OleDbType.LongVarWChar, 30, "KIND"), New SqlOleDb.OleDbParameter("VAL", SqlOleDb.OleDbType.LongVarWChar, 50, "VAL"), New SqlOleDb.OleDbParameter("MEMO", SqlOleDb.OleDbType.LongVarWChar, 60, "MEMO"), New SqlOleDb.OleDbParameter("BH", SqlOleDb.OleDbType.VarChar, 20, "BH"), New SqlOleDb.OleDbParameter("EXP", SqlOleDb.OleDbType.LongVarWChar, 60, "EXP")})
         '
         'upcommandMain
         '
         Me.upcommandMain.CommandText = "UPDATE    TBSYSTYP" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET              BH = ?, SHOW = ?, KIND = ?, VAL = ?, MEMO = ?, EXP = ?" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE     (BH = ?)"
         Me.upcommandMain.CommandTimeout = 0
-        Me.upcommandMain.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("BH", System.Data.OleDb.OleDbType.VarChar, 20, "BH"), New System.Data.OleDb.OleDbParameter("SHOW", System.Data.OleDb.OleDbType.LongVarWChar, 60, "SHOW"), New System.Data.OleDb.OleDbParameter("KIND", System.Data.OleDb.OleDbType.LongVarWChar, 30, "KIND"), New System.Data.OleDb.OleDbParameter("VAL", System.Data.OleDb.OleDbType.LongVarWChar, 50, "VAL"), New System.Data.OleDb.OleDbParameter("MEMO", System.Data.OleDb.OleDbType.LongVarWChar, 60, "MEMO"), New System.Data.OleDb.OleDbParameter("EXP", System.Data.OleDb.OleDbType.LongVarWChar, 60, "EXP"), New System.Data.OleDb.OleDbParameter("Original_BH", System.Data.OleDb.OleDbType.VarChar, 20, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "BH", System.Data.DataRowVersion.Original, Nothing)})
+        Me.upcommandMain.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("BH", SqlOleDb.OleDbType.VarChar, 20, "BH"), New SqlOleDb.OleDbParameter("SHOW", SqlOleDb.OleDbType.LongVarWChar, 60, "SHOW"), New SqlOleDb.OleDbParameter("KIND", SqlOleDb.OleDbType.LongVarWChar, 30, "KIND"), New SqlOleDb.OleDbParameter("VAL", SqlOleDb.OleDbType.LongVarWChar, 50, "VAL"), New SqlOleDb.OleDbParameter("MEMO", SqlOleDb.OleDbType.LongVarWChar, 60, "MEMO"), New SqlOleDb.OleDbParameter("EXP", SqlOleDb.OleDbType.LongVarWChar, 60, "EXP"), New SqlOleDb.OleDbParameter("Original_BH", SqlOleDb.OleDbType.VarChar, 20, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "BH", System.Data.DataRowVersion.Original, Nothing)})
         '
         'delcommandMain
         '
         Me.delcommandMain.CommandText = "DELETE FROM TBSYSTYP" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "WHERE (BH = ?)"
-        Me.delcommandMain.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("BH", System.Data.OleDb.OleDbType.VarChar, 20, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "BH", System.Data.DataRowVersion.Original, Nothing)})
+        Me.delcommandMain.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("BH", SqlOleDb.OleDbType.VarChar, 20, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "BH", System.Data.DataRowVersion.Original, Nothing)})
         '
         'adtMain
         '
@@ -270,12 +270,12 @@ Partial Class ufrmType
     Friend WithEvents btnAdd As System.Windows.Forms.Button
     Friend WithEvents pnlBottom As System.Windows.Forms.Panel
     Friend WithEvents dgvData As System.Windows.Forms.DataGridView
-    Private WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents adtMain As SqlOleDb.OleDbDataAdapter
     Private WithEvents DsLibrary1 As RALBETRA.dsLibrary
-    Private WithEvents selcommandMain As System.Data.OleDb.OleDbCommand
-    Private WithEvents inscommandMain As System.Data.OleDb.OleDbCommand
-    Private WithEvents upcommandMain As System.Data.OleDb.OleDbCommand
-    Private WithEvents delcommandMain As System.Data.OleDb.OleDbCommand
+    Private WithEvents selcommandMain As SqlOleDb.OleDbCommand
+    Private WithEvents inscommandMain As SqlOleDb.OleDbCommand
+    Private WithEvents upcommandMain As SqlOleDb.OleDbCommand
+    Private WithEvents delcommandMain As SqlOleDb.OleDbCommand
     Friend WithEvents BHDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colKind As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colVAL As System.Windows.Forms.DataGridViewTextBoxColumn

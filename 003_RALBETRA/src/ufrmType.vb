@@ -1,6 +1,6 @@
 Imports JalsaVio
 Imports JalsaVio.sysUtils
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports Microsoft.Reporting.WinForms
 Imports System.ComponentModel
 

@@ -1,5 +1,5 @@
 Imports JalsaVio.sysUtils
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio
 
 Public Class ufrmXCsh

@@ -41,7 +41,7 @@ Public Class ufrmXPwd
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         If txtOld.ReadOnly Then
             If txtNew1.Text = txtNew2.Text Then
-                Dim rdr As System.Data.OleDb.OleDbDataReader = Nothing
+                Dim rdr As SqlOleDb.OleDbDataReader = Nothing
                 ExecSQL("update employees set ChgPwdDate=N" & AddYh(Format(Date.Today, "yyyy-MM-dd"), 3) & _
                         ",password=N" & AddYh(txtNew1.Text.Trim, 3) & " where 員工編號=" & AddYh(pubEmpNo, 3) & _
                         " or username=N" & AddYh(pubEmpNo, 3), False, rdr, True, Nothing)

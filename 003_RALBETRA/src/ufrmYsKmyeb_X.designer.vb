@@ -21,11 +21,11 @@ Partial Class ufrmYsKmyeb_X
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ufrmYsKmyeb_X))
-        Me.adtMain = New System.Data.OleDb.OleDbDataAdapter()
-        Me.OleDbCommand2 = New System.Data.OleDb.OleDbCommand()
-        Me.OleDbCommand1 = New System.Data.OleDb.OleDbCommand()
-        Me.selCommand = New System.Data.OleDb.OleDbCommand()
-        Me.updCommand = New System.Data.OleDb.OleDbCommand()
+        Me.adtMain = New SqlOleDb.OleDbDataAdapter()
+        Me.OleDbCommand2 = New SqlOleDb.OleDbCommand()
+        Me.OleDbCommand1 = New SqlOleDb.OleDbCommand()
+        Me.selCommand = New SqlOleDb.OleDbCommand()
+        Me.updCommand = New SqlOleDb.OleDbCommand()
         Me.DsMain = New RALBETRA.dsLibrary()
         Me.IconList = New System.Windows.Forms.ImageList(Me.components)
         Me.chkHide = New System.Windows.Forms.CheckBox()
@@ -210,7 +210,7 @@ Partial Class ufrmYsKmyeb_X
         '
         Me.updCommand.CommandText = resources.GetString("updCommand.CommandText")
         Me.updCommand.CommandTimeout = 0
-        Me.updCommand.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("DAT01", System.Data.OleDb.OleDbType.[Currency], 8, "DAT01"), New System.Data.OleDb.OleDbParameter("DAT02", System.Data.OleDb.OleDbType.[Currency], 8, "DAT02"), New System.Data.OleDb.OleDbParameter("DAT03", System.Data.OleDb.OleDbType.[Currency], 8, "DAT03"), New System.Data.OleDb.OleDbParameter("DAT04", System.Data.OleDb.OleDbType.[Currency], 8, "DAT04"), New System.Data.OleDb.OleDbParameter("DAT05", System.Data.OleDb.OleDbType.[Currency], 8, "DAT05"), New System.Data.OleDb.OleDbParameter("DAT06", System.Data.OleDb.OleDbType.[Currency], 8, "DAT06"), New System.Data.OleDb.OleDbParameter("Original_SYSBH", System.Data.OleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
+        Me.updCommand.Parameters.AddRange(New SqlOleDb.OleDbParameter() {New SqlOleDb.OleDbParameter("DAT01", SqlOleDb.OleDbType.[Currency], 8, "DAT01"), New SqlOleDb.OleDbParameter("DAT02", SqlOleDb.OleDbType.[Currency], 8, "DAT02"), New SqlOleDb.OleDbParameter("DAT03", SqlOleDb.OleDbType.[Currency], 8, "DAT03"), New SqlOleDb.OleDbParameter("DAT04", SqlOleDb.OleDbType.[Currency], 8, "DAT04"), New SqlOleDb.OleDbParameter("DAT05", SqlOleDb.OleDbType.[Currency], 8, "DAT05"), New SqlOleDb.OleDbParameter("DAT06", SqlOleDb.OleDbType.[Currency], 8, "DAT06"), New SqlOleDb.OleDbParameter("Original_SYSBH", SqlOleDb.OleDbType.BigInt, 8, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "SYSBH", System.Data.DataRowVersion.Original, Nothing)})
         '
         'DsMain
         '
@@ -413,11 +413,11 @@ Partial Class ufrmYsKmyeb_X
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents adtMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand2 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand1 As SqlOleDb.OleDbCommand
+    Friend WithEvents selCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents updCommand As SqlOleDb.OleDbCommand
     Friend WithEvents DsMain As RALBETRA.dsLibrary
     Friend WithEvents IconList As System.Windows.Forms.ImageList
     Friend WithEvents chkHide As System.Windows.Forms.CheckBox

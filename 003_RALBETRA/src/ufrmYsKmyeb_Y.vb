@@ -1,5 +1,5 @@
 Imports Microsoft.Reporting.Winforms
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports System.Drawing.Image
 Imports JalsaVio.sysUtils
 Public Class ufrmYsKmyeb_Y

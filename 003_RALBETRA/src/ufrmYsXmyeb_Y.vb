@@ -516,7 +516,7 @@ Public Class ufrmYsXmyeb_Y
             ExecSQL(strSQL, False, pubRead2, True, pubComm2)
             strSQL = "select SYSID,SUBID,LEV,ISUP from tbysdept"
             pubComm2.CommandText = strSQL
-            Dim adtBk As OleDb.OleDbCommand = adtMain.SelectCommand
+            Dim adtBk As SqlOleDb.OleDbCommand = adtMain.SelectCommand
             ' adtMain is pointed at pubComm2 so the department list can be filled into tbDept.
             adtMain.SelectCommand = pubComm2
             If Not DsMain.Tables("tbDept") Is Nothing Then DsMain.Tables("tbDept").Clear()

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports JalsaVio
 Imports JalsaVio.sysUtils
 Partial Public Class ufrmYssyspz

@@ -1,6 +1,6 @@
 Partial Class ufrmYssyspz
     Inherits RALBETRA.ufrmMore
 
-    Protected Friend WithEvents adtMX1 As System.Data.OleDb.OleDbDataAdapter
+    Protected Friend WithEvents adtMX1 As SqlOleDb.OleDbDataAdapter
     Protected Friend WithEvents dgvMain As System.Windows.Forms.DataGridView
 End Class

@@ -47,14 +47,14 @@ Partial Class ufrmYssyspz
     Friend WithEvents txtSHZT As System.Windows.Forms.TextBox
     Friend WithEvents txtFHZT As System.Windows.Forms.TextBox
     Friend WithEvents btnYWRQ As System.Windows.Forms.Button
-    Friend WithEvents OleDbCommand5 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand6 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand7 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand8 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand5 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand6 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand7 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand8 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand1 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand2 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As SqlOleDb.OleDbCommand
     Friend WithEvents txtPZRQ As System.Windows.Forms.TextBox
     Friend WithEvents lbBXRQ As System.Windows.Forms.Label
     Friend WithEvents btnPZRQ As System.Windows.Forms.Button

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqlOleDb
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class ufrmYssystz

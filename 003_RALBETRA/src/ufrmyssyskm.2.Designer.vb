@@ -1,14 +1,14 @@
 Partial Class ufrmyssyskm
     Inherits ufrmTabOne
 
-    Friend WithEvents delCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents insCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents selCommand As System.Data.OleDb.OleDbCommand
-    Friend WithEvents updCommand As System.Data.OleDb.OleDbCommand
+    Friend WithEvents delCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents insCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents selCommand As SqlOleDb.OleDbCommand
+    Friend WithEvents updCommand As SqlOleDb.OleDbCommand
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents tcDet As System.Windows.Forms.TabControl
     Friend WithEvents tabData As System.Windows.Forms.TabPage
-    Private WithEvents adtMain As System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents adtMain As SqlOleDb.OleDbDataAdapter
     Private WithEvents DsMain As dsLibrary
     Friend WithEvents tvData As System.Windows.Forms.TreeView
     Friend WithEvents chkView As System.Windows.Forms.CheckBox
@@ -50,11 +50,11 @@ Partial Class ufrmyssyskm
     Friend WithEvents txtDAT05 As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents dgvMain As System.Windows.Forms.DataGridView
-    Private WithEvents adpMain As System.Data.OleDb.OleDbDataAdapter
-    Friend WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Private WithEvents adpMain As SqlOleDb.OleDbDataAdapter
+    Friend WithEvents OleDbCommand1 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand2 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand3 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand4 As SqlOleDb.OleDbCommand
     Friend WithEvents tabStandard As System.Windows.Forms.TabPage
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents dgv1 As System.Windows.Forms.DataGridView

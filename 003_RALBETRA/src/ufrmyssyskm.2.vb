@@ -2,7 +2,7 @@ Imports JalsaVio
 Partial Public Class ufrmyssyskm
     Inherits RALBETRA.ufrmTabOne
 
-    Private WithEvents adpMain1 As System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents adpMain1 As SqlOleDb.OleDbDataAdapter
 
 #Region "函数"
   ''' <summary>

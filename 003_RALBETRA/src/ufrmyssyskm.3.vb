@@ -1,5 +1,5 @@
 Imports JalsaVio
-Imports System.Data.OleDb
+Imports SqlOleDb
 Imports System.Drawing.Image
 Imports Microsoft.Reporting.WinForms
 Partial Public Class ufrmyssyskm

@@ -59,10 +59,10 @@ Partial Public Class ufrmyssyskm
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents cmbJDBH As System.Windows.Forms.ComboBox
-    Friend WithEvents OleDbCommand5 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand6 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand7 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbCommand8 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbCommand5 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand6 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand7 As SqlOleDb.OleDbCommand
+    Friend WithEvents OleDbCommand8 As SqlOleDb.OleDbCommand
     Friend WithEvents btnGWLB As System.Windows.Forms.Button
     Friend WithEvents pnlInit1 As System.Windows.Forms.Panel
     Friend WithEvents btnDelrow As System.Windows.Forms.Button

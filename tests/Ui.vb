@@ -1,0 +1,67 @@
+Imports System.Reflection
+
+' Answers the modal windows the code under test opens (message boxes, folder pickers), in the
+' order given, and keeps the text of every message box shown.
+Public Class Dialogs
+    Implements IDisposable
+
+    Private ReadOnly timer As New Timer With {.Interval = 30}
+    Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Private ReadOnly seen As New List(Of Form)
+    Public ReadOnly Messages As New List(Of String)
+
+    Public Sub New(ParamArray replies() As Action(Of Form))
+        For Each r In replies
+            answers.Enqueue(r)
+        Next
+        AddHandler timer.Tick, AddressOf Answer
+        timer.Start()
+    End Sub
+
+    Private Sub Answer(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not f.Modal OrElse seen.Contains(f) Then Continue For
+            seen.Add(f)
+            Dim text = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(f)))
+            If answers.Count > 0 Then answers.Dequeue()(f) Else f.DialogResult = DialogResult.OK
+        Next
+    End Sub
+
+    Public Shared ReadOnly Yes As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+    Public Shared ReadOnly No As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
+
+    ' Picks a folder in a FolderBrowserDialog.
+    Public Shared Function Folder(path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim owner = CType(f.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), FolderBrowserDialog)
+                   owner.SelectedPath = path
+                   f.DialogResult = DialogResult.OK
+               End Sub
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Stop()
+        timer.Dispose()
+    End Sub
+End Class
+
+Public Module Ui
+    ' Lets the form handle its pending events (Shown and the like).
+    Public Sub Pump(Optional ms As Integer = 300)
+        Dim t = DateTime.Now.AddMilliseconds(ms)
+        While DateTime.Now < t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    Public Function Ctl(Of T As Control)(frm As Control, name As String) As T
+        Return CType(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    ' Raises a protected On<Event> method of a control, as the user's key or mouse would.
+    Public Sub Raise(target As Control, onMethod As String, e As EventArgs)
+        target.GetType.GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(target, {e})
+    End Sub
+End Module
