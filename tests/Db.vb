@@ -33,12 +33,29 @@ Public Module Db
         Register()
     End Sub
 
+    ' A fresh JYFY1 made from the program's JYFY_Data.sql the way its first run makes it (the
+    ' stand-in's sp_attach_db), then the given statements; the registry points at it.
+    Public Sub Load(ParamArray statements() As String)
+        Exec("DROP DATABASE IF EXISTS JYFY1", "")
+        Dim dir = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Db).Assembly.Location), "..", "..", "003_RALBETRA", "src"))
+        Using c As New SqlOleDb.OleDbConnection("Provider=SQLOLEDB;Data Source=" & Server & ";Password=SA;User ID=SA;Initial Catalog=master")
+            c.Open()
+            Dim attach As New SqlOleDb.OleDbCommand("EXEC sp_attach_db @dbname = N'JYFY1', @filename1 = N'" & dir & "\JYFY_Data.mdf'", c)
+            attach.ExecuteNonQuery()
+        End Using
+        For Each s In statements
+            Exec(s)
+        Next
+        Register()
+    End Sub
+
     Public Sub Register()
         Dim key = Registry.CurrentUser.CreateSubKey("FYERP")
         key.SetValue("SERVERNAM", Server)
         key.SetValue("USER", "SA")
         key.SetValue("PWD", "SA")
+        ' The connection the login builds from that key.
         sysUtils.pubConn.Close()
-        sysUtils.pubConn.ConnectionString = ""
+        sysUtils.pubConn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & Server & ";Password=SA;User ID=SA;Initial Catalog=JYFY1;ConnectionTimeout=0"
     End Sub
 End Module

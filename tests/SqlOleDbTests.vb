@@ -12,8 +12,8 @@ Public Class SqlOleDbTests
 
     <Fact>
     Public Sub TSqlIsRewrittenForMariaDb()
-        Db.Fresh("CREATE TABLE T_A (ID INT, NAM VARCHAR(20), DAT DATETIME)",
-                 "INSERT INTO T_A VALUES (1, 'a', '2014-03-05 10:00:00'), (2, NULL, NULL), (3, 'c', NULL)")
+        Db.Fresh("CREATE TABLE T_A (ID INT, NAM VARCHAR(20), DAT DATETIME, FLAG BOOLEAN, `SHOW` VARCHAR(9))",
+                 "INSERT INTO T_A VALUES (1, 'a', '2014-03-05 10:00:00', NULL, 's'), (2, NULL, NULL, 1, NULL), (3, 'c', NULL, 0, NULL)")
         Assert.Equal("x", Query("select isnull(NAM, N'x') from T_A where ID = 2"))
         Assert.Equal(3, CInt(Query("select top 1 ID from T_A order by ID desc")))
         Assert.Equal("2014-03-05", Query("select convert(varchar(10), DAT, 23) from T_A where ID = 1"))
@@ -21,6 +21,9 @@ Public Class SqlOleDbTests
         Assert.Equal("a-1", Query("select NAM + '-' + convert(varchar, ID) from T_A where ID = 1"))
         Assert.Equal(4, CInt(Query("select ID + 3 from T_A where ID = 1")))
         Assert.Equal("a", Query("select [NAM] from [T_A] where [ID] = 1"))
+        Assert.Equal("s", Query("select isnull(SHOW,'') from T_A where ID = 1"))
+        ' isnull keeps a bit a bit, as on SQL Server.
+        Assert.Equal(False, Query("select isnull(FLAG,0) FLAG from T_A where ID = 1"))
         Query("delete T_A where ID = 3")
         Assert.Equal(2, CInt(Query("select count(*) from T_A")))
     End Sub

@@ -40,6 +40,16 @@ Public Class Dialogs
                End Sub
     End Function
 
+    ' Types a file name into a SaveFileDialog or an OpenFileDialog and presses its Save/Open button.
+    Public Shared Function File(path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+                   Dim owner = f.GetType.GetField("owner", flags).GetValue(f)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner), ComboBox).Text = path
+                   Raise(CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(owner), Button), "OnClick", EventArgs.Empty)
+               End Sub
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         timer.Stop()
         timer.Dispose()

@@ -11,6 +11,8 @@ Public Class UpSystemTests
 
     Public Sub New()
         Db.Fresh("CREATE TABLE T_UP (ID INT, NAM VARCHAR(20))")
+        ' UpSystem sets no connection: sysUtils takes it from HKCU\FYERP.
+        sysUtils.pubConn.ConnectionString = ""
         Directory.CreateDirectory(folder)
     End Sub
 

@@ -112,7 +112,6 @@ Public Class ufrmAuditDlg
                     Call reShowList()
                     Call reShowSay(MODID, BILLID, "")
                 End If
-                MsgBox(pubStrTmp1 & "  " & FLOWID)
                 ' Takes the name of whichever of CHK_A, CHK_B or CHK_C equals CHK, tested in that
                 ' order, and is empty when none match.
                 pubStrTmp1 = readValue(getFieldValue("TBYSFLOW", "CASE WHEN (ISNULL(CHK,0)=ISNULL(CHK_A,0)) THEN CHK_A_NAM WHEN (ISNULL(CHK,0)=ISNULL(CHK_B,0)) THEN CHK_B_NAM WHEN ISNULL(CHK,0)=ISNULL(CHK_C,0) THEN CHK_C_NAM ELSE N'' END", "WHERE ITEMID=0" & SqlId(FLOWID)), "")

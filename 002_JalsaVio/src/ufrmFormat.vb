@@ -325,9 +325,9 @@ Public Class ufrmFormat
         frm.thisCondition = True
         frm.thisFilter = ""
         ' The SQL filter already excludes employees who are in this group.
-        frm.Run("員工編號,部門,員工姓名,籍貫,職務,sysbh ID", _
+        frm.thisSql("員工編號,部門,員工姓名,籍貫,職務,sysbh ID", _
                     "(部門<>'away') and (sysbh not in (select yhid from tbsysuser where grpid=" & lbID.Text.Trim & "))", _
-                    "order by 員工姓名", "employees")
+                    "order by 員工姓名") = "employees"
         frm.Tag = Me.Tag
         pubTempHash2.Clear()
         frm.ShowDialog()
@@ -376,9 +376,10 @@ Public Class ufrmFormat
 THEREISMODIFY:
         For Each myDgr In dgvUser.Rows
             If CBool(myDgr.Cells("tempCheck").Value) Then
-                ' Removing a bound row deletes its DataRow. The save below then sends DELETEs
-                ' keyed on the original GRPID and YHID.
-                dgvUser.Rows.Remove(myDgr)
+                ' Deleting the row's DataRowView deletes its DataRow (Mono's grid does not pass the
+                ' removal of a bound row on to its data). The save below then sends DELETEs keyed on
+                ' the original GRPID and YHID.
+                CType(myDgr.DataBoundItem, DataRowView).Delete()
                 GoTo THEREISMODIFY
             End If
         Next

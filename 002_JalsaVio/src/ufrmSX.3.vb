@@ -86,10 +86,9 @@ Partial Public Class ufrmSX
         Dim lvTmp As ListViewItem
         strExp = getFindExp()
         If strExp <> "" Then
-            strExp = strExp.Replace("'", "''")
             strName = InputBox(readValue("请命名此查询(如果不填,设置条件自动无效)：", ShowTyp), readValue("提醒", ShowTyp))
             If strName <> "" Then
-                ExecSQL("insert into tbsysfind (modbh,findnam,findsql,findtyp) values(" & AddYh(Tag.ToString, 3) & ",N" & AddYh(strName, 3) & ",N" & AddYh(strExp, 3) & ",N" & AddYh(strTyp, 3) & ")", False, Nothing, False, Nothing)
+                ExecSQL("insert into tbsysfind (modbh,findnam,findsql,findtyp) values(" & AddYh(Tag.ToString, 3) & ",N" & AddYh(strName, 3) & ",N" & AddYh(strExp.Replace("'", "''"), 3) & ",N" & AddYh(strTyp, 3) & ")", False, Nothing, False, Nothing)
                 lvTmp = lv.Items.Add((lv.Items.Count + 1).ToString)
                 lvTmp.SubItems.Add(strName)
                 lvTmp.SubItems.Add(strExp)
@@ -98,22 +97,22 @@ Partial Public Class ufrmSX
         End If
         Return bOk
     End Function
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         If addFind("常用", lvData) Then
             MsgBox(readValue("查询已经新建成功！", ShowTyp))
         End If
     End Sub
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         If addFind("限制", lvLimit1) Then
             MsgBox(readValue("查询已经新建成功！", ShowTyp))
         End If
     End Sub
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         If addFind("首頁", lvShow) Then
             MsgBox(readValue("查询已经新建成功！", ShowTyp))
         End If
     End Sub
-    Private Sub ufrmSX_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ufrmSX_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         showCursor(Me)
         readFindExp()
         getEmp(Tag.ToString.Trim, "A", ListView1)
@@ -259,17 +258,17 @@ Partial Public Class ufrmSX
         DirectCast(dgvEMP.Columns("ALLOW"), DataGridViewCheckBoxColumn).IndeterminateValue = False
         closeAll(Me)
     End Sub
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         txtCon.Visible = Not txtCon.Visible
         Button19.Text = returnStr(Button19.Text.Trim = readValue("修改文本", ShowTyp), readValue("隐藏文本", ShowTyp), readValue("修改文本", ShowTyp))
         Button15.Enabled = lvData.SelectedItems.Count > 0 And txtCon.Visible
     End Sub
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         TextBox65.Visible = Not TextBox65.Visible
         Button20.Text = returnStr(Button20.Text.Trim = readValue("修改文本", ShowTyp), readValue("隐藏文本", ShowTyp), readValue("修改文本", ShowTyp))
         Button26.Enabled = lvLimit1.SelectedItems.Count > 0 And TextBox65.Visible
     End Sub
-    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         TextBox66.Visible = Not TextBox66.Visible
         Button27.Text = returnStr(Button27.Text.Trim = readValue("修改文本", ShowTyp), readValue("隐藏文本", ShowTyp), readValue("修改文本", ShowTyp))
         Button34.Enabled = lvShow.SelectedItems.Count > 0 And TextBox66.Visible

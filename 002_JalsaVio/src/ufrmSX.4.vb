@@ -3,7 +3,7 @@ Partial Public Class ufrmSX
     Inherits ufrmCommon
 
 #Region "查询"
-    Private Sub lvData_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvData.Click
         lvCXUser.Items.Clear()
         Button15.Enabled = lvData.SelectedItems.Count > 0 And txtCon.Visible
 
@@ -14,17 +14,17 @@ Partial Public Class ufrmSX
 
     End Sub
 
-    Private Sub lvData_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs)
+    Private Sub lvData_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvData.ItemChecked
         Label71.Enabled = lvData.CheckedItems.Count > 0
         TextBox69.Enabled = lvData.CheckedItems.Count > 0
         Button16.Enabled = lvData.CheckedItems.Count > 0
     End Sub
 
-    Private Sub lvCXUser_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs)
+    Private Sub lvCXUser_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvCXUser.ItemChecked
         Button13.Enabled = lvCXUser.CheckedItems.Count > 0
     End Sub
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空所有已有的查询，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -35,7 +35,7 @@ Partial Public Class ufrmSX
         lvLimit1.Items.Clear()
     End Sub
 
-    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空所有已有的查询，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -46,7 +46,7 @@ Partial Public Class ufrmSX
         lvShow.Items.Clear()
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的查询，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -69,7 +69,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空用户列表，确定清空吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -93,17 +93,17 @@ NextStep:
         End If
     End Sub
 
-    Private Sub lvLimit1_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs)
+    Private Sub lvLimit1_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvLimit1.ItemChecked
         Button21.Enabled = lvLimit1.CheckedItems.Count > 0
         Label70.Enabled = lvLimit1.CheckedItems.Count > 0
         TextBox68.Enabled = lvLimit1.CheckedItems.Count > 0
     End Sub
 
-    Private Sub ListView5_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs)
+    Private Sub ListView5_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles ListView5.ItemChecked
         Button24.Enabled = ListView5.CheckedItems.Count > 0
     End Sub
 
-    Private Sub lvLimit1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lvLimit1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvLimit1.Click
         ListView5.Items.Clear()
         If lvLimit1.SelectedItems.Count > 0 Then
             getEmp(Me.Tag.ToString.Trim, lvLimit1.SelectedItems(0).SubItems(1).Text.ToString.Trim, ListView5)
@@ -136,7 +136,7 @@ NextStep:
         End If
     End Sub
 
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空所有已有的查询，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -147,7 +147,7 @@ NextStep:
         lvData.Items.Clear()
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的用户，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -170,7 +170,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空用户列表，确定清空吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -231,7 +231,7 @@ NextStep:
         MsgBox(sysUtils.readValue("更新成功", ShowTyp))
     End Sub
 
-    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的查询，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -254,7 +254,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的查询，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -277,7 +277,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空用户列表，确定清空吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -289,7 +289,7 @@ NextStep:
         ListView7.Items.Clear()
     End Sub
 
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的用户，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -345,7 +345,7 @@ NextStep:
         MsgBox(sysUtils.readValue("更新成功", ShowTyp))
     End Sub
 
-    Private Sub TextBox16_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox16_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox16.KeyPress
         If e.KeyChar = vbCr Then
             addEmp(TextBox16.Text, Nothing, "A", ListView1)
             TextBox16.SelectAll()
@@ -353,7 +353,7 @@ NextStep:
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空用户列表，确定清空吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -365,7 +365,7 @@ NextStep:
         ListView1.Items.Clear()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的用户，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -388,7 +388,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的用户，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -411,7 +411,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的用户，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -434,7 +434,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的删除所有已选中的用户，确定删除吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If
@@ -457,7 +457,7 @@ NextStep:
         Loop
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         If MsgBox(sysUtils.readValue("此操作将不可恢复的清空用户列表，确定清空吗？", ShowTyp), vbYesNo, sysUtils.readValue("提醒", ShowTyp)) = vbNo Then
             Exit Sub
         End If

@@ -4,7 +4,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class ufrmSX
     Inherits ufrmCommon
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         ' The deletes cannot be undone, so the user has to confirm. Choosing No leaves both the
         ' list and the database as they were.
         If MsgBox(readValue("此操作将不可恢复的清空用户列表，确定清空吗？", ShowTyp), MsgBoxStyle.YesNo, readValue("提醒", ShowTyp)) = MsgBoxResult.No Then Exit Sub
@@ -18,7 +18,7 @@ Partial Public Class ufrmSX
         Me.ListView3.Items.Clear()
     End Sub
 
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         If MsgBox(readValue("此操作将不可恢复的清空用户列表，确定清空吗？", ShowTyp), MsgBoxStyle.YesNo, readValue("提醒", ShowTyp)) = MsgBoxResult.No Then Exit Sub
         ' An Int16 counter holds at most 32,767, which caps the number of items this loop can
         ' walk.
@@ -29,7 +29,7 @@ Partial Public Class ufrmSX
         Me.ListView4.Items.Clear()
     End Sub
 
-    Private Sub TextBox17_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox17_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox17.KeyPress
         ' ChrW(13) is Enter. Enter adds the typed number to ListView2 under code B.
         If e.KeyChar = ChrW(13) Then
             addEmp(TextBox17.Text, Nothing, "B", Me.ListView2)
@@ -40,7 +40,7 @@ Partial Public Class ufrmSX
         End If
     End Sub
 
-    Private Sub TextBox33_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox33_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox33.KeyPress
         If e.KeyChar = ChrW(13) Then
             addEmp(TextBox33.Text, Nothing, "C", Me.ListView3)
             TextBox33.SelectAll()
@@ -48,7 +48,7 @@ Partial Public Class ufrmSX
         End If
     End Sub
 
-    Private Sub TextBox49_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox49_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox49.KeyPress
         If e.KeyChar = ChrW(13) Then
             addEmp(TextBox49.Text, Nothing, "D", Me.ListView4)
             TextBox49.SelectAll()
@@ -144,7 +144,7 @@ Partial Public Class ufrmSX
     End Sub
 
 
-    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
         ' Without a selected row in lvShow there is no code to delete under, so nothing happens.
         If lvShow.SelectedItems.Count <= 0 Then Exit Sub
         If MsgBox(readValue("此操作将不可恢复的删除所有已选中的用户，确定删除吗？", ShowTyp), MsgBoxStyle.YesNo, readValue("提醒", ShowTyp)) = MsgBoxResult.No Then Exit Sub
@@ -167,7 +167,7 @@ REDEL7:
         Next
     End Sub
 
-    Private Sub txtGH_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtGH.DoubleClick
+    Private Sub txtGH_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtGH.DoubleClick, TextBox16.DoubleClick, TextBox17.DoubleClick, TextBox33.DoubleClick, TextBox49.DoubleClick
         Dim pub11 As New ufrmShowtip
         pub11.thisCheck = True
         pub11.thisImport = True '批量导入数据
@@ -176,7 +176,7 @@ REDEL7:
         ' "員工編號" must stay in this column list, because each picked row is read by that name
         ' below. The filter leaves out department 'away' and matches any name containing the typed
         ' text, so an empty box lists every other employee.
-        pub11.iniFormToGrid("員工編號,部門,員工姓名,籍貫,職務",
+        pub11.thisSql("員工編號,部門,員工姓名,籍貫,職務",
                        "(部門<>'away') and (員工姓名 like N" & AddYh("%" & CType(sender, TextBox).Text.Trim.Replace("'", "''") & "%", 3) & ")",
                        "order by 員工姓名") = "employees"
         pub11.Tag = Me.Tag '存储区域（以备传毁数据所需要的值）
@@ -188,8 +188,8 @@ REDEL7:
         For i As Int32 = 1 To pubTempHash2.Count
             Dim tmprow As DataGridViewRow = pubTempHash2(i)
             CType(sender, TextBox).Text = tmprow.Cells("員工編號").Value.ToString
-            ' The box name chooses the target list and its code. A box not named here gets filled
-            ' in but adds nobody. The Handles clause wires only txtGH to this method.
+            ' The box name chooses the target list and its code: each stage's number box is wired
+            ' to this method.
             If CType(sender, TextBox).Name.ToString.Trim = "TextBox49" Then '每日异常处理
                 addEmp(CType(sender, TextBox).Text, Nothing, "D", ListView4)
             ElseIf CType(sender, TextBox).Name.ToString.Trim = "txtGH" Then '修改密码
@@ -218,7 +218,7 @@ REDEL7:
         pub11.thisImport = True '批量导入数据
         pub11.thisCondition = True '是否查询带过去的值
         pub11.thisFilter = "" '自定义过滤条件  (gh1<>gh2)
-        pub11.iniFormToGrid("員工編號,部門,員工姓名,籍貫,職務",
+        pub11.thisSql("員工編號,部門,員工姓名,籍貫,職務",
                        "(部門<>N'away') and (員工姓名 like N" & AddYh("%" & TextBox69.Text.Trim.Replace("'", "''") & "%", 3) & ")",
                        "order by 員工姓名") = "employees"
         pub11.Tag = Me.Tag '存储区域（以备传毁数据所需要的值）
@@ -244,7 +244,7 @@ REDEL7:
         pub11.thisImport = True '批量导入数据
         pub11.thisCondition = True '是否查询带过去的值
         pub11.thisFilter = "" '自定义过滤条件  (gh1<>gh2)
-        pub11.iniFormToGrid("員工編號,部門,員工姓名,籍貫,職務",
+        pub11.thisSql("員工編號,部門,員工姓名,籍貫,職務",
                        "(部門<>'away') and (員工姓名 like N" & AddYh("%" & TextBox68.Text.Trim.Replace("'", "''") & "%", 3) & ")",
                        "order by 員工姓名") = "employees"
         pub11.Tag = Me.Tag '存储区域（以备传毁数据所需要的值）
@@ -270,7 +270,7 @@ REDEL7:
         pub11.thisImport = True '批量导入数据
         pub11.thisCondition = True '是否查询带过去的值
         pub11.thisFilter = "" '自定义过滤条件  (gh1<>gh2)
-        pub11.iniFormToGrid("員工編號,部門,員工姓名,籍貫,職務",
+        pub11.thisSql("員工編號,部門,員工姓名,籍貫,職務",
                        "(部門<>'away') and (員工姓名 like N" & AddYh("%" & TextBox67.Text.Trim.Replace("'", "''") & "%", 3) & ")",
                        "order by 員工姓名") = "employees"
         pub11.Tag = Me.Tag '存储区域（以备传毁数据所需要的值）

@@ -76,7 +76,7 @@ prs0:
         xfrmShowtip.thisImport = True
         xfrmShowtip.thisCondition = True
         xfrmShowtip.thisFilter = ""
-        xfrmShowtip.bcolsort.Add("員工編號,部門,員工姓名,職務,手機,SYSBH ID", "(部門<>'away') and (sysbh not in (select EMPID from TBSYSSMSD where BH=0" & readValue(dgvSMS.CurrentRow.Cells("SYSBH").Value, "").Trim & "))" & "order by 員工姓名", "employees")
+        xfrmShowtip.thisSql("員工編號,部門,員工姓名,職務,手機,SYSBH ID", "(部門<>'away') and (sysbh not in (select EMPID from TBSYSSMSD where BH=0" & readValue(dgvSMS.CurrentRow.Cells("SYSBH").Value, "").Trim & "))" & "order by 員工姓名") = "employees"
         Dim dat As DataTable = dsTmp.Tables("TBSYSSMSD")
         Dim drtmp As DataRow
         xfrmShowtip.Tag = Tag
@@ -156,7 +156,7 @@ prs0:
         saveGridFormat(Tag, "TBSYSSMSD", pubEmpNo, dgvEMP.Name, dgvEMP.Columns, False)
         MessageBox.Show(readValue("表格格式已被记录", ShowTyp))
     End Sub
-    Private Sub tcMain_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
+    Private Sub tcMain_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles tcMain.Selected
         Dim litem As ListViewItem
         Dim slstLim1Items As String = cmbHJFW1.Text
         Dim slstLim2Items As String = cmbHJFW2.Text

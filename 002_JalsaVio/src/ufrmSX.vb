@@ -211,9 +211,9 @@ Partial Public Class ufrmSX
     Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
 
     ''' <summary>
-    ''' dsTmp is Private and not WithEvents, so no Handles clause can bind to its events. It stays
-    ''' Nothing until assigned, and any member read before that raises NullReferenceException.
+    ''' dsTmp is Private and not WithEvents, so no Handles clause can bind to its events. The Shown
+    ''' handler fills it with the TBSYSSMS and TBSYSSMSD tables that the two grids show.
     ''' </summary>
-    Private dsTmp As DataSet
+    Private dsTmp As New DataSet
 
 End Class

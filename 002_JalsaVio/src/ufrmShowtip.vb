@@ -113,7 +113,7 @@ Public Class ufrmShowtip
 		adtMain.SelectCommand.CommandText = thisSql
 
 		adtMain.Fill(DsMain, "TBFINDTMP")
-		dgvData.DataMember = "TBFINDTMP"
+		' The grid shows bsMain's rows, so the search word's filter on bsMain narrows them.
 		bsMain.DataMember = "TBFINDTMP"
 
 		If thisCheck = True Then

@@ -186,7 +186,7 @@ Public Class ufrmCwys
         ElseIf CType(sender, TextBox).Name = "txtHSNAM" And cmbHSLB.Text = "个人" Then
             wfc = New ufrmShowtip
             wfc.thisCheck = False : wfc.thisImport = True : wfc.thisCondition = True : wfc.thisFilter = ""
-            wfc.set_thisSql("員工編號,部門,員工姓名,籍貫,職務,手機,sysbh", "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & FormatLike(tmpStr.Trim, 3) & ") or (員工編號 like N" & FormatLike(tmpStr.Trim, 3) & "))", "order by 員工姓名", "employees")
+            wfc.thisSql("員工編號,部門,員工姓名,籍貫,職務,手機,sysbh", "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & FormatLike(tmpStr.Trim, 3) & ") or (員工編號 like N" & FormatLike(tmpStr.Trim, 3) & "))", "order by 員工姓名") = "employees"
             CType(wfc, Control).Tag = Me.Tag : pubTempHash2.Clear() : wfc.ShowDialog()
             ' pubTempHash2 is indexed from 1. If several rows are chosen, the last one wins.
             For i = 1 To pubTempHash2.Count
@@ -197,7 +197,7 @@ Public Class ufrmCwys
         Else
             wfc = New ufrmShowtip
             wfc.thisCheck = False : wfc.thisImport = True : wfc.thisCondition = True : wfc.thisFilter = "" : wfc.findModBH = "110100"
-            wfc.set_thisSql("客戶編號 编号,客戶簡稱 客户简称,幣別 币别,傳真 传真,聯絡人 联络人,每月結帳日 每月结帐日,isnull(YFKE,0) 预收余额,SYSBH", "(客戶編號 like N" & FormatLike(tmpStr.Trim, 3) & ") or (客戶全稱 like N" & FormatLike(tmpStr.Trim, 3) & ") or (統一編號 like N" & FormatLike(tmpStr.Trim, 3) & ")", "order by 客戶編號", "customers")
+            wfc.thisSql("客戶編號 编号,客戶簡稱 客户简称,幣別 币别,傳真 传真,聯絡人 联络人,每月結帳日 每月结帐日,isnull(YFKE,0) 预收余额,SYSBH", "(客戶編號 like N" & FormatLike(tmpStr.Trim, 3) & ") or (客戶全稱 like N" & FormatLike(tmpStr.Trim, 3) & ") or (統一編號 like N" & FormatLike(tmpStr.Trim, 3) & ")", "order by 客戶編號") = "customers"
             CType(wfc, Control).Tag = Me.Tag : pubTempHash2.Clear() : wfc.ShowDialog()
             For i = 1 To pubTempHash2.Count
                 dgr = pubTempHash2(i) : txtHSNAM.Text = dgr.Cells("客户简称").Value.ToString.Trim

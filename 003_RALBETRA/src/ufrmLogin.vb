@@ -24,7 +24,7 @@ Public Class ufrmLogin
             txtS2.Text = "SA" : txtS3.Text = "SA" : txtS4.Text = Application.StartupPath
             If objectSoftInfo.GetValue("SERVERNAM") Is Nothing Or sysUtils.readValue(objectSoftInfo.GetValue("SERVERNAM"), "") = "" Then
                 pnlInfo.Visible = True
-                MsgBox("首次登陆系统需要初始化，大概需要等待1分钟左右！", sysUtils.ShowTyp)
+                MsgBox(readValue("首次登陆系统需要初始化，大概需要等待1分钟左右！", sysUtils.ShowTyp))
                 btnSetup_Click(btnSetup, Nothing)
                 Return
             Else
@@ -41,7 +41,7 @@ Public Class ufrmLogin
             End If
         Catch ex As Exception
             pnlInfo.Visible = True
-            MsgBox("连接未能成功，请重新启动操作系统后再试！", sysUtils.ShowTyp)
+            MsgBox(readValue("连接未能成功，请重新启动操作系统后再试！", sysUtils.ShowTyp))
             Application.Exit()
             Return
         End Try
@@ -183,7 +183,7 @@ Public Class ufrmLogin
                     outcmd.WaitForExit(30000)
                     outstr = outcmd.StandardOutput.ReadToEnd
                     If sysUtils.readValue(outstr, "J").IndexOf("启动成功") < 0 Then
-                        MsgBox("连接未能成功，请重新启动操作系统后再试！", sysUtils.ShowTyp)
+                        MsgBox(readValue("连接未能成功，请重新启动操作系统后再试！", sysUtils.ShowTyp))
                         outcmd.Close() : Application.Exit() : Return
                     End If
                 End If
@@ -191,7 +191,7 @@ Public Class ufrmLogin
             Catch t_ex As Exception
                 outcmd.Close()
                 If sysUtils.readValue(outstr, "J").IndexOf("启动成功") < 0 Then
-                    MsgBox("连接未能成功，请重新启动操作系统后再试！", sysUtils.ShowTyp)
+                    MsgBox(readValue("连接未能成功，请重新启动操作系统后再试！", sysUtils.ShowTyp))
                     outcmd.Close() : Application.Exit() : Return
                 End If
             End Try

@@ -43,16 +43,16 @@ Public Class ufrmXBak
         If rb1.Checked Then
             ' The disk path is opened by the database server, not this client, so it must be valid
             ' on the server.
-            strSql = "backup database RENSAVIK1 to disk=" & AddYh(txtPath.Text, 3)
+            strSql = "backup database JYFY1 to disk=" & AddYh(txtPath.Text, 3)
         Else
             strSql = "use master"
             ' Restore needs sole use of the database. Switching to master first keeps this
             ' connection off it, and rollback immediate drops other sessions and rolls back their
             ' open transactions.
-            strSql &= ";alter database RENSAVIK1 set single_user with rollback immediate"
-            strSql &= ";restore database RENSAVIK1 from disk=" & AddYh(txtPath.Text, 3)
+            strSql &= ";alter database JYFY1 set single_user with rollback immediate"
+            strSql &= ";restore database JYFY1 from disk=" & AddYh(txtPath.Text, 3)
             ' Runs only after the restore statement, so other users can connect again.
-            strSql &= ";alter database RENSAVIK1 set multi_user"
+            strSql &= ";alter database JYFY1 set multi_user"
         End If
 
         Try

@@ -121,7 +121,7 @@ Public Class OleDbCommand
                 End If
                 Dim mc As MySqlCommand = ToMySql(chunks(i), session)
                 If last AndAlso asReader Then
-                    Dim reader As New OleDbDataReader(mc.ExecuteReader(If(implicit, behavior Or CommandBehavior.CloseConnection, behavior And Not CommandBehavior.CloseConnection)), conn, (behavior And CommandBehavior.CloseConnection) <> 0)
+                    Dim reader As New OleDbDataReader(mc.ExecuteReader(If(implicit, behavior Or CommandBehavior.CloseConnection, behavior And Not CommandBehavior.CloseConnection)), conn, (behavior And CommandBehavior.CloseConnection) <> 0, mc.CommandText)
                     If Not implicit Then conn.ActiveReader = reader
                     keep = implicit
                     Return reader

@@ -8,7 +8,8 @@
 '   closing parenthesis, a ";", a "union" or the end);
 '   a + b + ... -> concat(a, b, ...) when one of the operands is a string literal, a convert or
 '   cast to char, a date_format() or a concat(); other "+" stay additions;
-'   delete T ... -> delete from T ...; [name] -> `name`; a backslash in a literal stays a backslash.
+'   delete T ... -> delete from T ...; [name] -> `name`; a backslash in a literal stays a backslash;
+'   show as a column name -> `show`.
 ' Statements MariaDB has no counterpart for run here instead (RunSpecial): EXEC sp_attach_db,
 ' BACKUP DATABASE, RESTORE DATABASE; "use master" and "alter database ... set single_user /
 ' multi_user" do nothing. A text is cut into tokens and parenthesised parts become nested lists;
@@ -236,7 +237,21 @@ Friend Module TSql
         Functions(items)
         Top(items)
         DeleteFrom(items)
+        Reserved(items)
         Concat(items)
+    End Sub
+
+    ' SHOW is a column name to SQL Server but a statement to MariaDB: unless a SHOW statement's
+    ' word follows it, it is quoted.
+    Private ReadOnly ShowWords As String() = {"tables", "databases", "columns", "create", "variables", "status", "full", "index", "grants", "warnings", "errors"}
+
+    Private Sub Reserved(ByVal items As List(Of Object))
+        For i As Integer = 0 To items.Count - 1
+            If Not IsWord(items(i), "show") Then Continue For
+            Dim k As Integer = NextIndex(items, i)
+            If k >= 0 AndAlso TypeOf items(k) Is String AndAlso ShowWords.Contains(CStr(items(k)).ToLower()) Then Continue For
+            items(i) = "`" & CStr(items(i)) & "`"
+        Next
     End Sub
 
     ' isnull, getdate, convert and cast: a name followed by its parenthesised arguments.
