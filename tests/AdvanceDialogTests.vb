@@ -41,7 +41,7 @@ Public Class AdvanceDialogTests
     Public Sub UsradvSavesATickedRightThatModInitGivesTheUser()
         Db.Load("INSERT INTO groups (sysid, 群組編號, 群組名稱, PREID, ISCK, AVAID, TMPHAS) VALUES (5, '05', '出纳', 0, 'F', 'T', 'F')",
                 "INSERT INTO TBSYSUSER (GRPID, YHID, YHGH, YHNAM, YHBM, ISUSRTRT, ISGRPTRT) VALUES (5, 201, 'E201', '张三', '1', 0, 0)",
-                "INSERT INTO tbsysmenusub (BH, MODNAM) VALUES (250110, '备用金'), (250120, '出纳余额')")
+                "INSERT INTO tbsysmenusub (BH, MODNAM) VALUES (990110, '备用金'), (990120, '出纳余额')")
         ' As the login leaves it.
         sysUtils.pubConn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & Db.Server & ";Password=SA;User ID=SA;Initial Catalog=JYFY1"
         sysUtils.pubStrTmp1 = "E201"
@@ -49,17 +49,19 @@ Public Class AdvanceDialogTests
             frm.Show()
             Pump()
             Dim grid = Ctl(Of DataGridView)(frm, "dgvTrant")
-            Assert.Equal(2, grid.Rows.Count)
-            Assert.Equal({"出纳", "出纳余额"}, {grid.Rows(1).Cells("GRPNAM").Value, grid.Rows(1).Cells("MODNAM").Value})
-            grid.Rows(1).Cells("SAV").Value = True
+            ' One row a module for the user's group.
+            Assert.Equal(CInt(Db.Scalar("select count(*) from tbsysmenusub")), grid.Rows.Count)
+            Dim row = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("MODNAM").Value) = "出纳余额")
+            Assert.Equal("出纳", row.Cells("GRPNAM").Value)
+            row.Cells("SAV").Value = True
             Ctl(Of Button)(frm, "btnSav").PerformClick()
             Assert.Equal({"分配权限成功！"}, d.Messages)
         End Using
         sysUtils.pubEmpId = "201" : sysUtils.pubEmpNo = "E201" : sysUtils.pubEmpTrant = "0"
         Dim hash As New Hashtable
-        sysUtils.ModInit("250120", hash)
+        sysUtils.ModInit("990120", hash)
         Assert.Equal({"0", "1"}, {hash("T1"), hash("T2")})
-        sysUtils.ModInit("250110", hash)
+        sysUtils.ModInit("990110", hash)
         Assert.Equal("0", hash("T2"))
     End Sub
 End Class

@@ -416,3 +416,90 @@ BEGIN
   TRUNCATE TABLE tbsyssmslog;
 END$$
 DELIMITER ;
+
+-- Department names are unique (ufrmDept's note says so): a name given twice is refused.
+ALTER TABLE departments ADD UNIQUE KEY uqDeptName (部門名稱);
+
+-- The department hierarchy for the budget reports: rebuilt from departments when a row has
+-- ISUP 1 (ufrmDept marks it so) or the table is empty.
+CREATE TABLE tbysdept (
+  ITEMID BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  SYSID BIGINT,
+  SUBID BIGINT,
+  LEV INT,
+  ISUP SMALLINT,
+  TMP INT,
+  C0 BIGINT, C1 BIGINT, C2 BIGINT, C3 BIGINT, C4 BIGINT, C5 BIGINT
+);
+
+-- ufrmMytrant's grids: the rights rows with their module's name (DETTAB1), the columns its rights
+-- grids show (DGRDDET1: the module name first, then the flags only, which its tick menu sets),
+-- and the members with the grid's tick column tempCheck (MGRDTAB; only its type is read).
+CREATE VIEW vtbsystrant AS
+SELECT m.MODNAM, t.NEW, t.SAV, t.DEL, t.PRT, t.CHK, t.LOOK, t.SETUP, t.SAVF, t.ONEPAGE, t.DATA1, t.DATA2, t.REFRESH, t.EXPCEL, t.FIND, t.FINDADV, t.UCHK, t.`SHOW`, t.SYSLOG, t.SYSLOCK, t.PRCLOCK, t.ALLEDT, t.CELLTRT, t.ISGRP, t.GRPUSRID, t.TRTID, t.MODBH, t.ISREPORT
+FROM TBSYSTRANT t JOIN tbsysmenusub m ON m.BH = t.MODBH;
+
+CREATE VIEW vtbsystrant1 AS
+SELECT MODNAM, NEW, SAV, DEL, PRT, CHK, LOOK, SETUP, SAVF, ONEPAGE, DATA1, DATA2, REFRESH, EXPCEL, FIND, FINDADV, UCHK, `SHOW`, SYSLOG, SYSLOCK, PRCLOCK, ALLEDT, CELLTRT FROM vtbsystrant;
+
+CREATE VIEW vtbsysuser AS
+SELECT ISGRPTRT tempCheck, GRPID, YHID, YHGH, YHNAM, YHBM, ISUSRTRT, ISGRPTRT FROM TBSYSUSER;
+
+-- The system modules: departments, user groups and the groups' members and rights.
+INSERT INTO tbsysmenu (BH, DIRNAM, XH) VALUES (90, '系统管理', 90);
+
+INSERT INTO tbsysmenusub (BH, DIRBH, MODNAM, MASTTAB, MGRDTAB, DETTAB1, DGRDDET1) VALUES
+  (10100, 90, '部门设置', 'departments', '', '', ''),
+  (10200, 90, '用户分组', 'groups', '', '', ''),
+  (10300, 90, '用户权限', 'TBSYSUSER', 'vtbsysuser', 'vtbsystrant', 'vtbsystrant1');
+
+INSERT INTO tbsysmenuext (BH, ISFLOW) VALUES (10100, 'N'), (10200, 'N'), (10300, 'N');
+
+-- Notices and SMS (ufrmSMS): its module, and its list's default columns (the others hidden).
+INSERT INTO tbsysmenusub (BH, DIRBH, MODNAM) VALUES (10900, 90, '系统通知与短信');
+
+INSERT INTO TBSYSFORMAT (MODBH, TABNAM, GRDNAM, EMPNO, COLNAM, COLHEAD, COLDISPLAYXH, COLWIDTH, ISREAD) VALUES
+  (10900, 'vTbsyssmsd', 'dgvView', '', 'TITLE', '通知', 0, 300, 1),
+  (10900, 'vTbsyssmsd', 'dgvView', '', 'XTFLAG', '系统通知', 1, 80, 1),
+  (10900, 'vTbsyssmsd', 'dgvView', '', 'SJFLAG', '手机短信', 2, 80, 1),
+  (10900, 'vTbsyssmsd', 'dgvView', '', 'ALLOW', '拒绝', 3, 60, 0);
+
+-- Delivers the enabled system notices (FLAG, XTFLAG; only p_sysbh unless it is 0) into
+-- tbsyssmslog. A notice's recipients are the employees in service when it is a broadcast (ISGB),
+-- else its TBSYSSMSD rows; a TBSYSSMSD row with ALLOW refuses it. A recipient gets a row dated
+-- today when the notice's count query WSEL, with #@EMPID# set to the recipient, counts 0 (the
+-- WSEL ufrmSMS writes counts the rows the recipient already has). WSEL holds T-SQL's
+-- "select @intOutput=<count> from ..."; it runs as "SET @intOutput = (select <count> from ...)".
+-- p_empid is who publishes; p_str returns the number of rows written.
+DELIMITER $$
+CREATE PROCEDURE spSMS(IN p_sysbh BIGINT, IN p_empid INT, OUT p_str VARCHAR(30))
+BEGIN
+  DECLARE v_notice BIGINT DEFAULT -1;
+  DECLARE v_emp BIGINT;
+  DECLARE v_isgb INT;
+  DECLARE v_jb INT;
+  DECLARE v_wsel TEXT;
+  DECLARE v_added INT DEFAULT 0;
+  notices: LOOP
+    SET v_notice = (SELECT MIN(SYSBH) FROM tbsyssms WHERE SYSBH > v_notice AND FLAG = 1 AND XTFLAG = 1 AND (p_sysbh = 0 OR SYSBH = p_sysbh));
+    IF v_notice IS NULL THEN LEAVE notices; END IF;
+    SELECT IFNULL(ISGB, 0), JB, REPLACE(WSEL, '@intOutput=', '') INTO v_isgb, v_jb, v_wsel FROM tbsyssms WHERE SYSBH = v_notice;
+    SET v_emp = -1;
+    recipients: LOOP
+      SET v_emp = (SELECT MIN(m.SYSBH) FROM employees m WHERE m.SYSBH > v_emp AND IFNULL(m.部門, '') <> 'away'
+        AND (v_isgb = 1 OR EXISTS (SELECT 1 FROM TBSYSSMSD d WHERE d.BH = v_notice AND d.EMPID = m.SYSBH))
+        AND NOT EXISTS (SELECT 1 FROM TBSYSSMSD d WHERE d.BH = v_notice AND d.EMPID = m.SYSBH AND d.ALLOW = 1));
+      IF v_emp IS NULL THEN LEAVE recipients; END IF;
+      SET @sql = CONCAT('SET @intOutput = (', REPLACE(v_wsel, '#@EMPID#', v_emp), ')');
+      PREPARE q FROM @sql;
+      EXECUTE q;
+      DEALLOCATE PREPARE q;
+      IF @intOutput = 0 THEN
+        INSERT INTO tbsyssmslog (SMSBH, EMPID, DAT, ISXTOLD, ISSJOLD, HJ, JB) VALUES (v_notice, v_emp, DATE_FORMAT(CURDATE(), '%Y-%m-%d'), 0, 0, 0, v_jb);
+        SET v_added = v_added + 1;
+      END IF;
+    END LOOP;
+  END LOOP;
+  SET p_str = v_added;
+END$$
+DELIMITER ;

@@ -35,7 +35,8 @@ Public Class ufrmDept
         sysUtils.ExecSQL(strSQl, False, Nothing, True, Nothing)
 
         nodP = nodDel.Parent
-        tvData.Nodes.Remove(nodDel)
+        ' The node leaves its parent (Mono's Nodes.Remove takes only nodes of that collection).
+        nodDel.Remove()
 
         If Not nodP Is Nothing Then
             intBh2 = sysUtils.ParseBH(nodP.Tag, True)

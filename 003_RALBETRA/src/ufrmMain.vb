@@ -6,7 +6,9 @@ Imports Microsoft.Win32
 Public Class ufrmMain
 
     ' The window each module (tbsysmenusub.BH) opens.
-    Friend Shared ReadOnly ModuleForms As New Dictionary(Of String, Type)
+    Friend Shared ReadOnly ModuleForms As New Dictionary(Of String, Type) From {
+        {"10100", GetType(ufrmDept)}, {"10200", GetType(ufrmTrant)}, {"10300", GetType(ufrmMytrant)},
+        {"10900", GetType(ufrmSMS)}}
 
     Private Sub ufrmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("FYERP")

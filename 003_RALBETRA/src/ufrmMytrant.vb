@@ -191,7 +191,9 @@ Public Class ufrmMytrant
                 For Each MyRow As DataGridViewRow In Me.dgvUser.Rows
                     If CType(MyRow.Cells("tempCheck").Value, Boolean) = True Then
                         If readValue(MyRow.Cells("yhgh").Value, "") <> "SYS01" Then
-                            Me.dgvUser.Rows.Remove(MyRow)
+                            ' Deleting the row's DataRowView deletes its DataRow (Mono's grid does not pass the
+                            ' removal of a bound row on to its data).
+                            CType(MyRow.DataBoundItem, DataRowView).Delete()
                             Continue Do
                         Else
                             MsgBox(readValue("不能删除管理员SYS01", ShowTyp))
@@ -226,6 +228,9 @@ Public Class ufrmMytrant
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         showCursor(Me)    '显示忙等待Cursor 
         Me.DsMain.Tables("tbsysgrp").GetChanges()
+        ' Ends the current row's edit, or its ticks stay proposed and are not saved (Mono's grid
+        ' opens an edit on the current row when the tick menu sets its cells).
+        Me.BindingContext(Me.DsMain, "tbsysgrp").EndCurrentEdit()
         ' adpMain has only an update command, keyed on the original ISGRP, GRPUSRID, MODBH and
         ' TRTID. Saving writes changed permission flags back to existing rows only.
         adpMain.Update(Me.DsMain, "tbsysgrp")

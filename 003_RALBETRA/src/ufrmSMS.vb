@@ -15,22 +15,17 @@ Public Class ufrmSMS
 #Region "SMS接口调用声明"
     '注册企业短信帐号   输入：short Sn 企业序列号，varchar Password 密码，varchar EntName 企业名称,varchar LinkMan 联系人,
     '                          varchar Phone 电话,varchar mobile 手机,  varchar Email Email,varchar Fax 传真，varchar sAddress 地址， varchar Postcode 邮编   注册成功返回1
-    Private Declare Function Register Lib "EUCPComm" (ByVal sn As String, ByVal pwd As String, ByVal EntName As String, ByVal LinkMan As String, ByVal Phone As String, ByVal mobile As String, ByVal Email As String, ByVal Fax As String, ByVal sAddress As String, ByVal Postcode As String) As Long
 
 
     '注销企业短信帐号，输入：Short sn    输出：String 注销：-12整数 正确注销：1  错误异常
-    Private Declare Function UnRegister Lib "EUCPComm" (ByVal sn As String) As Long
 
     '短信充值，   输入:  sn 序列号，                                       输出：连接错误：101   短信充值成功：1
-    Private Declare Function ChargeUp Lib "EUCPComm" (ByVal sn As String, ByVal acco As String, ByVal pass As String) As Long
 
     '获得帐户余额 输入：  sn 序列号                                         输出：返回帐号余额，连接错误：101
-    Private Declare Function GetBalance Lib "EUCPComm" (ByVal sn As String, ByVal Balance As String) As Long
 
     '发送短信  输入  sn 短信序列号 ,mn 手机号码  ct 短信内容  pri优先级
     ' 返回值  错误开户不成功：-2，密码错,联系软件供应商：-3，号码格式错误：-4，URL格式错误：-5,没开通不可用：-7，未注册：-10，未知错误：-13
     ' 发送成功：1
-    Private Declare Function SendSMS Lib "EUCPComm" (ByVal sn As String, ByVal mn As String, ByVal ct As String, ByVal priority As String) As Long
 
 #End Region
 

@@ -20,7 +20,8 @@ Public Class ufrmTrant
         sysUtils.ExecSQL(mdw, False, Nothing, True, Nothing)
 
         Dim pr = nodDel.Parent
-        Me.tvData.Nodes.Remove(nodDel)
+        ' The node leaves its parent (Mono's Nodes.Remove takes only nodes of that collection).
+        nodDel.Remove()
         '判断父节点是否还有子节点，如果没有子节点，则取消子节点
         If Not pr Is Nothing Then
             Dim myid = sysUtils.ParseBH(pr.Tag, True)
