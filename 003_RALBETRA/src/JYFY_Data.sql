@@ -503,3 +503,107 @@ BEGIN
   SET p_str = v_added;
 END$$
 DELIMITER ;
+
+-- Customers (ufrmClient, module 110100); SYSBH comes from getNumber. Step 1 (审核) writes SH_*,
+-- step 2 (信用控制) BLSTATE with its user in 理貨組, number in XYED and date in BZNR.
+CREATE TABLE Customers (
+  SYSBH BIGINT NOT NULL PRIMARY KEY,
+  客戶編號 VARCHAR(16), 客戶代號 VARCHAR(50), 客戶簡稱 VARCHAR(40), 客戶全稱 VARCHAR(40), 客戶英名 VARCHAR(50),
+  統一編號 VARCHAR(20), 聯絡人 VARCHAR(20), 電話 VARCHAR(20), 財務聯絡人 VARCHAR(20), 財務電話 VARCHAR(20),
+  傳真 VARCHAR(20), 公司地址 VARCHAR(70), 送貨地址 VARCHAR(70), 開始日期 VARCHAR(20), SR VARCHAR(20),
+  SR名稱 VARCHAR(30), 理貨組 VARCHAR(50), 變更瓦數 VARCHAR(12), 幣別 VARCHAR(4), 稅率 DECIMAL(5,2),
+  每月結帳日 TINYINT UNSIGNED, 次月對帳日 TINYINT UNSIGNED, 支付日 TINYINT UNSIGNED, 天 TINYINT UNSIGNED,
+  負責人 VARCHAR(20), 信用額度 DECIMAL(19,4), 備註欄 VARCHAR(200), 允許出貨 BOOLEAN, 客戶類別 VARCHAR(20),
+  助理名稱 VARCHAR(30), 助理工號 VARCHAR(10), XYED VARCHAR(30), YED DECIMAL(19,4), XYTS INT, JHJZRQ VARCHAR(50),
+  JHCHK VARCHAR(20), KHYQ VARCHAR(100), BZNR VARCHAR(50), BBNAM VARCHAR(12), LOCKCK BOOLEAN, FKFS VARCHAR(20),
+  YSKE DECIMAL(19,4), YFKE DECIMAL(19,4), SH_GH1 VARCHAR(10), SH_NAM1 VARCHAR(20), SH_DAT1 VARCHAR(20),
+  SH_CHKSTATE VARCHAR(20), BL_NAM1 VARCHAR(20), BL_DAT1 VARCHAR(20), BLSTATE VARCHAR(20), CJR VARCHAR(20),
+  CJRNAM VARCHAR(30), CJRQ VARCHAR(20)
+);
+
+-- A customer's contacts and competitors (BH = Customers.SYSBH).
+CREATE TABLE CUSTDET1 (
+  SYSBH BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  BH BIGINT, NAM VARCHAR(30), ZW VARCHAR(20), SR VARCHAR(20), AH VARCHAR(50), RG VARCHAR(50), HF BOOLEAN,
+  SJ VARCHAR(24), ZD BOOLEAN, BGDH VARCHAR(24), JTDH VARCHAR(24), QQ VARCHAR(24), EMAIL VARCHAR(24), MEMO VARCHAR(150)
+);
+
+CREATE TABLE CUSTDET2 (
+  SYSBH BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  BH BIGINT, NAM VARCHAR(50), YS VARCHAR(150), CL VARCHAR(150), QZ BOOLEAN, MEMO VARCHAR(150)
+);
+
+-- A new number for table pTab: mode 0 the largest pKey + 1; mode n the largest number in the
+-- last n characters of pKey + 1, n digits long; over the rows of condition pCond.
+DELIMITER $$
+CREATE PROCEDURE getNumber(IN pTab VARCHAR(20), IN pKey VARCHAR(20), IN pMode INT, IN pCond VARCHAR(500), OUT pNum VARCHAR(20))
+BEGIN
+  SET @gnSql = CONCAT('SELECT IFNULL(MAX(', IF(pMode = 0, pKey, CONCAT('CAST(RIGHT(', pKey, ',', pMode, ') AS UNSIGNED)')),
+    '),0)+1 INTO @gnNum FROM ', pTab, ' WHERE ', IF(IFNULL(TRIM(pCond), '') = '', '(1=1)', pCond));
+  PREPARE gnStmt FROM @gnSql;
+  EXECUTE gnStmt;
+  DEALLOCATE PREPARE gnStmt;
+  SET pNum = IF(pMode = 0, @gnNum, LPAD(@gnNum, pMode, '0'));
+END$$
+
+-- The approval flow of record pDid of module pModh (tbsysmenuext.ISFLOW 'Y'). pIsdel 0, a new
+-- record: one TBYSFLOW row per step n of the module that has a name (HJn_HJNAM), HJFH A,B,C,D,U
+-- and HJFH_F E,F,G,H,V, approved by the first three employees given that step in tbsysfindyh;
+-- the first step is current. pIsdel 1: the record's flow rows are removed.
+CREATE PROCEDURE spCheckFlow(IN pDid BIGINT, IN pEmpid BIGINT, IN pModh BIGINT, IN pMasttab VARCHAR(32), IN pMastkey VARCHAR(32), IN pIsdel INT)
+BEGIN
+  DECLARE n INT DEFAULT 1;
+  DECLARE vNam, vNamF VARCHAR(100);
+  DECLARE vFirst, vLast INT;
+  DELETE FROM TBYSFLOW WHERE MODH = pModh AND SYSH = pDid;
+  IF pIsdel = 0 THEN
+    WHILE n <= 5 DO
+      SELECT ELT(n, HJ1_HJNAM, HJ2_HJNAM, HJ3_HJNAM, HJ4_HJNAM, HJ5_HJNAM), ELT(n, HJ1_CZNAM_F, HJ2_CZNAM_F, HJ3_CZNAM_F, HJ4_CZNAM_F, HJ5_CZNAM_F)
+        INTO vNam, vNamF FROM tbsysmenusub WHERE BH = pModh;
+      IF IFNULL(vNam, '') <> '' THEN
+        INSERT INTO TBYSFLOW (MODH, SYSH, XH, HJFH, HJFH_F, HJNAM, HJNAM_F, ISFLAG, CHK_A, CHK_A_NAM, CHK_A_BM, CHK_B, CHK_B_NAM, CHK_B_BM, CHK_C, CHK_C_NAM, CHK_C_BM)
+        SELECT pModh, pDid, n, SUBSTRING('ABCDU', n, 1), SUBSTRING('EFGHV', n, 1), vNam, vNamF, 1,
+          IFNULL(MAX(IF(r = 1, id, NULL)), 0), MAX(IF(r = 1, nam, NULL)), MAX(IF(r = 1, bm, NULL)),
+          IFNULL(MAX(IF(r = 2, id, NULL)), 0), MAX(IF(r = 2, nam, NULL)), MAX(IF(r = 2, bm, NULL)),
+          IFNULL(MAX(IF(r = 3, id, NULL)), 0), MAX(IF(r = 3, nam, NULL)), MAX(IF(r = 3, bm, NULL))
+        FROM (SELECT e.SYSBH id, e.員工姓名 nam, e.DEPT bm, ROW_NUMBER() OVER (ORDER BY e.SYSBH) r
+              FROM tbsysfindyh y JOIN employees e ON e.員工編號 = y.GH
+              WHERE y.BH = pModh AND y.FINDNAM = SUBSTRING('ABCDU', n, 1)) a;
+      END IF;
+      SET n = n + 1;
+    END WHILE;
+    SELECT MIN(XH), MAX(XH) INTO vFirst, vLast FROM TBYSFLOW WHERE MODH = pModh AND SYSH = pDid;
+    UPDATE TBYSFLOW SET ISFIRSTHJ = 1, ISHOT = 1 WHERE MODH = pModh AND SYSH = pDid AND XH = vFirst;
+    UPDATE TBYSFLOW SET ISLASTHJ = 1 WHERE MODH = pModh AND SYSH = pDid AND XH = vLast;
+  END IF;
+END$$
+DELIMITER ;
+
+-- The basic-data modules: code tables (ufrmType) and customers (ufrmClient).
+INSERT INTO tbsysmenu (BH, DIRNAM, XH) VALUES (10, '基础', 10);
+
+INSERT INTO tbsysmenusub (BH, DIRBH, MODNAM, MASTTAB, MASTKEY) VALUES (100100, 10, '代码设置', 'TBSYSTYP', 'BH');
+
+INSERT INTO tbsysmenusub (BH, DIRBH, MODNAM, MASTTAB, MASTKEY, MASTKEYSTR, MGRDTAB, SEARCHTABNAM, CODENAM, MASTDAT, DEFWHERE,
+  CANPRT, AUTOBH, MODBH, MAXKEY, ZD1, ZD2, ZD3, ZD4, ZD5, DETTAB1, DETTAB2, DGRDDET1, DGRDDET2,
+  HJ1_HJNAM, HJ1_CZNAM, HJ1_CZNAM_F, HJ1_KSZT, HJ1_JSZT, HJ1_FDZT, HJ1_COND, HJ1_COND_F,
+  HJ1_INSSTAFIED, HJ1_INSNAMFIED, HJ1_INSGHFIED, HJ1_INSDATFIED, HJ1_XGLIMIT, HJ1_DELLIMIT,
+  HJ2_HJNAM, HJ2_CZNAM, HJ2_CZNAM_F, HJ2_KSZT, HJ2_JSZT, HJ2_FDZT, HJ2_COND, HJ2_COND_F,
+  HJ2_INSSTAFIED, HJ2_INSNAMFIED, HJ2_INSGHFIED, HJ2_INSDATFIED) VALUES
+  (110100, 10, '客户资料', 'Customers', 'SYSBH', '客戶編號', 'Customers', 'Customers', 'SYSBH', '開始日期', '(1=1)',
+  'T', 1, 0, '客戶編號', '客戶編號', '客戶簡稱', '客戶全稱', '電話', '聯絡人', 'CUSTDET1', 'CUSTDET2', 'CUSTDET1', 'CUSTDET2',
+  '审核', '审核', '反审核', '未审核', '已审核', '未审核', 'SH_CHKSTATE<>N''已审核''', 'SH_CHKSTATE=N''已审核''',
+  'SH_CHKSTATE', 'SH_NAM1', 'SH_GH1', 'SH_DAT1', 'SH_CHKSTATE=N''已审核''', 'SH_CHKSTATE=N''已审核''',
+  '信用控制', '冻结信用', '解冻信用', '正常', '冻结', '正常', 'BLSTATE<>N''冻结''', 'BLSTATE=N''冻结''',
+  'BLSTATE', '理貨組', 'XYED', 'BZNR');
+
+INSERT INTO tbsysmenuext (BH, ISFLOW) VALUES (100100, 'N'), (110100, 'N');
+
+-- The administrator runs both customer steps.
+INSERT INTO tbsysfindyh (BH, GH, XM, FINDNAM, GHID) VALUES (110100, 'SYS01', '管理员', 'A', 102), (110100, 'SYS01', '管理员', 'B', 102);
+
+-- The customer categories (VAL the code, MEMO its description) and settlement terms the
+-- customer screen lists.
+INSERT INTO tbsystyp (BH, KIND, VAL, MEMO) VALUES
+  ('KL001', '客戶類別', 'A', '潜在类客户'), ('KL002', '客戶類別', 'B', '成交类客户'), ('KL003', '客戶類別', 'C', '放弃类客户'),
+  ('JS001', '结算方式', '月结', ''), ('JS002', '结算方式', '现结', '');

@@ -86,7 +86,7 @@ Partial Public Class ufrmTabOne
             frmShowTip.thisFilter = ""
             ' The readValue columns are fixed text repeated on every row. Event rows with system
             ' number 0 or 1 are always excluded.
-            frmShowTip.thisSql = "dat 日期,empno 工号,empnam 姓名,shtyp 事件类别,eventstr 事件描述,myadvice 处理意见,sysbh" & _
+            frmShowTip.thisSql("dat 日期,empno 工号,empnam 姓名,shtyp 事件类别,eventstr 事件描述,myadvice 处理意见,sysbh" & _
                                 ",'" & readValue("弃审", "") _
                                 & "' 流程动作,'" & readValue("审核不通过", "") _
                                & "' 批语,'" & readValue("赞同", "") _
@@ -96,8 +96,7 @@ Partial Public Class ufrmTabOne
                                    ",'" & readValue("追加信息", "") & _
                                    "' 追加动作" & _
                                    ",0 发送工号,null 发送人员,'" & readValue("流程查看", "") & _
-                                   "' 操作 from tbsysevent where " & _
-                                    "(sysbh<>0) and (sysbh<>1) and (sysbh=" & frmTmp.lbSysbh.Text & ") order by dat"
+                                   "' 操作", "(sysbh<>0) and (sysbh<>1) and (sysbh=" & frmTmp.lbSysbh.Text & ")", "order by dat") = "tbsysevent"
             frmShowTip.Tag = frmTmp.Tag
             frmShowTip.ShowDialog()
             Return True
@@ -179,7 +178,7 @@ Partial Public Class ufrmTabOne
             Next
             Return True
         End Function
-        Public Function DelData(ByVal intBH As Int64) As Boolean
+        Public Function DelData(ByVal intBH As Int64) As Boolean Implements Model.IEditForm.DelData
             Dim strWhe As String = ""
             Dim tmpstr As String = ""
             Dim frmCurr As Form = Form.ActiveForm
@@ -219,7 +218,7 @@ Partial Public Class ufrmTabOne
                 Return False
             End If
         End Function
-        Public Function ExpData(ByVal intBH As Int64, ByVal grdView As DataGridView) As Boolean
+        Public Function ExpData(ByVal intBH As Int64, ByVal grdView As DataGridView) As Boolean Implements Model.IEditForm.ExpData
             Dim frmCurr As Form = Form.ActiveForm
             Dim frmTmp As ufrmTabOne = ufrmMain.ActiveMdiChild
             Dim strFileName As String = expFileDialog()
@@ -231,7 +230,7 @@ Partial Public Class ufrmTabOne
                 Return False
             End If
         End Function
-        Public Function FindData(ByVal intBH As Int64, Optional ByVal isMain As Boolean = True) As String
+        Public Function FindData(ByVal intBH As Int64, Optional ByVal isMain As Boolean = True) As String Implements Model.IEditForm.FindData
             Dim frmCurr As Form = Form.ActiveForm
             Dim frmTmp As ufrmTabOne = ufrmMain.ActiveMdiChild
             ' The table to search is passed to the advanced search dialog in pubStrTmp1. The main
@@ -245,12 +244,12 @@ Partial Public Class ufrmTabOne
             ' nothing.
             Return pubStrTmp2
         End Function
-        Public Function ImpData(ByVal intBH As Int64) As Boolean
+        Public Function ImpData(ByVal intBH As Int64) As Boolean Implements Model.IEditForm.ImpData
             Dim frmCurr As Form = Form.ActiveForm
             Dim frmTmp As ufrmTabOne = ufrmMain.ActiveMdiChild
             Return frmTmp.oImpData
         End Function
-        Public Function ModData(ByVal intBH As Int64) As Boolean
+        Public Function ModData(ByVal intBH As Int64) As Boolean Implements Model.IEditForm.ModData
             Dim frmCurr As Form = Form.ActiveForm
             Dim frmTmp As ufrmTabOne = ufrmMain.ActiveMdiChild
             ' Editing needs a selected grid row.
@@ -269,7 +268,7 @@ Partial Public Class ufrmTabOne
                 Return True
             End If
         End Function
-        Public Function PrtData(ByVal intBH As Int64) As Boolean
+        Public Function PrtData(ByVal intBH As Int64) As Boolean Implements Model.IEditForm.PrtData
             Dim frmCurr As Form = Form.ActiveForm
             Dim frmTmp As ufrmTabOne = ufrmMain.ActiveMdiChild
             Dim nameds As ReportDataSource

@@ -13,18 +13,18 @@ Partial Public Class ufrmClient
 
         Dim vCheck As Boolean
         Dim vCurRow As DataRow
-        vCurRow = Mainds.Tables(myhashTab.Item("MASTTAB").ToString.Trim).Rows.Find(lbSysbh.Text.Trim)
+        vCurRow = edtForm.Mainds.Tables(myhashTab.Item("MASTTAB").ToString.Trim).Rows.Find(lbSysbh.Text.Trim)
         vCheck = vCurRow Is Nothing = False
         If vCheck = False Then
             Dim NOID As String = readValue(getFieldValue(myhashTab.Item("MASTTAB").ToString.Trim, _
                                       myhashTab.Item("MASTKEYSTR").ToString.Trim, _
-                                      " where " & myhashTab.Item("MASTKEYSTR").ToString.Trim & "=N" & AddYh(StrbhControl.Text.Trim, 3)), "")
+                                      " where " & myhashTab.Item("MASTKEYSTR").ToString.Trim & "=N" & AddYh(edtForm.StrbhControl.Text.Trim, 3)), "")
             If NOID.Trim <> "" And myhashTab.Item("AUTOBH") <> "1" Then
                 MsgBox(readValue("此编号现在已经存在，请手动将编号上调之后再保存！", ShowTyp), MsgBoxStyle.OkOnly, readValue("提醒", ShowTyp))
                 Return False
             ElseIf NOID.Trim <> "" And myhashTab.Item("AUTOBH") = "1" Then
                 '变更编号
-                txtBH.Text = GetNewNO(4)
+                txtBH.Text = edtForm.GetNewNO(4)
             End If
             NOID = readValue(getFieldValue(myhashTab.Item("MASTTAB").ToString.Trim, myhashTab.Item("MASTKEYSTR").ToString.Trim, " where 電話=N" & AddYh(TextBox9.Text.Trim, 3) & " or 傳真=N" & AddYh(TextBox10.Text.Trim, 3)), "")
             If NOID <> "" Then
@@ -32,7 +32,7 @@ Partial Public Class ufrmClient
                 Return False
             End If
 
-            vCurRow = Mainds.Tables(myhashTab.Item("MASTTAB").ToString.Trim).NewRow
+            vCurRow = edtForm.Mainds.Tables(myhashTab.Item("MASTTAB").ToString.Trim).NewRow
 
         Else
             vCurRow.BeginEdit()
@@ -95,19 +95,19 @@ Partial Public Class ufrmClient
         vCurRow("SH_CHKSTATE") = TextBox30.Text
 
         If vCheck = False Then
-            Mainds.Tables(myhashTab.Item("MASTTAB")).Rows.Add(vCurRow)
+            edtForm.Mainds.Tables(myhashTab.Item("MASTTAB")).Rows.Add(vCurRow)
         Else
             vCurRow.EndEdit()
         End If
 
-        For Each vCurDetRow As DataRow In Mainds.Tables(myhashTab.Item("DETTAB1")).Rows
+        For Each vCurDetRow As DataRow In edtForm.Mainds.Tables(myhashTab.Item("DETTAB1")).Rows
             '添加表头
             If vCurDetRow.RowState <> DataRowState.Deleted Then
                 vCurDetRow("BH") = lbSysbh.Text.Trim
             End If
         Next
 
-        For Each vCurDetRow As DataRow In Mainds.Tables(myhashTab.Item("DETTAB2")).Rows
+        For Each vCurDetRow As DataRow In edtForm.Mainds.Tables(myhashTab.Item("DETTAB2")).Rows
             '添加表头
             If vCurDetRow.RowState <> DataRowState.Deleted Then
                 vCurDetRow("BH") = lbSysbh.Text.Trim
@@ -116,15 +116,15 @@ Partial Public Class ufrmClient
 
 
         Try
-            MainAdpt.Update(Mainds, myhashTab.Item("MASTTAB"))
-            Mainds.Tables(myhashTab.Item("MASTTAB")).AcceptChanges()
+            edtForm.MainAdpt.Update(edtForm.Mainds, myhashTab.Item("MASTTAB"))
+            edtForm.Mainds.Tables(myhashTab.Item("MASTTAB")).AcceptChanges()
             dgvView.Refresh()
             dgvView.Update()
 
-            adpDet1.Update(Mainds, myhashTab.Item("DETTAB1").ToString)
-            Mainds.Tables(myhashTab.Item("DETTAB1").ToString.Trim).GetChanges()
-            adpDet2.Update(Mainds, myhashTab.Item("DETTAB2").ToString)
-            Mainds.Tables(myhashTab.Item("DETTAB2").ToString.Trim).GetChanges()
+            adpDet1.Update(edtForm.Mainds, myhashTab.Item("DETTAB1").ToString)
+            edtForm.Mainds.Tables(myhashTab.Item("DETTAB1").ToString.Trim).GetChanges()
+            adpDet2.Update(edtForm.Mainds, myhashTab.Item("DETTAB2").ToString)
+            edtForm.Mainds.Tables(myhashTab.Item("DETTAB2").ToString.Trim).GetChanges()
 
             adpDet1.ContinueUpdateOnError = False
             adpDet2.ContinueUpdateOnError = False
@@ -142,25 +142,28 @@ Partial Public Class ufrmClient
 
 
     Private Sub SysbhClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Mainds.Tables(myhashTab.Item("DETTAB1")) Is Nothing = False Then
-            Mainds.Tables(myhashTab.Item("DETTAB1")).Clear()
+        ' Mono's grid loses the first row added to an empty table while it offers a new row.
+        dgvLXR.AllowUserToAddRows = False : dgvDS.AllowUserToAddRows = False
+        If edtForm.Mainds.Tables(myhashTab.Item("DETTAB1")) Is Nothing = False Then
+            edtForm.Mainds.Tables(myhashTab.Item("DETTAB1")).Clear()
         End If
 
         '去掉以前的细单
-        If Mainds.Tables(myhashTab.Item("DETTAB2")) Is Nothing = False Then
-            Mainds.Tables(myhashTab.Item("DETTAB2")).Clear()
+        If edtForm.Mainds.Tables(myhashTab.Item("DETTAB2")) Is Nothing = False Then
+            edtForm.Mainds.Tables(myhashTab.Item("DETTAB2")).Clear()
         End If
 
 
         If lbSysbh.Text <> "" Then
             adpDet1.SelectCommand.CommandText = "select * from " & myhashTab.Item("DGRDDET1") & " where BH=0" & lbSysbh.Text.Trim
-            adpDet1.Fill(Mainds, myhashTab.Item("DETTAB1"))
+            adpDet1.Fill(edtForm.Mainds, myhashTab.Item("DETTAB1"))
 
             adpDet2.SelectCommand.CommandText = "select * from " & myhashTab.Item("DGRDDET2") & " where BH=0" & lbSysbh.Text.Trim
-            adpDet2.Fill(Mainds, myhashTab.Item("DETTAB2"))
+            adpDet2.Fill(edtForm.Mainds, myhashTab.Item("DETTAB2"))
         End If
 
 
+        dgvLXR.AllowUserToAddRows = True : dgvDS.AllowUserToAddRows = True
     End Sub
     Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown, TextBox28.KeyDown, TextBox27.KeyDown, TextBox26.KeyDown, TextBox39.KeyDown, TextBox25.KeyDown, TextBox22.KeyDown, TextBox24.KeyDown, textbox11.KeyDown, textbox8.KeyDown, ComboBox4.KeyDown, TextBox15.KeyDown, CheckBox10.KeyDown, ComboBox2.KeyDown, TextBox21.KeyDown, TextBox20.KeyDown, TextBox19.KeyDown, TextBox18.KeyDown, ComboBox1.KeyDown, TextBox17.KeyDown, TextBox16.KeyDown, TextBox14.KeyDown, TextBox13.KeyDown, TextBox12.KeyDown, TextBox10.KeyDown, TextBox9.KeyDown, TextBox7.KeyDown, TextBox6.KeyDown, TextBox5.KeyDown, txtYWZL.KeyDown, TextBox3.KeyDown, TextBox2.KeyDown, txtJC.KeyDown, txtBH.KeyDown
 

@@ -235,7 +235,7 @@ Partial Public Class ufrmClient
     Private Sub btnCopynow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopynow.Click
         ' With AUTOBH other than "1" the old number stays, and the focus at the end puts the user
         ' on it to change it.
-        If myhashTab("AUTOBH") = "1" Then txtBH.Text = GetNewNO(4)
+        If myhashTab("AUTOBH") = "1" Then txtBH.Text = edtForm.GetNewNO(4)
 
         lbSysbh.Text = "0"
 
@@ -248,13 +248,13 @@ Partial Public Class ufrmClient
             ComboBox2.Enabled = False
         End If
 
-        For Each hr As DataRow In Mainds.Tables(myhashTab("DETTAB1")).Rows
+        For Each hr As DataRow In edtForm.Mainds.Tables(myhashTab("DETTAB1")).Rows
             ' Only non-deleted rows are marked Added, so saving the copy inserts the contact and
             ' address rows again under the new record. Deleted rows are skipped and stay deleted.
             If hr.RowState <> DataRowState.Deleted Then hr.SetAdded()
         Next
 
-        For Each hr As DataRow In Mainds.Tables(myhashTab("DETTAB2")).Rows
+        For Each hr As DataRow In edtForm.Mainds.Tables(myhashTab("DETTAB2")).Rows
             If hr.RowState <> DataRowState.Deleted Then hr.SetAdded()
         Next
 
@@ -284,11 +284,12 @@ Partial Public Class ufrmClient
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelnow.Click
-        ' Tab 0 holds the contacts grid, and any other tab removes from dgvDS.
+        ' Tab 0 holds the contacts grid, and any other tab removes from dgvDS. The row's data is
+        ' deleted: Mono's grid does not pass the removal of a bound row on to its data.
         If tabDet1.SelectedIndex = 0 Then
-            If Not dgvLXR.CurrentRow Is Nothing Then dgvLXR.Rows.RemoveAt(dgvLXR.CurrentRow.Index)
+            If Not dgvLXR.CurrentRow Is Nothing Then CType(dgvLXR.CurrentRow.DataBoundItem, DataRowView).Delete()
         Else
-            If Not dgvDS.CurrentRow Is Nothing Then dgvDS.Rows.RemoveAt(dgvDS.CurrentRow.Index)
+            If Not dgvDS.CurrentRow Is Nothing Then CType(dgvDS.CurrentRow.DataBoundItem, DataRowView).Delete()
         End If
     End Sub
 

@@ -41,6 +41,8 @@ Partial Public Class ufrmClient
     Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
     Friend WithEvents txtSHGH As System.Windows.Forms.TextBox
     Friend WithEvents txtXYNAM As System.Windows.Forms.TextBox
+    ' The select of a detail grid's table, without its where clause.
+    Private strDefsel As String
 
     Friend Overrides Function oAddData() As Boolean
         ComboBox1.SelectedIndex = 0

@@ -20,6 +20,7 @@ Partial Class ufrmMain
         Me.tsmBak = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsmCsh = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsmLck = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsmSX = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsmLogin = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsmMenu = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsmAbt = New System.Windows.Forms.ToolStripMenuItem()
@@ -37,7 +38,7 @@ Partial Class ufrmMain
         '
         'tsmSys
         '
-        Me.tsmSys.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsmPwd, Me.tsmBak, Me.tsmCsh, Me.tsmLck, Me.tsmLogin, Me.tsmMenu, Me.tsmAbt, Me.tsmQut})
+        Me.tsmSys.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsmPwd, Me.tsmBak, Me.tsmCsh, Me.tsmLck, Me.tsmSX, Me.tsmLogin, Me.tsmMenu, Me.tsmAbt, Me.tsmQut})
         Me.tsmSys.Name = "tsmSys"
         Me.tsmSys.Text = "系统(&S)"
         '
@@ -60,6 +61,11 @@ Partial Class ufrmMain
         '
         Me.tsmLck.Name = "tsmLck"
         Me.tsmLck.Text = "锁定系统"
+        '
+        'tsmSX
+        '
+        Me.tsmSX.Name = "tsmSX"
+        Me.tsmSX.Text = "模块设置"
         '
         'tsmLogin
         '
@@ -105,6 +111,7 @@ Partial Class ufrmMain
     Friend WithEvents tsmBak As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmCsh As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmLck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSX As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmLogin As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmAbt As System.Windows.Forms.ToolStripMenuItem

@@ -7,6 +7,7 @@ Public Class ufrmMain
 
     ' The window each module (tbsysmenusub.BH) opens.
     Friend Shared ReadOnly ModuleForms As New Dictionary(Of String, Type) From {
+        {"100100", GetType(ufrmType)}, {"110100", GetType(ufrmClient)},
         {"10100", GetType(ufrmDept)}, {"10200", GetType(ufrmTrant)}, {"10300", GetType(ufrmMytrant)},
         {"10900", GetType(ufrmSMS)}}
 
@@ -113,6 +114,14 @@ Public Class ufrmMain
 
     Private Sub tsmLck_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmLck.Click
         Call New ufrmXLck().ShowDialog()
+    End Sub
+
+    ' The settings (ufrmSX) of the module window in front, for a user with its right T8; the
+    ' window then reloads them.
+    Private Sub tsmSX_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmSX.Click
+        Dim frm As ufrmTabOne = TryCast(ActiveMdiChild, ufrmTabOne)
+        If frm Is Nothing OrElse Not (pubEmpTrant = "1" Or frm.myhashTab("T8") = "1") Then Return
+        If frm.edtForm.SysSetup() Then frm.edtForm.RefreshScreen()
     End Sub
 
     ' The sign-in as a window of this one: after it, the MergeIndex-8 item rebuilds menus and

@@ -159,6 +159,9 @@ Partial Public Class ufrmTabOne
         edtForm.MainAdpt.Fill(edtForm.Mainds, myhashTab("MASTTAB"))
         dgvView.DataSource = edtForm.Mainds
         dgvView.DataMember = myhashTab("MASTTAB")
+        ' The grid leaves its current cell before each find clears the table: Mono's grid would keep
+        ' it on the rows removed and then not show the rows found.
+        AddHandler edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim).TableClearing, Sub() dgvView.CurrentCell = Nothing
         ' Needs MASTKEY in the query result; duplicate key values in the filled rows make the
         ' PrimaryKey assignment throw.
         Dim myDtCols(0) As DataColumn

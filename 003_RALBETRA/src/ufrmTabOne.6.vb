@@ -58,7 +58,8 @@ Partial Public Class ufrmTabOne
                 If Convert.ToInt64(strSQL) = Convert.ToInt64(readValue(CType(sender, ToolStripItem).Tag, "")) Then  '符合条件的末环节
                     pubStrTmp2 = " WHERE ITEMID=0" & readValue(CType(sender, ToolStripItem).Tag, "")
                     strSQL = readValue(getFieldValue("TBYSFLOW", "HJFH", pubStrTmp2), "")
-                    Dim tMItem As New System.Windows.Forms.ToolStripMenuItem
+                    ' An empty text, which the step handler logs (Mono leaves a new item's text Nothing).
+                    Dim tMItem As New System.Windows.Forms.ToolStripMenuItem("")
                     tMItem.Tag = strSQL
                     EHandlerSH1(tMItem, Nothing)
                     strSQL = "UPDATE TBYSFLOW SET ISLASTOK=1" _

@@ -71,7 +71,7 @@ Partial Public Class ufrmTabOne
                 If Convert.ToInt64(strSql) = Convert.ToInt64(sysUtils.readValue(DirectCast(sender, System.Windows.Forms.ToolStripItem).Tag, "")) Then
                     pubStrTmp2 = " WHERE ITEMID=0" & sysUtils.readValue(DirectCast(sender, System.Windows.Forms.ToolStripItem).Tag, "")
                     strSql = sysUtils.readValue(sysUtils.getFieldValue("TBYSFLOW", "HJFH_F", pubStrTmp2), "")
-                    Dim tsmt As ToolStripMenuItem = New ToolStripMenuItem
+                    Dim tsmt As ToolStripMenuItem = New ToolStripMenuItem("")
                     tsmt.Tag = strSql
                     Call EHandlerSH2(tsmt, Nothing)
 
@@ -130,7 +130,7 @@ Partial Public Class ufrmTabOne
                 If Convert.ToInt64(strSql) = Convert.ToInt64(sysUtils.readValue(DirectCast(sender, System.Windows.Forms.ToolStripItem).Tag, "")) Then
                     pubStrTmp2 = " WHERE ITEMID=0" & sysUtils.readValue(DirectCast(sender, System.Windows.Forms.ToolStripItem).Tag, "")
                     strSql = sysUtils.readValue(sysUtils.getFieldValue("TBYSFLOW", "HJFH_F", pubStrTmp2), "")
-                    Dim tsmt As ToolStripMenuItem = New ToolStripMenuItem
+                    Dim tsmt As ToolStripMenuItem = New ToolStripMenuItem("")
                     tsmt.Tag = strSql
                     Call EHandlerSH2(tsmt, Nothing)
 

@@ -39,7 +39,12 @@ Public Class ufrmType
         Else
             Me.WindowState = FormWindowState.Maximized
         End If
+        ' Mono's grid loses the rows added to an empty table while it offers a new row, and keeps its
+        ' current cell on a deleted row.
+        dgvData.AllowUserToAddRows = False
         adtMain.Fill(DsLibrary1, "TBSYSTYP")
+        dgvData.AllowUserToAddRows = True
+        AddHandler DsLibrary1.Tables("TBSYSTYP").RowDeleting, Sub() dgvData.CurrentCell = Nothing
 
         Me.Refresh()
 
