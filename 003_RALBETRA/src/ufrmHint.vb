@@ -32,11 +32,15 @@ Public Class ufrmHint
 
     Private Sub ufrmHint_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Shown
         If itemId <= 0 Then
-            itemId = CLng(Val(getFieldValue("tbsyssmslog", "itemid", "where (isnull(isxtold,0)=0) and (isnull(issjold,0)=0) and (empid=0" & pubEmpId & _
-                                                ") and (dat=convert(varchar,getdate(),23)) and isnull(hj,0)=0 order by itemid,jb")))
+            itemId = CLng(Val(getFieldValue("tbsyssmslog", "itemid", UnreadWhere() & " order by itemid,jb")))
         End If
         ShowNotice()
     End Sub
+
+    ' The signed-in user's notices of today not yet read.
+    Friend Shared Function UnreadWhere() As String
+        Return "where (isnull(isxtold,0)=0) and (isnull(issjold,0)=0) and (empid=0" & pubEmpId & ") and (dat=convert(varchar,getdate(),23)) and isnull(hj,0)=0"
+    End Function
 
     Private Sub ShowNotice()
         If itemId <= 0 Then Return

@@ -14,9 +14,7 @@ Public Class ufrmMain
     Private Sub ufrmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("FYERP")
         If key Is Nothing OrElse readValue(key.GetValue("SERVERNAM"), "") = "" Then Return
-        pubConn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & readValue(key.GetValue("SERVERNAM"), "") & _
-                                   ";Password=" & readValue(key.GetValue("PWD"), "") & ";User ID=" & readValue(key.GetValue("USER"), "") & _
-                                   ";Initial Catalog=JYFY1;ConnectionTimeout=0"
+        ' ExecSQL builds the connection from that key.
         Try
             pubShareHash.Clear()
             ExecSQL("select pnam,pval from tbsysparam", True, pubRead1)

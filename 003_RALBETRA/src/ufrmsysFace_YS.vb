@@ -61,7 +61,7 @@ Public Class ufrmsysFace_YS
     ' Shows the pop-up when notices published to the user today are unread.
     Friend Sub CheckNotices()
         If smsTask IsNot Nothing Then Return
-        mySmsCount = getFieldValue("tbsyssmslog", "count(itemid)", "where (isnull(isxtold,0)=0) and (isnull(issjold,0)=0) and (empid=0" & pubEmpId & ") and (dat=convert(varchar,getdate(),23)) and isnull(hj,0)=0")
+        mySmsCount = getFieldValue("tbsyssmslog", "count(itemid)", ufrmHint.UnreadWhere())
         If Val(mySmsCount) > 0 Then mySmsTask = New ufrmHint
     End Sub
 
