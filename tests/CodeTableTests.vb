@@ -25,7 +25,8 @@ Public Class CodeTableTests
         Program.Start("SYS01")
         Dim frm = Program.Open("代码设置")
         Dim grid = Ctl(Of DataGridView)(frm, "dgvData")
-        Assert.Equal({"JS001", "JS002", "KL001", "KL002", "KL003"}, Codes(grid).OrderBy(Function(c) c))
+        Assert.Equal(CStr(Db.Scalar("SELECT GROUP_CONCAT(BH ORDER BY BH) FROM tbsystyp")), String.Join(",", Codes(grid).OrderBy(Function(c) c, StringComparer.Ordinal)))
+        Assert.Contains("KL003", Codes(grid))
         Assert.True(grid.Columns("colKind").Visible)
         grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "JS002").Cells("colVAL").Value = "现金"
         Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)

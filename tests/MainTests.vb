@@ -69,15 +69,20 @@ Public Class MainTests
         End Using
     End Sub
 
-    ' Switch user: the login as the main window's child (not shown: showing runs the trial check).
+    ' Switch user, with the navigation window maximized as the program shows it: the login as the
+    ' main window's child (not shown: showing runs the trial check).
     <Fact>
     Public Sub SwitchingToAUserWithFewerRightsShrinksTheMenus()
         Program.Start("SYS01")
+        sysUtils.frmAccept.WindowState = FormWindowState.Maximized
         Dim login As New RALBETRA.ufrmLogin With {.MdiParent = Program.Main}
         Ctl(Of TextBox)(login, "txtUser").Text = "E200"
         Ctl(Of TextBox)(login, "txtPwd").Text = "pw"
-        Raise(Ctl(Of Button)(login, "btnSure"), "OnClick", EventArgs.Empty)
-        Pump()
+        Using d As New Dialogs()
+            Raise(Ctl(Of Button)(login, "btnSure"), "OnClick", EventArgs.Empty)
+            Pump()
+            Assert.Empty(d.Messages)
+        End Using
         Assert.Equal("0", sysUtils.pubEmpTrant)
         Assert.Null(Program.MenuItem("测试甲"))
         Assert.NotNull(Program.MenuItem("测试乙"))

@@ -40,8 +40,8 @@ Public Module Program
     ' The menu item of a module or system command, by its text.
     Public Function MenuItem(ByVal text As String) As ToolStripMenuItem
         For Each top As ToolStripMenuItem In Main.MainMenuStrip.Items
-            For Each item As ToolStripMenuItem In top.DropDownItems
-                If item.Text = text Then Return item
+            For Each item As ToolStripItem In top.DropDownItems
+                If item.Text = text Then Return CType(item, ToolStripMenuItem)
             Next
         Next
         Return Nothing

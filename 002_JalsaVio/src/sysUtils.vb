@@ -292,7 +292,8 @@ Public Module sysUtils
     ' module and grid (TBSYSFORMAT, kept by saveGridFormat and ufrmFormat), else from the module's
     ' default format (empty EMPNO), else one column per column of tabNam. strFilter ("(isshow=1)",
     ' "(col2=1)"...) selects the stored rows; columns of tabNam that no row names are added
-    ' hidden. Boolean columns become check boxes; multiChk adds a leading "CheckOk" tick column.
+    ' hidden. Boolean columns become check boxes, rows with COLTYP 'combo' drop-down lists whose
+    ' items the form adds; multiChk adds a leading "CheckOk" tick column.
     ' Columns set confidential (ISHIDE) are hidden when the user may not see quantities (blQT) or
     ' prices (blJG).
     Public Sub initGridColumns(ByVal modBH As Object, ByVal tabNam As String, ByVal grid As DataGridView, ByVal empNo As String, ByVal multiChk As Boolean, ByVal strFilter As String, ByVal blQT As Boolean, ByVal blJG As Boolean, Optional ByVal blClear As Boolean = True)
@@ -323,7 +324,7 @@ Public Module sysUtils
         For Each row As DataRow In fmt.Rows
             Dim colNam As String = readValue(row("colnam"), "").Trim
             If Not schema.Columns.Contains(colNam) OrElse grid.Columns.Contains(colNam) Then Continue For
-            Dim col As DataGridViewColumn = newColumn(schema.Columns(colNam))
+            Dim col As DataGridViewColumn = IIf(readValue(row("coltyp"), "") = "combo", New DataGridViewComboBoxColumn With {.Name = colNam, .DataPropertyName = colNam}, newColumn(schema.Columns(colNam)))
             col.HeaderText = readValue(IIf(readValue(row("colhead"), "").Trim = "", colNam, row("colhead")), ShowTyp)
             If readValue(row("colwidth"), "") <> "" AndAlso CInt(row("colwidth")) > 0 Then col.Width = CInt(row("colwidth"))
             col.Visible = readValue(row("colshow"), "True") <> "False"
@@ -361,11 +362,11 @@ Public Module sysUtils
         If Not blDel Then
             For Each col As DataGridViewColumn In cols
                 If col.Name = "CheckOk" Or col.DataPropertyName = "" Then Continue For
-                strSql &= ";insert into tbsysformat (modbh,tabnam,grdnam,empno,colnam,colhead,coldisplayxh,colwidth,colfrozen,colshow,isread,ishide,ismust,isvalid)" & _
+                strSql &= ";insert into tbsysformat (modbh,tabnam,grdnam,empno,colnam,colhead,coldisplayxh,colwidth,colfrozen,colshow,isread,ishide,ismust,isvalid,coltyp)" & _
                     " values (" & bh & ",N" & AddYh(tabNam, 3) & ",N" & AddYh(grdNam, 3) & ",N" & AddYh(empNo, 3) & ",N" & AddYh(col.DataPropertyName, 3) & _
                     ",N" & AddYh(col.HeaderText.Replace("'", "''"), 3) & "," & col.DisplayIndex & "," & col.Width & "," & ReadBitBoolean(col.Frozen) & "," & _
                     ReadBitBoolean(col.Visible) & "," & ReadBitBoolean(col.ReadOnly) & "," & ReadBitBoolean(readValue(col.Tag, "").Contains("HIDE")) & "," & _
-                    ReadBitBoolean(readValue(col.Tag, "").Contains("MUST")) & ",1)"
+                    ReadBitBoolean(readValue(col.Tag, "").Contains("MUST")) & ",1," & AddYh(IIf(TypeOf col Is DataGridViewComboBoxColumn, "combo", ""), 3) & ")"
             Next
         End If
         ExecSQL(strSql, False, Nothing, True, Nothing)

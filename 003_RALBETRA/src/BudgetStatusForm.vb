@@ -454,7 +454,7 @@ Public Class BudgetStatusForm
         Dim sql As String
         Dim sql1 As String
         sql = "select sysbh from vTbyssysxmyebY " + pubStrTmp2
-        sql1 = "select isnull((select kmmc from tbyssyskm where sysbh=b.px1),'') KM,a.KMMC,"
+        sql1 = "select isnull((select kmmc from tbyssyskm where kmbh=b.px1),'') KM,a.KMMC,"
         sql1 = sql1 & "sum(isnull(a.DAT01,0)) DAT01,sum(isnull(a.DAT02,0)) DAT02,sum(isnull(a.DAT05,0)) DAT05,"
         sql1 = sql1 & "sum(isnull(a.DAT11,0)) DAT11,sum(isnull(a.DAT12,0)) DAT12,sum(isnull(a.DAT13,0)) DAT13,"
         sql1 = sql1 & "sum(isnull(a.DAT14,0)) DAT14,sum(isnull(a.DAT15,0)) DAT15,sum(isnull(a.DAT16,0)) DAT16,"

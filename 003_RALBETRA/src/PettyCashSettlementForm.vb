@@ -115,6 +115,7 @@ Public Class PettyCashSettlementForm
         adpMain.Fill(edtForm.Mainds, myhashTab("DGRDDET1").ToString.Trim)
         dgvJSD.DataMember = myhashTab("DGRDDET1").ToString.Trim
         initGridColumns(myhashTab("BH"), myhashTab("DGRDDET1"), dgvJSD, pubEmpNo, edtForm.MultiChkBox, myhashTab("DGRDDET1"), myhashTab("T19") <> "1", myhashTab("T20") <> "1", True)
+        dgvJSD.Columns.Add(New DataGridViewButtonColumn With {.Name = "ZF", .HeaderText = readValue("作废", ShowTyp), .Text = .HeaderText, .UseColumnTextForButtonValue = True})
         dgvJSD.DefaultCellStyle.ForeColor = Color.Black
         dgvView.DefaultCellStyle.ForeColor = Color.Black
 
@@ -336,7 +337,7 @@ Public Class PettyCashSettlementForm
             ElseIf dgvView.CurrentRow.Cells("DAT11234").Value > 0 Then
                 MessageBox.Show(readValue("此账户不可注销！因其借款尚未全部结清。", ShowTyp))
                 Exit Sub
-            ElseIf dgvView.CurrentRow.Cells("DAT15678").Value > 0 Then
+            ElseIf dgvView.CurrentRow.Cells("DAT21234").Value > 0 Then
                 MessageBox.Show(readValue("此账户不可注销！因其报销尚未全部结清。", ShowTyp))
                 Exit Sub
             End If

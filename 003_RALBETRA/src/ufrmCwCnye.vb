@@ -503,7 +503,7 @@ Public Class ufrmCwCnye
 
     ''' <summary>
     ''' Closing requires a row that is not the totals row and is not already closed. It also
-    ''' requires no positive loan (DAT11234) or reimbursement (DAT15678) balance. Zero or negative
+    ''' requires no positive loan (DAT11234) or reimbursement (DAT21234) balance. Zero or negative
     ''' balances do not block closing.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -525,7 +525,7 @@ Public Class ufrmCwCnye
                 MessageBox.Show(sysUtils.readValue("此账户不可注销！因其借款尚未全部结清。", sysUtils.ShowTyp))
                 Exit Sub
             End If
-            If dgvView.CurrentRow.Cells("DAT15678").Value > 0 Then
+            If dgvView.CurrentRow.Cells("DAT21234").Value > 0 Then
                 MessageBox.Show(sysUtils.readValue("此账户不可注销！因其报销尚未全部结清。", sysUtils.ShowTyp))
                 Exit Sub
             End If

@@ -244,10 +244,14 @@ Public Class ufrmCwys
 
     Private Sub tcMain_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tcMain.SelectedIndexChanged
         ' Index 2 is the remaining-balance grid. It is reloaded on every visit and lists only rows
-        ' whose yfke is above 0.
-        If tcMain.SelectedIndex = 2 Then
+        ' whose yfke is above 0. ufrmMore's Shown passes by it before this form's Shown has made
+        ' the grid's table.
+        If tcMain.SelectedIndex = 2 AndAlso DsMain.Tables.Contains(myhashTab("DGRDDET5")) Then
             DsMain.Tables(myhashTab("DGRDDET5")).clear() : adtMX.SelectCommand.CommandText = "select * from " & myhashTab("DGRDDET5") & " where isnull(yfke,0)>0"
             adtMX.Fill(DsMain, myhashTab("DGRDDET5"))
+            ' Mono's grid binds only the columns its table had when bound: bound again, it takes
+            ' those the first fill added.
+            dgvYFK.DataMember = "" : dgvYFK.DataMember = myhashTab("DGRDDET5")
         End If
     End Sub
 End Class

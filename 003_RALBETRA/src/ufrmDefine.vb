@@ -303,7 +303,7 @@ Public Class ufrmDefine
 
             Return pubTempHash2.Count >= 1
         ElseIf CInt(pubStrTmp) = 1 Then
-            ExecSQL("select 料品編號,料品名稱,產品類型,isnull(ZUNIT1,交易單位),sysbh from products where (料品編號 like N" & FormatLike(strBH.Trim) & ") or (料品名稱 like N" & FormatLike(strBH) & ") or (產品類型 like N" & FormatLike(strBH) & ") or (EASYCODE like N" & FormatLike(strBH) & ")")
+            ExecSQL("select 料品編號,料品名稱,產品類型,isnull(ZUNIT1,交易單位),sysbh from products where (料品編號 like N" & FormatLike(strBH.Trim) & ") or (料品名稱 like N" & FormatLike(strBH) & ") or (產品類型 like N" & FormatLike(strBH) & ") or (EASYCODE like N" & FormatLike(strBH) & ")", True, pubRead1)
 
             While pubRead1.Read
                 TextBox5.Text = readValue(pubRead1.GetValue(0), "").Trim
@@ -350,5 +350,21 @@ Public Class ufrmDefine
 
     Private Sub dgvMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMain.DoubleClick
         pnlBom.Visible = Not pnlBom.Visible
+    End Sub
+
+    ' The number columns of the material lines (those of a numeric type in D1) are typed without
+    ' the input method, and take only a number.
+    Private Sub colEditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
+        Dim dc As DataColumn = edtForm.Mainds.Tables("D1").Columns(dgvMain.CurrentCell.OwningColumn.DataPropertyName)
+        e.Control.ImeMode = IIf(dc IsNot Nothing AndAlso Type.GetTypeCode(dc.DataType) >= TypeCode.SByte AndAlso Type.GetTypeCode(dc.DataType) <= TypeCode.Decimal, ImeMode.Disable, ImeMode.NoControl)
+    End Sub
+
+    Private Sub colCellValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs)
+        Dim dc As DataColumn = edtForm.Mainds.Tables("D1").Columns(dgvMain.Columns(e.ColumnIndex).DataPropertyName)
+        If dc Is Nothing OrElse Type.GetTypeCode(dc.DataType) < TypeCode.SByte OrElse Type.GetTypeCode(dc.DataType) > TypeCode.Decimal Then Exit Sub
+        If readValue(e.FormattedValue, "").Trim <> "" And Not IsNumeric(e.FormattedValue) Then
+            MsgBox(readValue("请输入数字！", ShowTyp))
+            e.Cancel = True
+        End If
     End Sub
 End Class

@@ -3,7 +3,7 @@ Imports JalsaVio
 Imports System.Data
 Partial Public Class ufrmFindOne
     Partial Public Class TFrmEdit
-        Inherits Model.IEditForm
+        Implements Model.IEditForm
         Friend Detds1 As DataSet
         Friend Detds2 As DataSet
         Friend Detds3 As DataSet
@@ -50,7 +50,7 @@ Partial Public Class ufrmFindOne
         Friend repfileNam3 As String = ""     '明细1报表名打印用
         Friend repfileNam4 As String = ""     '明细1报表名打印用
         Friend repfileNam5 As String = ""     '明细1报表名打印用
-        Public Function AddData(ByVal blCopy As Boolean) As Boolean
+        Public Function AddData(ByVal blCopy As Boolean) As Boolean Implements Model.IEditForm.AddData
             Dim Frmtmp As Form = Form.ActiveForm
             Dim thisForm As ufrmFindOne = CType(My.Forms.ufrmMain.ActiveMdiChild, ufrmFindOne)
             If Not blCopy Then

@@ -37,7 +37,7 @@ Partial Public Class ufrmFindOne
 
         ResultGrid.Columns.Clear()
         initGridColumns(myhashTab("BH"), myhashTab("MGRDTAB"), ResultGrid, pubEmpNo, edtForm.MultiChkBox, myhashTab("MGRDTAB"), myhashTab("T19") <> "1", myhashTab("T20") <> "1", True)
-        edtForm.StrbhControl.ReadOnly = (myhashTab("MODBH") = "0")
+        CType(edtForm.StrbhControl, TextBox).ReadOnly = (myhashTab("MODBH") = "0")
         Me.Tag = myhashTab("BH")
         btnAdd_Click(sender, e)
         btnAdd.Enabled = (pubEmpTrant = "1") Or (myhashTab("T1") = "1")

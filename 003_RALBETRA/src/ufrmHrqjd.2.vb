@@ -24,7 +24,7 @@ Partial Public Class ufrmHrqjd
         Return True
     End Function
 
-    Private Sub txtGH_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGH.DoubleClick
+    Private Sub txtGH_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGH.DoubleClick, btnXjkr.Click
         Dim obj As New JalsaVio.ufrmShowtip
         obj.thisCheck = False
         obj.thisImport = True
@@ -188,4 +188,127 @@ Partial Public Class ufrmHrqjd
             Return False
         End If
     End Function
+
+    ' The loan types (tbsystyp 借款单别); a refresh reads them again.
+    Private Sub ufrmHrqjd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        getFieldValues("tbsystyp", "val", "where kind=N'借款单别' order by bh", True, Nothing, txtCFNAM)
+    End Sub
+
+    ' The standards panel's grid shows the post's standards, the table the print hands on.
+    Private Sub ufrmHrqjd_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        txtZW_TextChanged(Nothing, Nothing)
+        dgvMain.Tag = myhashTab("DGRDDET1")
+        initGridColumns(myhashTab("BH"), myhashTab("DGRDDET1"), dgvMain, pubEmpNo, False, "(isshow=1)", myhashTab("T19") <> "1", myhashTab("T20") <> "1", True)
+        dgvMain.DataMember = "TBYSSYSBZ"
+        AddHandler dgvMain.DataError, AddressOf grdDataError
+        AddHandler dgvMain.RowPostPaint, AddressOf RowPostPaint
+        AddHandler dgvMain.CellFormatting, AddressOf CellFormatting
+        AddHandler dgvMain.MouseUp, AddressOf GridMouseUp
+    End Sub
+
+    ' Enter in the borrower's number opens the borrower picker.
+    Private Sub txtGH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGH.KeyPress
+        If e.KeyChar = Chr(13) Then txtGH_DoubleClick(sender, e)
+    End Sub
+
+    ' The department picker: the department's name and id.
+    Private Sub txtBM_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBM.DoubleClick, btnXbm.Click
+        Dim obj As New JalsaVio.ufrmShowtip
+        obj.thisCheck = False
+        obj.thisImport = True
+        obj.thisCondition = True
+        obj.thisFilter = ""
+        obj.thisSql("NAM 部门,BH 编号,SYSBH", "(SYSBH<>0)", "order by BH") = "vdepartments"
+        obj.Tag = Me.Tag
+        sysUtils.pubTempHash2.Clear()
+        obj.ShowDialog()
+        For i As Integer = 1 To sysUtils.pubTempHash2.Count
+            Dim dgvr As DataGridViewRow = sysUtils.pubTempHash2.Item(i)
+            txtBM.Text = dgvr.Cells("部门").Value.ToString
+            txtBMH.Text = dgvr.Cells("SYSBH").Value.ToString
+        Next
+    End Sub
+
+    Private Sub txtBM_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBM.KeyPress
+        If e.KeyChar = Chr(13) Then txtBM_DoubleClick(sender, e)
+    End Sub
+
+    ' The claim that clears the loan: an expense claim (PZZ 'Z'), found by its claimant's name in
+    ' the picker.
+    Private Sub txtCFGH_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCFGH.DoubleClick
+        Dim obj As New JalsaVio.ufrmShowtip
+        obj.thisCheck = False
+        obj.thisImport = True
+        obj.thisCondition = True
+        obj.thisFilter = ""
+        obj.thisSql("EMPNAM 报销人,PZBH 报销单号,PZRQ 报销日期,MEMO 摘要,SYSBH", "(PZZ='Z')", "order by PZBH") = "TBYSSYSPZ"
+        obj.Tag = Me.Tag
+        sysUtils.pubTempHash2.Clear()
+        obj.ShowDialog()
+        For i As Integer = 1 To sysUtils.pubTempHash2.Count
+            txtCFGH.Text = CType(sysUtils.pubTempHash2.Item(i), DataGridViewRow).Cells("SYSBH").Value.ToString
+        Next
+    End Sub
+
+    Private Sub btnZZRQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZZRQ.Click
+        showDat(txtDat)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        showDat(txtKSRQ)
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        showDat(txtJSRQ)
+    End Sub
+
+    ' The trip's days, both dates counted, once both dates are set.
+    Private Sub txtKSRQ_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKSRQ.TextChanged, txtJSRQ.TextChanged
+        If IsDate(txtKSRQ.Text) And IsDate(txtJSRQ.Text) Then
+            txtNJTS.Text = Math.Max(DateDiff(DateInterval.Day, CDate(txtKSRQ.Text), CDate(txtJSRQ.Text)) + 1, 0).ToString
+        End If
+    End Sub
+
+    ' Numbers only: digits, one decimal point, one minus sign and Backspace.
+    Private Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtISJ.KeyPress, txtNJTS.KeyPress, _
+        txtDay.KeyPress, txtHour.KeyPress, txtLEFTDAY.KeyPress
+        If e.KeyChar.ToString.Trim = "." And CType(sender, TextBox).Text.IndexOf(".") >= 0 Then
+            e.Handled = True
+        ElseIf e.KeyChar.ToString.Trim = "-" And CType(sender, TextBox).Text.IndexOf("-") >= 0 Then
+            e.Handled = True
+        Else
+            e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar.ToString.Trim = "." Or e.KeyChar = vbBack Or e.KeyChar.ToString.Trim = "-")
+        End If
+    End Sub
+
+    ' The amount in words (大写) beside the amount; "零" for none.
+    Private Sub txtISJ_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtISJ.TextChanged
+        txtQT.Text = ufrmYssyspz.AmountInWords(Val(txtISJ.Text))
+    End Sub
+
+    ' The post's reimbursement standards (TBYSSYSBZ): its rows fill the standards panel's grid and
+    ' the first fills the boxes: lodging, meals, transport, phone, other and the vehicle.
+    Private Sub txtZW_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtZW.TextChanged
+        Dim adp As New OleDbDataAdapter("select * from TBYSSYSBZ where GWMC=? order by ITEMID", pubConn)
+        adp.SelectCommand.Parameters.AddWithValue("GWMC", txtZW.Text.Trim)
+        If DsMain.Tables.Contains("TBYSSYSBZ") Then DsMain.Tables("TBYSSYSBZ").Clear()
+        adp.Fill(DsMain, "TBYSSYSBZ")
+        Dim std As DataRow = DsMain.Tables("TBYSSYSBZ").NewRow
+        If DsMain.Tables("TBYSSYSBZ").Rows.Count > 0 Then std = DsMain.Tables("TBYSSYSBZ").Rows(0)
+        txtDay.Text = Val(readValue(std("ZSBZ"))).ToString
+        txtHour.Text = Val(readValue(std("HSBZ"))).ToString
+        txtJTBZ.Text = Val(readValue(std("JTBZ"))).ToString
+        txtTXBZ.Text = Val(readValue(std("TXBZ"))).ToString
+        txtLEFTDAY.Text = Val(readValue(std("QTBZ"))).ToString
+        txtJTGJ.Text = readValue(std("JTGJ"))
+    End Sub
+
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        grpStandard.Visible = True
+        grpStandard.BringToFront()
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click, Button11.Click
+        grpStandard.Visible = False
+    End Sub
 End Class

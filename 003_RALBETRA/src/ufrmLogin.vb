@@ -91,7 +91,7 @@ Public Class ufrmLogin
                 If Me.MdiParent IsNot Nothing Then
                     Dim mfrmMain As ufrmMain = Me.MdiParent
                     For Each mToolStriptem As ToolStripMenuItem In mfrmMain.MenuStrip1.Items
-                        For Each msubToolStriptem As ToolStripMenuItem In mToolStriptem.DropDownItems
+                        For Each msubToolStriptem As ToolStripItem In mToolStriptem.DropDownItems
                             If msubToolStriptem.MergeIndex = 8 Then msubToolStriptem.PerformClick() : Exit For
                         Next
                     Next

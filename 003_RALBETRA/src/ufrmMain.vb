@@ -7,9 +7,12 @@ Public Class ufrmMain
 
     ' The window each module (tbsysmenusub.BH) opens.
     Friend Shared ReadOnly ModuleForms As New Dictionary(Of String, Type) From {
-        {"100100", GetType(ufrmType)}, {"110100", GetType(ufrmClient)},
+        {"100100", GetType(ufrmType)}, {"110100", GetType(ufrmClient)}, {"110200", GetType(ufrmCwys)}, {"110300", GetType(ufrmDefine)},
+        {"300100", GetType(BudgetBalanceForm)}, {"300200", GetType(BudgetDetailForm)}, {"300300", GetType(BudgetStatusForm)},
+        {"300400", GetType(ufrmYsXmyeb_Y)}, {"300500", GetType(ufrmYsKmyeb_X)}, {"300600", GetType(ufrmYsKmyeb_Y)},
+        {"250021", GetType(ufrmYssyspz)}, {"200200", GetType(ufrmYssystz)}, {"250110", GetType(PettyCashSettlementForm)}, {"250120", GetType(ufrmCwCnye)},
         {"10100", GetType(ufrmDept)}, {"10200", GetType(ufrmTrant)}, {"10300", GetType(ufrmMytrant)},
-        {"10900", GetType(ufrmSMS)}}
+        {"10900", GetType(ufrmSMS)}, {"250010", GetType(ufrmHrqjd)}, {"200100", GetType(ufrmyssyskm)}}
 
     Private Sub ufrmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("FYERP")

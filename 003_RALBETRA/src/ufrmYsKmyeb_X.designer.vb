@@ -93,7 +93,7 @@ Partial Class ufrmYsKmyeb_X
         Me.pnlBottom.Size = New System.Drawing.Size(958, 54)
         Me.pnlBottom.Controls.SetChildIndex(Me.TextBox1, 0)
         Me.pnlBottom.Controls.SetChildIndex(Me.chkFormat, 0)
-        Me.pnlBottom.Controls.SetChildIndex(Me.BudgetPeriodCheck, 0)
+        Me.pnlBottom.Controls.SetChildIndex(Me.chkDat, 0)
         Me.pnlBottom.Controls.SetChildIndex(Me.dat1, 0)
         Me.pnlBottom.Controls.SetChildIndex(Me.lbTo, 0)
         Me.pnlBottom.Controls.SetChildIndex(Me.dat2, 0)
@@ -147,12 +147,12 @@ Partial Class ufrmYsKmyeb_X
         Me.dat1.ShowUpDown = True
         Me.dat1.Size = New System.Drawing.Size(52, 23)
         '
-        'BudgetPeriodCheck
+        'chkDat
         '
-        Me.BudgetPeriodCheck.Font = New System.Drawing.Font("宋体", 10.5!)
-        Me.BudgetPeriodCheck.Location = New System.Drawing.Point(406, 31)
-        Me.BudgetPeriodCheck.Size = New System.Drawing.Size(81, 19)
-        Me.BudgetPeriodCheck.Text = "预算期:"
+        Me.chkDat.Font = New System.Drawing.Font("宋体", 10.5!)
+        Me.chkDat.Location = New System.Drawing.Point(406, 31)
+        Me.chkDat.Size = New System.Drawing.Size(81, 19)
+        Me.chkDat.Text = "预算期:"
         '
         'Button8
         '

@@ -69,8 +69,8 @@ Public Class ufrmYsKmyeb_X
         '预算账期
         strTmp = ""
         ' PeriodCopyBox holds the MEMO values that line up by index with PeriodBox. HSWB is
-        ' compared against that MEMO, and only while BudgetPeriodCheck is ticked.
-        If BudgetPeriodCheck.Checked And PeriodCopyBox.Text <> "" Then
+        ' compared against that MEMO, and only while chkDat is ticked.
+        If chkDat.Checked And PeriodCopyBox.Text <> "" Then
             strTmp = IIf(PeriodCopyBox.Text = "", "", " (HSWB=" & AddYh(PeriodCopyBox.Text, 3) & ")")
         End If
         edtForm.Buildwhe = edtForm.Buildwhe & returnStr(strTmp.Trim() = "", "", " and (" & strTmp & ")")
@@ -144,21 +144,21 @@ Public Class ufrmYsKmyeb_X
         Return True
     End Function
 
-    Private Sub dgvView_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridView.CellValueChanged
+    Private Sub dgvView_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvView.CellValueChanged
         Try
         Catch ex As Exception
-            GridView.CancelEdit()
+            dgvView.CancelEdit()
         End Try
     End Sub
 
     Private Sub ufrmYsKmyeb_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        ' These columns are merged because GridView.isMergeModel is turned on in Load.
-        GridView.MergeColumnNames.Add("TYPBH")
-        GridView.MergeColumnNames.Add("TYPNAM")
+        ' These columns are merged because dgvView.isMergeModel is turned on in Load.
+        dgvView.MergeColumnNames.Add("TYPBH")
+        dgvView.MergeColumnNames.Add("TYPNAM")
         ' From here on errors are skipped, so a missing table or control does not stop the rest of
         ' the setup.
         On Error Resume Next
-        GridView.DefaultCellStyle.ForeColor = Color.Black
+        dgvView.DefaultCellStyle.ForeColor = Color.Black
 
         DebitTotalBox.Text = readValue(DsMain.Tables(myhashTab("MASTTAB").ToString()).Compute("sum(DAT02)", "JDBH=0 and PSYSBH=0"), "")
         CreditTotalBox.Text = readValue(DsMain.Tables(myhashTab("MASTTAB").ToString()).Compute("sum(DAT02)", "JDBH=1 and PSYSBH=0"), "")
@@ -167,7 +167,7 @@ Public Class ufrmYsKmyeb_X
         Button1.Enabled = False
         btnAdd.Enabled = False
         Button2.Enabled = False
-        BudgetPeriodCheck.Enabled = False
+        chkDat.Enabled = False
         dat1.Enabled = True
         dat2.Enabled = True
         chkHide.Visible = False
@@ -186,7 +186,7 @@ Public Class ufrmYsKmyeb_X
         dat1.CustomFormat = "yyyy"
         dat2.CustomFormat = "yyyy"
 
-        GridView.isMergeModel = True
+        dgvView.isMergeModel = True
 
         ' Both lists are cleared and filled in the same order so their indexes stay paired;
         ' without clearing, a refresh would duplicate the items.
@@ -225,7 +225,7 @@ Public Class ufrmYsKmyeb_X
         newrw("JDBH") = 0
         newrw("SHJG") = 0
         ' A sum is computed only when the unfiltered sum is non-empty; otherwise "0" is stored.
-        newrw("DAT02") = IIf(readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString().Trim()).Compute("sum(DAT02)", ""), "") = "", "0", readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString().Trim()).Compute("sum(DAT31)", "(PSYSBH=0 or ((isnull(tmp5,0)+1)=" & LevelLimit.Value & ") and (PSYSBH>0))"), ""))
+        newrw("DAT02") = IIf(readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString().Trim()).Compute("sum(DAT02)", ""), "") = "", "0", readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString().Trim()).Compute("sum(DAT02)", "(PSYSBH=0 or ((isnull(tmp5,0)+1)=" & LevelLimit.Value & ") and (PSYSBH>0))"), ""))
 
         ' Totals count top-level rows plus child rows at exactly LevelLimit. With LevelLimit at 2,
         ' that means PSYSBH=0 rows and PSYSBH>0 rows whose tmp5 is 1. At 0 only top-level rows
@@ -291,16 +291,16 @@ Public Class ufrmYsKmyeb_X
         End If
     End Sub
 
-    Private Sub dgvHint_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles GridView.CellFormatting
+    Private Sub dgvHint_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvView.CellFormatting
         ' Grids with fewer than two rows are not styled.
-        If GridView.Rows.Count < 2 Then Exit Sub
-        If GridView.Rows(e.RowIndex).Cells("SHJG") IsNot Nothing And GridView.Rows(e.RowIndex).Cells("PSYSBH") IsNot Nothing Then
+        If dgvView.Rows.Count < 2 Then Exit Sub
+        If dgvView.Rows(e.RowIndex).Cells("SHJG") IsNot Nothing And dgvView.Rows(e.RowIndex).Cells("PSYSBH") IsNot Nothing Then
             ' Rows with PSYSBH above 0 are coloured khaki and locked.
-            If GridView.Rows(e.RowIndex).Cells("PSYSBH").Value > 0 Then ' 报账单
+            If dgvView.Rows(e.RowIndex).Cells("PSYSBH").Value > 0 Then ' 报账单
                 e.CellStyle.BackColor = Color.Khaki
-                GridView.Rows(e.RowIndex).ReadOnly = True
-            ElseIf GridView.Rows(e.RowIndex).Cells("SHJG").Value Then
-                GridView.Rows(e.RowIndex).ReadOnly = True
+                dgvView.Rows(e.RowIndex).ReadOnly = True
+            ElseIf dgvView.Rows(e.RowIndex).Cells("SHJG").Value Then
+                dgvView.Rows(e.RowIndex).ReadOnly = True
             End If
         End If
     End Sub
@@ -352,8 +352,8 @@ Public Class ufrmYsKmyeb_X
 
                 If chkFormat.Checked Then
                     '采用行高和列宽自适应
-                    GridView.AutoResizeRows()
-                    GridView.AutoResizeColumns()
+                    dgvView.AutoResizeRows()
+                    dgvView.AutoResizeColumns()
                 End If
             End If
         End If
@@ -362,11 +362,11 @@ Public Class ufrmYsKmyeb_X
     Private Sub cmbFZHS_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PeriodBox.SelectedIndexChanged
         ' PeriodCopyBox is disabled, so it only changes by following PeriodBox's index.
         PeriodCopyBox.SelectedIndex = PeriodBox.SelectedIndex
-        BudgetPeriodCheck.Checked = PeriodBox.Text.Trim() <> ""
-        chkDat_Click(BudgetPeriodCheck, e)
+        chkDat.Checked = PeriodBox.Text.Trim() <> ""
+        chkDat_Click(chkDat, e)
     End Sub
 
-    Private Sub chkDat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BudgetPeriodCheck.Click
+    Private Sub chkDat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDat.Click
     End Sub
 
     Private Sub txtBWB_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AmountBox.KeyPress

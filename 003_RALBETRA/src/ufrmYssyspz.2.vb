@@ -276,7 +276,7 @@ Partial Public Class ufrmYssyspz
     ''' Employee fields are reset before being read, so closing the picker without a choice clears
     ''' the employee.
     ''' </summary>
-    Private Sub txtEMPNO_DoubleClick(sender As Object, e As EventArgs) Handles txtEMPNO.DoubleClick
+    Private Sub txtEMPNO_DoubleClick(sender As Object, e As EventArgs) Handles txtEMPNO.DoubleClick, btnXbxr.Click, txtEMPNAM.DoubleClick
         Dim whe As String = readValue(getFieldValue("tbcwparam", "valstr", " where namstr='ysbxdgl'"))
         whe = IIf(whe = "1" And pubEmpTrant <> "1", " AND (ISNULL(PwdValidDays,0)=0" + pubDepId + ")", "")
 

@@ -122,7 +122,7 @@ Partial Public Class ufrmYssyspz
         End Try
     End Sub
 
-    Private Sub txt1KHBH_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt1KHBH.DoubleClick
+    Private Sub txt1KHBH_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt1KHBH.DoubleClick, btnXdx.Click, txt1KHMC.DoubleClick
         ' When ysbxdgl is "1", users without pubEmpTrant "1" see only objects for their own
         ' department name.
         Dim ysbxdgl As String = sysUtils.readValue(sysUtils.getFieldValue("tbcwparam", "valstr", " where namstr='ysbxdgl'"), "").Trim

@@ -182,7 +182,7 @@ Partial Public Class ufrmYssystz
         Return iSave
     End Function
 
-    Private Sub txtEMPNO_DoubleClick(sender As Object, e As System.EventArgs) Handles txtEMPNO.DoubleClick
+    Private Sub txtEMPNO_DoubleClick(sender As Object, e As System.EventArgs) Handles txtEMPNO.DoubleClick, btnXbxr.Click, txtEMPNAM.DoubleClick
         Dim frm = New ufrmShowtip()
         frm.thisCheck = False
         frm.thisImport = True

@@ -42,8 +42,8 @@ Public Class ufrmsysFace_YS
         lvNav.Items.Clear()
         For Each top As ToolStripMenuItem In ufrmMain.MenuStrip1.Items
             If top.Name = "tsmSys" Then Continue For
-            For Each item As ToolStripMenuItem In top.DropDownItems
-                lvNav.Items.Add(item.Text).Tag = item
+            For Each item As ToolStripItem In top.DropDownItems
+                If item.Tag IsNot Nothing Then lvNav.Items.Add(item.Text).Tag = item
             Next
         Next
         CheckNotices()

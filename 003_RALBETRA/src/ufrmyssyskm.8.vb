@@ -65,7 +65,7 @@ Partial Public Class ufrmyssyskm
         Do While i <= pubTempHash2.Count
             row2 = pubTempHash2.Item(i)
             isExist = False
-            For Each rws1 In Mainds.Tables(myhashTab("DETTAB1")).Rows
+            For Each rws1 In edtForm.Mainds.Tables(myhashTab("DETTAB1")).Rows
                 If rws1.RowState = DataRowState.Deleted Then Continue For
                 If rws1("TYPID") = readValue(row2.Cells("内码").Value, "") And _
                     rws1("KMBH") = readValue(row2.Cells("对象编号").Value, "") And _
@@ -77,7 +77,7 @@ Partial Public Class ufrmyssyskm
             Next
             If isExist = True Then i = i + 1 : Continue Do
 
-            rws1 = Mainds.Tables(myhashTab("DETTAB1").ToString.Trim).NewRow
+            rws1 = edtForm.Mainds.Tables(myhashTab("DETTAB1").ToString.Trim).NewRow
             rws1("TYPID") = row2.Cells("内码").Value.ToString
             rws1("TYPBH") = row2.Cells("隶属编号").Value.ToString
             rws1("TYPNAM") = row2.Cells("隶属名称").Value.ToString
@@ -137,11 +137,11 @@ Partial Public Class ufrmyssyskm
             rws1("CRTGH") = TextBox38.Text.Trim
             rws1("CRTNAM") = TextBox37.Text.Trim
             rws1("CRTDAT") = TextBox36.Text.Trim
-            Mainds.Tables(myhashTab("DETTAB1")).Rows.Add(rws1)
+            edtForm.Mainds.Tables(myhashTab("DETTAB1")).Rows.Add(rws1)
             i = i + 1
         Loop
 
-        txtDAT02.Text = readValue(Mainds.Tables(myhashTab("DETTAB1")).Compute("sum(DAT02)", ""), "")
+        txtDAT02.Text = readValue(edtForm.Mainds.Tables(myhashTab("DETTAB1")).Compute("sum(DAT02)", ""), "")
     End Sub
 
 
@@ -157,7 +157,7 @@ Partial Public Class ufrmyssyskm
         If dgvMain.CurrentRow Is Nothing Then
             MsgBox(readValue("请点击要删除的表格行(删除以后需要[存储]按钮才生效)", ShowTyp)) : Exit Sub
         End If
-        dgvMain.Rows.RemoveAt(dgvMain.CurrentRow.Index)
+        CType(dgvMain.CurrentRow.DataBoundItem, DataRowView).Delete()
     End Sub
 
     Private Sub btnXsj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnXsj.Click
@@ -171,7 +171,7 @@ Partial Public Class ufrmyssyskm
         If dgv1.CurrentRow Is Nothing Then
             MsgBox(readValue("请点击要删除的表格行(删除以后需要[存储]按钮才生效)", ShowTyp)) : Exit Sub
         End If
-        dgv1.Rows.RemoveAt(dgv1.CurrentRow.Index)
+        CType(dgv1.CurrentRow.DataBoundItem, DataRowView).Delete()
     End Sub
 
     Private Sub btnGW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGW.Click
@@ -183,7 +183,7 @@ Partial Public Class ufrmyssyskm
 
         Do While pubRead1.Read
             isExist = False
-            For Each rw In Mainds.Tables(myhashTab("DETTAB2")).Rows
+            For Each rw In edtForm.Mainds.Tables(myhashTab("DETTAB2")).Rows
                 If rw.RowState = DataRowState.Deleted Then Continue For
                 If rw("GWMC") = readValue(pubRead1.GetValue(0), "") Then
                     isExist = True
@@ -191,7 +191,7 @@ Partial Public Class ufrmyssyskm
                 End If
             Next
             If isExist = True Then Continue Do
-            rw = Mainds.Tables(myhashTab("DETTAB2").ToString.Trim).NewRow
+            rw = edtForm.Mainds.Tables(myhashTab("DETTAB2").ToString.Trim).NewRow
             rw("BH") = 0
             rw("MEMO") = ""
             rw("JTGJ") = "不确定"
@@ -201,7 +201,7 @@ Partial Public Class ufrmyssyskm
             rw("JTBZ") = 0
             rw("TXBZ") = 0
             rw("QTBZ") = 0
-            Mainds.Tables(myhashTab("DETTAB2")).Rows.Add(rw)
+            edtForm.Mainds.Tables(myhashTab("DETTAB2")).Rows.Add(rw)
         Loop
     End Sub
 
