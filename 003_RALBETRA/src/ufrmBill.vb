@@ -155,7 +155,7 @@ Public Class ufrmBill
         txtISJ.SelectAll()
     End Sub
 
-    Private Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtISJ.KeyPress, txtFK.KeyPress, txtDG.KeyPress
+    Friend Shared Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtISJ.KeyPress, txtFK.KeyPress, txtDG.KeyPress
 
         If e.KeyChar.ToString.Trim = "." And CType(sender, System.Windows.Forms.TextBox).Text.IndexOf(".") >= 0 Then '只允许输入一个小数点
             e.Handled = True

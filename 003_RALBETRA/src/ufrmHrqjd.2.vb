@@ -269,16 +269,10 @@ Partial Public Class ufrmHrqjd
         End If
     End Sub
 
-    ' Numbers only: digits, one decimal point, one minus sign and Backspace.
+    ' Numbers only, through ufrmBill's filter.
     Private Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtISJ.KeyPress, txtNJTS.KeyPress, _
         txtDay.KeyPress, txtHour.KeyPress, txtLEFTDAY.KeyPress
-        If e.KeyChar.ToString.Trim = "." And CType(sender, TextBox).Text.IndexOf(".") >= 0 Then
-            e.Handled = True
-        ElseIf e.KeyChar.ToString.Trim = "-" And CType(sender, TextBox).Text.IndexOf("-") >= 0 Then
-            e.Handled = True
-        Else
-            e.Handled = Not (IsNumeric(e.KeyChar) Or e.KeyChar.ToString.Trim = "." Or e.KeyChar = vbBack Or e.KeyChar.ToString.Trim = "-")
-        End If
+        ufrmBill.txt_KeyPress(sender, e)
     End Sub
 
     ' The amount in words (大写) beside the amount; "零" for none.

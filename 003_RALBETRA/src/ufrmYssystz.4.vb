@@ -98,14 +98,9 @@ Partial Public Class ufrmYssystz
         txt1SYYS.Text = "0"
     End Sub
 
-    ' Amounts take digits, one decimal point and one minus sign.
+    ' Amounts take digits, one decimal point and one minus sign: ufrmBill's filter.
     Private Sub txtAmount_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txt1DF.KeyPress, txtFHE.KeyPress
-        Dim box As TextBox = CType(sender, TextBox)
-        If (e.KeyChar = "." And box.Text.IndexOf(".") >= 0) Or (e.KeyChar = "-" And box.Text.IndexOf("-") >= 0) Then
-            e.Handled = True
-        Else
-            e.Handled = Not (Char.IsDigit(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = "-" Or e.KeyChar = vbBack)
-        End If
+        ufrmBill.txt_KeyPress(sender, e)
     End Sub
 
     ' The three period lists were filled row by row from 预算账期: one index, one period.
