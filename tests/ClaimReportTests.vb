@@ -80,6 +80,7 @@ Public Class ClaimReportTests
         Assert.Equal({100D, 150D, -50D}, Sums(Row("KMMC", "管理部", "YER", "201407"), "DAT32", "DAT31", "DAT33"))
         Assert.Equal({110D, 60D, 50D, 40D}, Sums(Row("KMMC", "销售一组", "YER", "201408"), "DAT32", "DAT31", "DAT33", "WGZJE"))
         Assert.Equal("150.00%", Row("KMMC", "管理部", "YER", "201407")("DATH"))
+        Assert.Equal("支出率", Ctl(Of DataGridView)(frm, "dgvView").Columns("DATH").HeaderText)
         Assert.Equal("合计", rows.Last()("EXP1"))
         Assert.Equal({410D, 2030D, 1620D}, Sums(rows.Last(), "DAT31", "DAT32", "DAT33"))
     End Sub
@@ -132,7 +133,7 @@ Public Class ClaimReportTests
     <Fact>
     Public Sub ClaimStatusPreviewsItsRows()
         Open("报销状况")
-        Run(Sub() Click("Button4"))
+        Run(Sub() Click("Button2"))
         Dim rep = Application.OpenForms.OfType(Of ufrmShowRep).Single
         Dim viewer = Ctl(Of Microsoft.Reporting.WinForms.ReportViewer)(rep, "rvView")
         Assert.EndsWith("\report\repBxall.rdlc", viewer.LocalReport.ReportPath)
@@ -163,7 +164,7 @@ Public Class ClaimReportTests
     <Fact>
     Public Sub FundListPrintsTheChosenLayout()
         Open("资金预算申请/报销一览表")
-        Run(Sub() Click("Button4"), Sub(f) f.BeginInvoke(Sub()
+        Run(Sub() Click("Button2"), Sub(f) f.BeginInvoke(Sub()
                                                                Ctl(Of RadioButton)(f, "rb_Prt2").Checked = True
                                                                Ctl(Of Button)(f, "btnYes").PerformClick()
                                                            End Sub))

@@ -168,17 +168,17 @@ Public Class PettyCashTests
     Public Sub ClosingAnAccountIsRefusedWhileALoanOrAClaimIsOpen()
         Open("还款结算")
         ClickRow(Grid("dgvView"), "EMPNAM", "张三")
-        Assert.Equal({"确定要删除？", "此账户不可注销！因其借款尚未全部结清。"}, Run(Sub() Click(frm, "Button2"), Dialogs.No))
+        Assert.Equal({"此账户不可注销！因其借款尚未全部结清。"}, Run(Sub() Click(frm, "Button2")))
         Assert.Equal("0", Scalar("SELECT FREOK+0 FROM TBYSMONEY"))
         ' The loan repaid, the unpaid claim still keeps it open; paid too, it closes.
         Db.Exec("INSERT INTO TBRSQJD (SYSBH, YER, DJNO, DAT, EMPID, ISJ, FK, DG, CFGH, LEFTDAY, SHZT, SHJG) VALUES (2, '201407', 'JS14070001', '2014-07-30', 201, 500, 0, 0, 1, 1, N'已审核', 1)")
         Click(frm, "btnFind")
         ClickRow(Grid("dgvView"), "EMPNAM", "张三")
-        Assert.Equal({"确定要删除？", "此账户不可注销！因其报销尚未全部结清。"}, Run(Sub() Click(frm, "Button2"), Dialogs.No))
+        Assert.Equal({"此账户不可注销！因其报销尚未全部结清。"}, Run(Sub() Click(frm, "Button2")))
         Db.Exec("INSERT INTO TBRSQJD (SYSBH, YER, DJNO, DAT, EMPID, ISJ, FK, DG, CFGH, LEFTDAY, SHZT, SHJG) VALUES (3, '201407', 'JS14070002', '2014-07-31', 201, 0, 150, 0, 1, 1, N'已审核', 1)")
         Click(frm, "btnFind")
         ClickRow(Grid("dgvView"), "EMPNAM", "张三")
-        Assert.Equal({"确定要删除？"}, Run(Sub() Click(frm, "Button2"), Dialogs.No, Account()))
+        Assert.Empty(Run(Sub() Click(frm, "Button2"), Account()))
         Assert.Equal("1", Scalar("SELECT FREOK+0 FROM TBYSMONEY"))
     End Sub
 

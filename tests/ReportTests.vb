@@ -150,7 +150,7 @@ Public Class ReportTests
     <Fact>
     Public Sub BudgetStatusPreviewsTheChosenLayoutWithItsRows()
         Open("预算状况")
-        Run(Sub() Click("Button4"), Loaded(Sub(f)
+        Run(Sub() Click("Button2"), Loaded(Sub(f)
                                                Ctl(Of RadioButton)(f, "rb_Prt2").Checked = True
                                                Ctl(Of Button)(f, "btnYes").PerformClick()
                                            End Sub))

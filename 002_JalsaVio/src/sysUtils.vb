@@ -305,6 +305,13 @@ Public Module sysUtils
         Dim schema As New DataTable
         Dim da As New OleDbDataAdapter("select * from " & tabNam & " where 1=2", pubConn)
         da.FillSchema(schema, SchemaType.Source)
+        ' Columns that the screen's own query adds to the bound table (its Mainsel) count too.
+        Dim bound As DataView = TryCast(ListBindingHelper.GetList(grid.DataSource, grid.DataMember), DataView)
+        If bound IsNot Nothing Then
+            For Each dc As DataColumn In bound.Table.Columns
+                If Not schema.Columns.Contains(dc.ColumnName) Then schema.Columns.Add(dc.ColumnName, dc.DataType)
+            Next
+        End If
         Dim strWhe As String = "modbh=" & bh & " and tabnam=N" & AddYh(tabNam, 3) & " and grdnam=N" & AddYh(grid.Name, 3) & " and ifnull(isvalid,1)=1"
         If readValue(strFilter, "").Contains("=") Then strWhe &= " and " & strFilter
         Dim fmt As New DataTable

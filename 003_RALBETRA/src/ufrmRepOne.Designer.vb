@@ -306,7 +306,7 @@ Partial Class ufrmRepOne
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 50)
         Me.Button2.TabIndex = 2
-        Me.Button2.Text = "删除&D"
+        Me.Button2.Text = "預覽&D"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Button4

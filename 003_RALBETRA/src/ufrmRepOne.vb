@@ -46,8 +46,8 @@ Partial Public Class ufrmRepOne
         Me.Tag = myhashTab("BH")
         btnAdd.Enabled = pubEmpTrant = "1" Or myhashTab("T1") = "1"
         Button1.Enabled = pubEmpTrant = "1" Or myhashTab("T2") = "1"
-        Button2.Enabled = pubEmpTrant = "1" Or myhashTab("T3") = "1"
         Button4.Enabled = (pubEmpTrant = "1" Or myhashTab("T4") = "1") And myhashTab("CANPRT") <> "N"
+        Button2.Enabled = Button4.Enabled
         Button5.Enabled = False
         Button6.Enabled = False
         tsmSetup.Enabled = pubEmpTrant = "1" Or myhashTab("T8") = "1"
@@ -124,14 +124,10 @@ Partial Public Class ufrmRepOne
         closeAll(Me)
     End Sub
 
+    ' The reports' 預覽 (preview, as 打印); screens that give Button2 a job of their own (销户)
+    ' handle it themselves.
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        If MsgBox(readValue("确定要删除？", ShowTyp), MsgBoxStyle.YesNo, readValue("提醒", ShowTyp)) = MsgBoxResult.No Then Exit Sub
-        If edtForm.DelData(0) Then
-            MsgBox(readValue("已经完成删除!", ShowTyp))
-        Else
-            MsgBox(readValue(IIf(readValue(myhashTab("SC"), "") = "", "操作违规:删除操作未能完成!", myhashTab("SC")), ShowTyp))
-        End If
-        closeAll(Me)
+        If Me.GetType.GetMethod("Button2_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly) Is Nothing Then Button4_Click(sender, e)
     End Sub
 
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
