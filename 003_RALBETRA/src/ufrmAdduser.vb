@@ -18,8 +18,8 @@ Public Class ufrmAdduser
             vMONTH = readValue(getFieldValue("tbcwparam", "valstr", " where namstr='ysnownian'"), "") & readValue(getFieldValue("tbcwparam", "valstr", " where namstr='ysnowyue'"), "")
         End If
         If vISNEW <> 0 Then
-            cmbEMP.SelectedIndex = empIds.IndexOf(CLng(Val(getFieldValue("TBYSMONEY", "EMPID", " where ITEMID=0" & vITEMID))))
-            Dim hsTyp As String = getFieldValue("TBYSMONEY", "HSTYP", " where ITEMID=0" & vITEMID)
+            cmbEMP.SelectedIndex = empIds.IndexOf(CLng(Val(readValue(execSql("select EMPID from TBYSMONEY where ITEMID=?", vITEMID), ""))))
+            Dim hsTyp As String = readValue(execSql("select HSTYP from TBYSMONEY where ITEMID=?", vITEMID), "")
             If hsTyp <> "" Then cmbHSTYP.SelectedIndex = "ABC".IndexOf(hsTyp)
             cmbEMP.Enabled = False
             cmbHSTYP.Enabled = vISNEW = 1
@@ -35,12 +35,12 @@ Public Class ufrmAdduser
         End If
         Dim hsTyp As String = "ABC".Substring(cmbHSTYP.SelectedIndex, 1)
         Dim hsNam As String = cmbHSTYP.Text.Substring(3)
-        If vISNEW < 2 And hsTyp = "A" And getFieldValue("TBYSMONEY", "ITEMID", " where FREOK=0 and HSTYP='A' and ITEMID<>0" & vITEMID & " and YER=" & AddYh(vMONTH, 3)) <> "" Then
+        If vISNEW < 2 And hsTyp = "A" And execSql("select ITEMID from TBYSMONEY where FREOK=0 and HSTYP='A' and ITEMID<>? and YER=?", vITEMID, vMONTH) IsNot Nothing Then
             MsgBox(readValue("出纳账户只能开通一个！", ShowTyp))
             Exit Sub
         End If
         If vISNEW = 0 Then
-            If getFieldValue("TBYSMONEY", "ITEMID", " where FREOK=0 and EMPID=0" & empIds(cmbEMP.SelectedIndex) & " and YER=" & AddYh(vMONTH, 3)) <> "" Then
+            If execSql("select ITEMID from TBYSMONEY where FREOK=0 and EMPID=? and YER=?", empIds(cmbEMP.SelectedIndex), vMONTH) IsNot Nothing Then
                 MsgBox(readValue("此人员已开通备用金账户！", ShowTyp))
                 Exit Sub
             End If
@@ -55,11 +55,12 @@ Public Class ufrmAdduser
         DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub execSql(ByVal sql As String, ByVal ParamArray values() As Object)
+    ' Runs sql with its ? parameters; the first value it selects, if any.
+    Private Function execSql(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Dim cmd As New SqlOleDb.OleDbCommand(sql, pubConn)
         For Each v As Object In values
             cmd.Parameters.AddWithValue("?", v)
         Next
-        cmd.ExecuteNonQuery()
-    End Sub
+        Return cmd.ExecuteScalar()
+    End Function
 End Class

@@ -27,11 +27,14 @@ Partial Public Class ufrmRepOne
         Me.WindowState = FormWindowState.Maximized
         ' The restriction queries of this user, and the module's default condition.
         pubStrTmp1 = ""
-        ExecSQL("select findsql from tbsysfind where modbh=" & AddYh(myhashTab("BH").ToString, 3) & " and findtyp=N'限制' and findnam in (select findnam from tbsysfindyh where gh=N" & AddYh(pubEmpNo, 3) & ")", True, pubRead1, True, Nothing)
-        Do While pubRead1.Read
-            pubStrTmp1 = returnStr(pubStrTmp1 = "", "", pubStrTmp1 & " and ") & readValue(pubRead1.GetValue(0), "")
+        Dim findCmd As New SqlOleDb.OleDbCommand("select findsql from tbsysfind where modbh=? and findtyp=N'限制' and findnam in (select findnam from tbsysfindyh where gh=?)", pubConn)
+        findCmd.Parameters.AddWithValue("modbh", myhashTab("BH").ToString)
+        findCmd.Parameters.AddWithValue("gh", pubEmpNo)
+        Dim rd As SqlOleDb.OleDbDataReader = findCmd.ExecuteReader()
+        Do While rd.Read
+            pubStrTmp1 = returnStr(pubStrTmp1 = "", "", pubStrTmp1 & " and ") & readValue(rd.GetValue(0), "")
         Loop
-        pubRead1.Close()
+        rd.Close()
         edtForm.Limitwhe = returnStr(pubStrTmp1 = "", "(1=1)", "(" & pubStrTmp1 & ")") & returnStr(readValue(myhashTab("DEFWHERE"), "").Trim = "", "", " and " & readValue(myhashTab("DEFWHERE"), "").Trim)
         If Not oInitData() Then Exit Sub
         For Each cmd As SqlOleDb.OleDbCommand In {edtForm.MainAdpt.SelectCommand, edtForm.MainAdpt.UpdateCommand, edtForm.MainAdpt.DeleteCommand, edtForm.MainAdpt.InsertCommand}
