@@ -15,8 +15,8 @@ Public Class ClaimReportTests
     Public Sub New()
         Db.Load("INSERT INTO departments (sysid, 部門編號, 部門名稱, PREID, ISCK, AVAID, TMPHAS, 部門級別) VALUES (2, '2', N'销售部', 0, 'F', 'T', 'T', 1), (3, '3', N'销售一组', 2, 'F', 'T', 'F', 2)",
                 "INSERT INTO employees (SYSBH, 員工編號, 員工姓名, 部門, DEPT, zzzt) VALUES (103, 'E103', N'张三', '3', N'销售一组', N'在职')",
-                "INSERT INTO TBYSSYSKM (SYSBH, TYPID, TYPBH, TYPNAM, KMBH, KMMC, JDBH, HSWB, TMP5, EXP1, EXP2, EXP3) VALUES " &
-                "(1, 1, '01', N'管理费用', '01', N'办公费', 0, 'N', 0, '', '', 0), (2, 1, '01', N'管理费用', '0101', N'文具', 0, 'N', 1, '01', N'办公费', 1), (3, 1, '01', N'管理费用', '02', N'差旅费', 0, 'Y', 0, '', '', 0)",
+                "INSERT INTO TBYSSYSKM (SYSBH, TYPID, TYPBH, TYPNAM, KMBH, KMMC, JDBH, HSWB, TMP5, EXP1, EXP2, EXP3, PX1) VALUES " &
+                "(1, 1, '01', N'管理费用', '01', N'办公费', 0, 'N', 0, '', '', 0, '01'), (2, 1, '01', N'管理费用', '0101', N'文具', 0, 'N', 1, '01', N'办公费', 1, '01'), (3, 1, '01', N'管理费用', '02', N'差旅费', 0, 'Y', 0, '', '', 0, '02')",
                 "INSERT INTO TBYSSYSXM (SYSBH, TYPID, TYPNAM, KMBH, KMMC, HSWB, DWRATE, ISQMTH, DAT02, DAT11, EXP3, DAT07N, SHJG) VALUES " &
                 "(1, 0, '', '1', N'管理部', 'N', 2014, 1, 1200, 0, 2, 1, 1), (2, 3, N'销售一组', 'E103', N'张三', 'Y', 201407, 0, 500, 0, 3, 103, 1), (3, 0, '', '3', N'销售一组', 'J', 20143, 1, 300, 30, 2, 3, 1)",
                 "INSERT INTO TBYSSYSPZ (SYSBH, PZBH, PZZ, YER, YUE, GZZT) SELECT 1, 'BX1', 'Z', '2014', '07', HJ3_JSZT FROM tbsysmenusub WHERE BH = 250021 " &
@@ -121,13 +121,13 @@ Public Class ClaimReportTests
         Run(Sub() Click("btnCount"), Sub(f) f.BeginInvoke(Sub()
                                                                 Try
                                                                     Dim g = Ctl(Of DataGridView)(f, "dgvView")
-                                                                    shown.AddRange(g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("KMMC").Value) & "=" & CDec(r.Cells("DAT31").Value).ToString("0.##") & "/" & CDec(r.Cells("DAT32").Value).ToString("0.##")))
+                                                                    shown.AddRange(g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("KM").Value) & ":" & CStr(r.Cells("KMMC").Value) & "=" & CDec(r.Cells("DAT31").Value).ToString("0.##") & "/" & CDec(r.Cells("DAT32").Value).ToString("0.##")))
                                                                 Catch ex As Exception
                                                                     failure = ex
                                                                 End Try
                                                                 f.Close()
                                                             End Sub))
-        Assert.Equal({"张三=200/500", "管理部=150/1200", "销售一组=60/330"}, shown.OrderBy(Function(s) s, StringComparer.Ordinal))
+        Assert.Equal({"办公费:管理部=150/1200", "办公费:销售一组=60/330", "差旅费:张三=200/500"}, shown.OrderBy(Function(s) s, StringComparer.Ordinal))
     End Sub
 
     <Fact>

@@ -445,7 +445,7 @@ Public Class ufrmYsXmyeb_Y
         End If
         Dim strItem, strKM As String
         strItem = "select sysbh from vTbyssysxmyebY_Y " & pubStrTmp2
-        strKM = "select isnull((select kmmc from tbyssyskm where sysbh=b.px1),'') KM,a.KMMC,"
+        strKM = "select isnull((select kmmc from tbyssyskm where kmbh=b.px1),'') KM,a.KMMC,"
         strKM &= "sum(isnull(a.DAT31,0)) DAT31,sum(isnull(a.DAT32,0)) DAT32,sum(isnull(a.DAT33,0)) DAT33,"
         ' These ratios divide by DAT31 instead and round to 1 decimal. DAT31 200 and DAT32 150
         ' give 75.0%.
