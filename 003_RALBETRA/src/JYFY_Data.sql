@@ -900,12 +900,12 @@ CREATE TABLE TBYSSYSXMTMP (
 );
 CREATE TABLE tbyssysxmjz LIKE TBYSSYSXM;
 
--- The claims' lines (报销单, PZZ 'Z') with their month and GZ 1 once the claim is posted (GZZT at
--- the claim module's last step, 过账).
+-- The lines of claims (报销单, PZZ 'Z': DFE) and adjustments (调整单, 'S': JFE) with their month and
+-- GZ 1 once posted (GZZT at the modules' last step, 过账).
 CREATE VIEW vtbysbxmx AS
 SELECT d.ITEMID, d.BH, p.PZRQ, p.PZBH, d.ZY, d.KMID, d.KMBH, d.KMMC, d.KHID, IFNULL(d.E4, 'F') E4, IFNULL(d.JFE, 0) JFE, IFNULL(d.DFE, 0) DFE,
   p.YER, p.YUE, CASE WHEN p.GZZT = (SELECT s.HJ3_JSZT FROM tbsysmenusub s WHERE s.BH = 250021) THEN 1 ELSE 0 END GZ
-FROM TBYSSYSPZD d JOIN TBYSSYSPZ p ON p.SYSBH = d.BH WHERE p.PZZ = 'Z';
+FROM TBYSSYSPZD d JOIN TBYSSYSPZ p ON p.SYSBH = d.BH WHERE p.PZZ IN ('Z', 'S');
 
 -- The budget lines with their figures (预算状况, BudgetStatusForm): DAT02 the budget, DAT11 the
 -- adjustments, DAT12 the claims posted against the line (its subject and object, in its period:
@@ -1106,7 +1106,7 @@ INSERT INTO TBSYSFORMAT (MODBH, TABNAM, GRDNAM, EMPNO, COLNAM, COLHEAD, COLDISPL
   (300400, 'vTbyssysxmyebY_Y', 'dgvView', '', 'DATT', '报销/剩余', 10, 70, 1), (300400, 'vTbyssysxmyebY_Y', 'dgvView', '', 'WGZJE', '未过账报销', 11, 90, 1),
   (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'TYPNAM', '科目类别', 0, 80, 1), (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'KMBH', '科目编号', 1, 70, 1),
   (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'KMMC', '科目名称', 2, 90, 1), (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'Y', '年度', 3, 50, 1),
-  (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'DAT02', '申请合计', 4, 80, 1), (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'DAT31', '报销合计', 5, 80, 1),
+  (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'DAT02', '申请合计', 4, 80, 1), (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'DATT', '报销合计', 5, 80, 1),
   (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'M11', '1月申请', 6, 70, 1), (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'M12', '1月报销', 7, 70, 1),
   (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'M21', '2月申请', 8, 70, 1), (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'M22', '2月报销', 9, 70, 1),
   (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'M31', '3月申请', 10, 70, 1), (300500, 'vtbyssyskmyebY_X', 'dgvView', '', 'M32', '3月报销', 11, 70, 1),
