@@ -8,7 +8,6 @@ Public Class AdvanceReceiptTests
     Implements IDisposable
 
     Private frm As Form
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO Customers (SYSBH, 客戶編號, 客戶簡稱, 客戶全稱, 幣別, BLSTATE) VALUES (1, '0001', N'甲公司', N'甲公司全称', 'USD', N'正常')",
@@ -24,29 +23,6 @@ Public Class AdvanceReceiptTests
         Program.Start("SYS01")
         frm = Program.Open(menu)
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
-
-    ' An answer whose steps run on the loaded window outside the answering timer.
-    Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub()
-                                        Try
-                                            steps(f)
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.Close()
-                                        End Try
-                                    End Sub)
-    End Function
 
     ' Picks in ufrmShowtip the row whose column col holds value.
     Private Function Pick(col As String, value As String) As Action(Of Form)

@@ -8,7 +8,6 @@ Public Class BudgetFlowTests
     Implements IDisposable
 
     Private frm As Form
-    Private failure As Exception
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Program.Stop()
@@ -22,17 +21,6 @@ Public Class BudgetFlowTests
             If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
             Return d.Messages
         End Using
-    End Function
-
-    Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub()
-                                        Try
-                                            steps(f)
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.Close()
-                                        End Try
-                                    End Sub)
     End Function
 
     ' Picks the row of a picker (ufrmShowtip) whose 编号 is code.

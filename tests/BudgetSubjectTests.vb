@@ -8,7 +8,6 @@ Public Class BudgetSubjectTests
     Implements IDisposable
 
     Private frm As ufrmyssyskm
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO departments (sysid, 部門編號, 部門名稱, PREID, ISCK, AVAID, TMPHAS) VALUES (2, '2', N'销售部', 0, 'F', 'T', 'F')",
@@ -20,29 +19,6 @@ Public Class BudgetSubjectTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Program.Stop()
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
-
-    ' An answer whose steps run on the loaded window outside the answering timer.
-    Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub()
-                                        Try
-                                            steps(f)
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.Close()
-                                        End Try
-                                    End Sub)
-    End Function
 
     ' The initialisation dialog's answer: the amount, the spending principle and control mode by
     ' their place in the lists, and for "two" the department.

@@ -10,7 +10,6 @@ Public Class ClaimReportTests
     Implements IDisposable
 
     Private frm As Form
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO departments (sysid, 部門編號, 部門名稱, PREID, ISCK, AVAID, TMPHAS, 部門級別) VALUES (2, '2', N'销售部', 0, 'F', 'T', 'T', 1), (3, '3', N'销售一组', 2, 'F', 'T', 'F', 2)",
@@ -32,17 +31,6 @@ Public Class ClaimReportTests
         Program.Start("SYS01")
         frm = Program.Open(menu)
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
 
     Private Sub Click(name As String)
         Raise(Ctl(Of Control)(frm, name), "OnClick", EventArgs.Empty)

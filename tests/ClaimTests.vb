@@ -8,7 +8,6 @@ Public Class ClaimTests
     Implements IDisposable
 
     Private frm As ufrmMore
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO employees (SYSBH, 員工編號, 員工姓名, username, 工號, password, 部門, DEPT, PwdValidDays, zzzt) VALUES (200, 'E200', N'张三', 'E200', 'E200', 'pw', '1', N'管理部', 1, N'在职')",
@@ -27,17 +26,6 @@ Public Class ClaimTests
         frm = CType(Program.Open(menu), ufrmMore)
         Ctl(Of TabControl)(frm, "tcMain").SelectedIndex = 1
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
 
     ' Picks the row of a picker (ufrmShowtip) whose column has this value.
     Private Function Pick(col As String, value As String) As Action(Of Form)

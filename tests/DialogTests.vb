@@ -16,7 +16,6 @@ Public Class DialogTests
         sysUtils.pubTempHash2.Clear()
     End Sub
 
-    Private failure As Exception
 
     ' Runs show, which opens a modal window, with Dialogs answering the windows in turn.
     Private Function Run(show As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
@@ -26,19 +25,6 @@ Public Class DialogTests
             If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
             Return d.Messages
         End Using
-    End Function
-
-    ' An answer: steps run on the loaded window outside the answering timer, so that the windows
-    ' they open are answered too. A failing step closes the window and fails the test.
-    Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub()
-                                        Try
-                                            steps(f)
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.Close()
-                                        End Try
-                                    End Sub)
     End Function
 
     Private Shared Sub Click(f As Control, name As String)

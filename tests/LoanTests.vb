@@ -7,7 +7,6 @@ Public Class LoanTests
     Implements IDisposable
 
     Private frm As ufrmHrqjd
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO employees (SYSBH, 員工編號, 員工姓名, 部門, DEPT, PwdValidDays, 職務, SEXTYP, zzzt) VALUES (200, 'E200', N'张三', '1', N'管理部', 1, N'业务员', N'男', N'在职')",
@@ -27,17 +26,6 @@ Public Class LoanTests
         Program.Start("SYS01")
         frm = CType(Program.Open("借款单"), ufrmHrqjd)
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
 
     ' Picks the row whose column col holds value in a picker (ufrmShowtip).
     Private Function Pick(col As String, value As String) As Action(Of Form)

@@ -7,7 +7,6 @@ Public Class ModuleTests
     Implements IDisposable
 
     Private frm As ufrmClient
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO Customers (SYSBH, 客戶編號, 客戶簡稱, 客戶全稱, 電話, 傳真, 開始日期, SH_CHKSTATE, BLSTATE, 稅率, 每月結帳日, 次月對帳日, 支付日, 天, 信用額度, YED, XYTS) " &
@@ -27,29 +26,6 @@ Public Class ModuleTests
         Program.Start(user, pwd)
         frm = CType(Program.Open("客户资料"), ufrmClient)
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
-
-    ' An answer whose steps run on the loaded window outside the answering timer.
-    Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub()
-                                        Try
-                                            steps(f)
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.Close()
-                                        End Try
-                                    End Sub)
-    End Function
 
     Private Sub Click(name As String)
         Raise(Ctl(Of Control)(frm, name), "OnClick", EventArgs.Empty)

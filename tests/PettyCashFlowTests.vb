@@ -9,7 +9,6 @@ Public Class PettyCashFlowTests
     Implements IDisposable
 
     Private frm As Form
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO employees (SYSBH, 員工編號, 員工姓名, 部門, DEPT, PwdValidDays, 職務, zzzt) VALUES " &
@@ -20,29 +19,6 @@ Public Class PettyCashFlowTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Program.Stop()
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
-
-    ' An answer whose steps run on the shown dialog outside the answering timer.
-    Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub()
-                                        Try
-                                            steps(f)
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.Close()
-                                        End Try
-                                    End Sub)
-    End Function
 
     ' Picks the row whose column col holds value in a picker (ufrmShowtip).
     Private Function Pick(col As String, value As String) As Action(Of Form)

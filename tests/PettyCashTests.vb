@@ -7,7 +7,6 @@ Public Class PettyCashTests
     Implements IDisposable
 
     Private frm As Form
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO employees (SYSBH, 員工編號, 員工姓名, 部門, DEPT, zzzt) VALUES (201, 'E01', N'张三', '1', N'管理部', N'在职'), (202, 'E02', N'李四', '1', N'管理部', N'在职')",
@@ -25,29 +24,6 @@ Public Class PettyCashTests
         Program.Start("SYS01")
         frm = Program.Open(menu)
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
-
-    ' An answer whose steps run on the shown dialog outside the answering timer.
-    Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub()
-                                        Try
-                                            steps(f)
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.Close()
-                                        End Try
-                                    End Sub)
-    End Function
 
     Private Sub Click(f As Form, name As String)
         Raise(Ctl(Of Control)(f, name), "OnClick", EventArgs.Empty)

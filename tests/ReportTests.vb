@@ -10,7 +10,6 @@ Public Class ReportTests
     Implements IDisposable
 
     Private frm As Form
-    Private failure As Exception
 
     Public Sub New()
         Db.Load("INSERT INTO departments (sysid, 部門編號, 部門名稱, PREID, ISCK, AVAID, TMPHAS, 部門級別) VALUES (2, '2', N'销售部', 0, 'F', 'T', 'T', 1), (3, '3', N'华东组', 2, 'F', 'T', 'F', 2)",
@@ -34,17 +33,6 @@ Public Class ReportTests
         Program.Start("SYS01")
         frm = Program.Open(menu)
     End Sub
-
-    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
-    Private Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        failure = Nothing
-        Using d As New Dialogs(answers)
-            act()
-            Pump(100)
-            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
-            Return d.Messages
-        End Using
-    End Function
 
     ' An answer whose steps run on the loaded window outside the answering timer.
     Private Function Loaded(steps As Action(Of Form)) As Action(Of Form)

@@ -11,7 +11,6 @@ Public Class SystemDialogTests
         Program.Stop()
     End Sub
 
-    Private failure As Exception
     Private ReadOnly shown As New List(Of Form)
 
     ' Clicks a system menu item; the dialogs it opens are answered in turn. Returns the messages.

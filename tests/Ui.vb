@@ -74,4 +74,31 @@ Public Module Ui
     Public Sub Raise(target As Control, onMethod As String, e As EventArgs)
         target.GetType.GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(target, {e})
     End Sub
+
+    ' The exception of an answer's steps (Loaded), thrown again by Run.
+    Public failure As Exception
+
+    ' Runs act with Dialogs answering the modal windows it opens; returns the messages shown.
+    Public Function Run(act As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
+        failure = Nothing
+        Using d As New Dialogs(answers)
+            act()
+            Pump(100)
+            If failure IsNot Nothing Then Throw New Exception("In the dialog: " & failure.Message, failure)
+            Return d.Messages
+        End Using
+    End Function
+
+    ' An answer whose steps run on the loaded window outside the answering timer, so that the
+    ' windows they open are answered too; a failing step closes the window and fails Run.
+    Public Function Loaded(steps As Action(Of Form)) As Action(Of Form)
+        Return Sub(f) f.BeginInvoke(Sub()
+                                        Try
+                                            steps(f)
+                                        Catch ex As Exception
+                                            failure = ex
+                                            f.Close()
+                                        End Try
+                                    End Sub)
+    End Function
 End Module
