@@ -182,12 +182,15 @@ Public Class ReportTests
 
     <Fact>
     Public Sub DetailFollowsASubjectsPostedClaimsFromItsOpeningBudget()
+        ' A posted adjustment (调整单, PZZ 'S') of 张三's line follows the claim.
+        Db.Exec("INSERT INTO TBYSSYSPZ (SYSBH, PZBH, PZZ, PZRQ, YER, YUE, GZZT) SELECT 5, 'TZ1', 'S', '2014-07-20', '2014', '07', HJ3_JSZT FROM tbsysmenusub WHERE BH = 200200")
+        Db.Exec("INSERT INTO TBYSSYSPZD (BH, ZY, KMID, KHID, E4, JFE) VALUES (5, N'追加预算', 2, 103, 'F', 700)")
         Open("预算科目明细跟踪表")
         Assert.Contains("提醒:通过在*栏位中双击选择要查询的预算科目或预算对象(两者至少需要选择一项)！", Run(Sub() Click("btnFind")))
         Run(Sub() Click("PickSubjectButton"), Pick("编号", "0101"))
         Click("btnFind")
-        Assert.Equal({"期初预算", "出差上海"}, Rows.Select(Function(r) CStr(r("ZY"))))
-        Assert.Equal({4000D, 2500D}, Rows.Select(Function(r) CDec(r("YE"))))
+        Assert.Equal({"期初预算", "出差上海", "追加预算"}, Rows.Select(Function(r) CStr(r("ZY"))))
+        Assert.Equal({4000D, 2500D, 3200D}, Rows.Select(Function(r) CDec(r("YE"))))
         ' With the object 华东组 as well: its own budget, and no claim of its own.
         Run(Sub() Click("PickPayeeButton"), Pick("预算对象", "华东组"))
         Click("btnFind")
