@@ -211,22 +211,11 @@ Partial Public Class ufrmHrqjd
         If e.KeyChar = Chr(13) Then txtGH_DoubleClick(sender, e)
     End Sub
 
-    ' The department picker: the department's name and id.
+    ' The department picker (the department tree of ufrmTreedlg): the department's name and id.
     Private Sub txtBM_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBM.DoubleClick, btnXbm.Click
-        Dim obj As New JalsaVio.ufrmShowtip
-        obj.thisCheck = False
-        obj.thisImport = True
-        obj.thisCondition = True
-        obj.thisFilter = ""
-        obj.thisSql("NAM 部门,BH 编号,SYSBH", "(SYSBH<>0)", "order by BH") = "vdepartments"
-        obj.Tag = Me.Tag
-        sysUtils.pubTempHash2.Clear()
-        obj.ShowDialog()
-        For i As Integer = 1 To sysUtils.pubTempHash2.Count
-            Dim dgvr As DataGridViewRow = sysUtils.pubTempHash2.Item(i)
-            txtBM.Text = dgvr.Cells("部门").Value.ToString
-            txtBMH.Text = dgvr.Cells("SYSBH").Value.ToString
-        Next
+        pubStrTmp1 = "" : pubStrTmp2 = "" : pubStrTmp3 = "vdepartments"
+        Call New ufrmTreedlg().ShowDialog()
+        If pubStrTmp1 <> "" Then txtBM.Text = pubStrTmp3 : txtBMH.Text = pubStrTmp2
     End Sub
 
     Private Sub txtBM_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBM.KeyPress
