@@ -57,7 +57,7 @@ Partial Public Class ufrmYssystz
     ' The subject picker: the budget subjects without sub-subjects. The code is set first, as its
     ' change clears the rest of the subject.
     Private Sub txt1KMBH_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1KMBH.DoubleClick, btnXyskm.Click, txt1KMMC.DoubleClick
-        pickSubject(txt1KMBH, txt1KMMC, txt1KMID, txt1KMQC, txt1KMJB)
+        ufrmYssyspz.pickSubject(txt1KMBH, txt1KMMC, txt1KMID, txt1KMQC, txt1KMJB, Me.Tag)
     End Sub
 
     Private Sub txt1KMBH_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txt1KMBH.KeyDown
@@ -263,28 +263,12 @@ Partial Public Class ufrmYssystz
 
 #Region "明细查询条件"
     Private Sub btnXkm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnXkm.Click, txt1KMBH1.DoubleClick, txt1KMMC1.DoubleClick
-        pickSubject(txt1KMBH1, txt1KMMC1, txt1KMID1, Nothing, Nothing)
+        ufrmYssyspz.pickSubject(txt1KMBH1, txt1KMMC1, txt1KMID1, Nothing, Nothing, Me.Tag)
     End Sub
 
     ' The detail filter's object: a department or a person; Tag 'T' or 'F' as the lines' E4.
     Private Sub btn1Xdx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn1Xdx.Click, txt1KHBH1.DoubleClick, txt1KHMC1.DoubleClick
-        Dim frm As New ufrmShowtip
-        frm.thisCheck = False
-        frm.thisImport = True
-        frm.thisCondition = True
-        frm.thisFilter = ""
-        frm.thisSql("empbh 编号,empmc 预算对象,(case when isnull(xz,'')='部门预算' then 'T' else 'F' end) 部门对象,BMMC 所属部门,empid SYSBH", "", " order by bmid,bmbh,empbh") = "vTbysdeptandemp"
-        frm.Tag = Me.Tag
-        pubTempHash2.Clear()
-        frm.ShowDialog()
-        txt1KHBH1.Text = ""
-        For i As Integer = 1 To pubTempHash2.Count
-            Dim row As DataGridViewRow = pubTempHash2(i)
-            txt1KHBH1.Text = row.Cells("编号").Value.ToString
-            txt1KHBH1.Tag = row.Cells("部门对象").Value.ToString
-            txt1KHMC1.Text = row.Cells("预算对象").Value.ToString
-            txt1KHID1.Text = row.Cells("SYSBH").Value.ToString
-        Next
+        ufrmYssyspz.pickObject(txt1KHBH1, txt1KHMC1, txt1KHID1, Me.Tag)
     End Sub
 
     Private Sub txt1KMBH1_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt1KMBH1.TextChanged
@@ -296,29 +280,6 @@ Partial Public Class ufrmYssystz
         txt1KHMC1.Text = ""
         txt1KHID1.Text = "0"
         txt1KHBH1.Tag = ""
-    End Sub
-
-    ' Picks a budget subject without sub-subjects into the code, name and id boxes (and the full
-    ' name and level when given); closed without a choice, they are emptied.
-    Private Sub pickSubject(ByVal code As TextBox, ByVal nam As TextBox, ByVal id As TextBox, ByVal fullNam As TextBox, ByVal level As TextBox)
-        Dim frm As New ufrmShowtip
-        frm.thisCheck = False
-        frm.thisImport = True
-        frm.thisCondition = True
-        frm.thisFilter = ""
-        frm.thisSql("KMBH 编号,KMMC 预算科目,MEMO 科目全称,TYPNAM 科目类别,TMP5 级别,SYSBH", "(SYSBH NOT IN (select isnull(EXP3,0) from tbyssyskm))", " order by KMBH") = "tbyssyskm"
-        frm.Tag = Me.Tag
-        pubTempHash2.Clear()
-        frm.ShowDialog()
-        code.Text = ""
-        For i As Integer = 1 To pubTempHash2.Count
-            Dim row As DataGridViewRow = pubTempHash2(i)
-            code.Text = row.Cells("编号").Value.ToString
-            nam.Text = row.Cells("预算科目").Value.ToString
-            If fullNam IsNot Nothing Then fullNam.Text = row.Cells("科目全称").Value.ToString
-            If level IsNot Nothing Then level.Text = Val(readValue(row.Cells("级别").Value, ""))
-            id.Text = row.Cells("SYSBH").Value.ToString
-        Next
     End Sub
 #End Region
 
