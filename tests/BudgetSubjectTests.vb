@@ -79,7 +79,7 @@ Public Class BudgetSubjectTests
         Assert.Equal("0001", Box("txtKMBH").Text)
         Assert.Equal({"管理费用", "销售费用"}, CType(Box("cmbTYPNAM"), ComboBox).Items.Cast(Of String))
         Save("差旅费")
-        Assert.Equal("1|0001|差旅费|管理费用|N|2014|0.0000|0001|1|差旅费|201407", Scalar("SELECT CONCAT_WS('|', SYSBH, KMBH, KMMC, TYPNAM, HSWB, DWRATE, TMP5, PX1, PXID1, MEMO, YER) FROM TBYSSYSKM"))
+        Assert.Equal("2|0001|差旅费|管理费用|N|2014|0.0000|0001|2|差旅费|201407", Scalar("SELECT CONCAT_WS('|', SYSBH, KMBH, KMMC, TYPNAM, HSWB, DWRATE, TMP5, PX1, PXID1, MEMO, YER) FROM TBYSSYSKM"))
         CType(Box("cmbHSWBMC"), ComboBox).SelectedItem = "季度预算"
         Save("差旅费")
         Assert.Equal("J|20143", Scalar("SELECT CONCAT_WS('|', HSWB, DWRATE) FROM TBYSSYSKM"))
@@ -105,9 +105,9 @@ Public Class BudgetSubjectTests
                        g.CurrentCell = g.Rows(0).Cells("科目代号")
                        Ctl(Of Button)(f, "btnImp").PerformClick()
                    End Sub))
-        Assert.Equal({"0001", "差旅费", "1"}, {Box("txtEXP1").Text, Box("txtEXP2").Text, Box("txtEXP3").Text})
+        Assert.Equal({"0001", "差旅费", "2"}, {Box("txtEXP1").Text, Box("txtEXP2").Text, Box("txtEXP3").Text})
         Save("国内差旅")
-        Assert.Equal("0002|1.0000|0001|0002|1|2|差旅费_国内差旅|1", Scalar("SELECT CONCAT_WS('|', KMBH, TMP5, PX1, PX2, PXID1, PXID2, MEMO, EXP3) FROM TBYSSYSKM WHERE SYSBH=2"))
+        Assert.Equal("0002|1.0000|0001|0002|2|3|差旅费_国内差旅|2", Scalar("SELECT CONCAT_WS('|', KMBH, TMP5, PX1, PX2, PXID1, PXID2, MEMO, EXP3) FROM TBYSSYSKM WHERE SYSBH=3"))
         ' Back clears the parent.
         Raise(Box("txtEXP1"), "OnKeyDown", New KeyEventArgs(Keys.Back))
         Assert.Equal({"", "", "0"}, {Box("txtEXP1").Text, Box("txtEXP2").Text, Box("txtEXP3").Text})
@@ -124,8 +124,8 @@ Public Class BudgetSubjectTests
         Assert.Equal({"1", "2"}, Rows("dgvMain", "KMBH"))
         Assert.Equal("10000", Val(Box("txtDAT02").Text).ToString)
         Save("差旅费")
-        Assert.Equal("0|1|1|5000.0000|遵守55%原则|超预算拒绝|差旅费_管理部|1.0000|0001|2014", Scalar("SELECT CONCAT_WS('|', TYPID, DAT07N, ISQMTH, DAT02, QTHSXM, EASYCODE, MEMO, TMP5, EXP1, DWRATE) FROM TBYSSYSXM WHERE EXP3=1 AND KMBH='1'"))
-        Assert.Equal("10000.0000|2", Scalar("SELECT CONCAT_WS('|', DAT02, (SELECT COUNT(*) FROM TBYSSYSXM)) FROM TBYSSYSKM WHERE SYSBH=1"))
+        Assert.Equal("0|1|1|5000.0000|遵守55%原则|超预算拒绝|差旅费_管理部|1.0000|0001|2014", Scalar("SELECT CONCAT_WS('|', TYPID, DAT07N, ISQMTH, DAT02, QTHSXM, EASYCODE, MEMO, TMP5, EXP1, DWRATE) FROM TBYSSYSXM WHERE EXP3=2 AND KMBH='1'"))
+        Assert.Equal("10000.0000|2", Scalar("SELECT CONCAT_WS('|', DAT02, (SELECT COUNT(*) FROM TBYSSYSXM)) FROM TBYSSYSKM WHERE SYSBH=2"))
     End Sub
 
     <Fact>
@@ -159,7 +159,7 @@ Public Class BudgetSubjectTests
         Save("差旅费")
         Run(Sub() Click("btnPerson"), Sub(f) f.DialogResult = DialogResult.Cancel)
         Assert.Empty(Rows("dgvMain", "KMBH"))
-        Db.Exec("INSERT INTO TBYSSYSKM (SYSBH, KMBH, KMMC, EXP3) VALUES (2, '0002', N'国内差旅', 1)")
+        Db.Exec("INSERT INTO TBYSSYSKM (SYSBH, KMBH, KMMC, EXP3) VALUES (3, '0002', N'国内差旅', 2)")
         Assert.Equal({"当前预算科目已经有下级科目,所以不能执行初始化预算对象的操作!"}, Run(Sub() Click("btnDept")))
     End Sub
 
@@ -193,7 +193,7 @@ Public Class BudgetSubjectTests
         Assert.Equal({"不确定", "不确定"}, Rows("dgv1", "JTGJ"))
         Ctl(Of DataGridView)(frm, "dgv1").Rows(0).Cells("ZSBZ").Value = 300
         Save("差旅费")
-        Assert.Equal("经理:300.0000:1,职员:0.0000:1", Scalar("SELECT GROUP_CONCAT(CONCAT_WS(':', GWMC, ZSBZ, BH) ORDER BY GWMC) FROM TBYSSYSBZ"))
+        Assert.Equal("经理:300.0000:2,职员:0.0000:2", Scalar("SELECT GROUP_CONCAT(CONCAT_WS(':', GWMC, ZSBZ, BH) ORDER BY GWMC) FROM TBYSSYSBZ"))
         ' The post list opens in the code-table screen.
         Run(Sub() Click("btnGWLB"),
             Loaded(Sub(f)

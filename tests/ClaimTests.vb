@@ -13,7 +13,7 @@ Public Class ClaimTests
         Db.Load("INSERT INTO employees (SYSBH, 員工編號, 員工姓名, username, 工號, password, 部門, DEPT, PwdValidDays, zzzt) VALUES (200, 'E200', N'张三', 'E200', 'E200', 'pw', '1', N'管理部', 1, N'在职')",
                 "INSERT INTO TBYSSYSKM (SYSBH, KMBH, KMMC, MEMO, TYPNAM, TMP5, EXP3) VALUES (11, '0101', N'差旅费', N'管理费用_差旅费', N'管理费用', 1, 0), (12, '0102', N'办公费', N'管理费用_办公费', N'管理费用', 1, 0)",
                 "INSERT INTO TBYSSYSXM (SYSBH, KMBH, KMMC, TYPNAM, TYPID, ISQMTH, DAT07N, EXP3, DAT02, DWRATE, EASYCODE, QTHSXM, SHJG, YER) VALUES " &
-                "(1, '1', N'管理部', N'管理部', 1, 1, 1, 11, 10000, 2014, N'超预算拒绝', N'不限制', 1, '201407'), " &
+                "(1, '1', N'管理部', N'管理部', 0, 1, 1, 11, 10000, 2014, N'超预算拒绝', N'不限制', 1, '201407'), " &
                 "(2, 'E200', N'张三', N'管理部', 1, 0, 200, 12, 1000, 2014, N'超预算提醒', N'遵守55%原则', 1, '201407')")
     End Sub
 
@@ -86,6 +86,9 @@ Public Class ClaimTests
         Assert.Equal({"管理部", "1", "10000", "超预算拒绝", "2014年度预算"}, {Box("txt1KHMC").Text, Box("txt1KHID").Text, Box("txt1SYYS").Text, Box("txt1JBR").Text, Box("txt1YSQJ1").Text})
         Box("txt1DF").Text = "1500"
         Box("cmb1ZY").Text = "差旅费"
+        ' The line's period and company, and its department following the department object.
+        CType(Box("cmbBB"), ComboBox).SelectedIndex = 0
+        Run(Sub() Raise(Box("txt1GSBH"), "OnDoubleClick", EventArgs.Empty), Pick("编号", "GS001"))
         Assert.Empty(Run(Sub() Click("btnIns")))
         ' The entry is ready for the next line; 张三's 办公费 is over his 1000 and only warned.
         Assert.Equal({"", "0", ""}, {Box("txt1KMBH").Text, Box("txt1KMID").Text, Box("txt1KHMC").Text})
@@ -93,6 +96,7 @@ Public Class ClaimTests
         Assert.Equal({"0101:管理部:1500", "0102:张三:1201"}, Lines)
         Assert.Equal({"2700.5", "贰仟柒佰元伍角"}, {Box("txtXX").Text, Box("txtDX").Text})
         Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
+        Assert.Equal("N|年度预算|1.0000000000|1|管理部||试用单位,N|年度预算|1.0000000000|0||E200|试用单位", Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', BB, BBMC, HL, BMID, BMMC, EMPNO, GSJC) ORDER BY XC) FROM TBYSSYSPZD"))
         Assert.Equal("000001|Z|1|张三|2", Scalar("SELECT CONCAT_WS('|', PZBH, PZZ, PZXH, EMPNAM, (SELECT COUNT(*) FROM TBYSSYSPZD d WHERE d.BH = p.SYSBH)) FROM TBYSSYSPZ p"))
         ' Unposted, the claim counts against what remains; posting moves it into the budget.
         Assert.Equal("1500.0000", Scalar("SELECT DGZ FROM vtbyssysxmye WHERE SYSBH = 1"))
@@ -135,6 +139,19 @@ Public Class ClaimTests
         Click("btnClsone")
         Assert.Contains("10%的预算额=1000x10%=100", Line("0102", "E200", "150", Dialogs.Yes).Single)
         Assert.Equal({"0102:张三:150"}, Lines)
+    End Sub
+
+    <Fact>
+    Public Sub The55PercentRuleCountsTheObjectsPostedClaims()
+        Db.Exec("UPDATE TBYSSYSXM SET QTHSXM = N'遵守55%原则'")
+        Db.Exec("INSERT INTO TBYSSYSPZ (SYSBH, PZBH, PZZ, YER, GZZT) VALUES (9, '000009', 'Z', '2014', N'已过账')")
+        Db.Exec("INSERT INTO TBYSSYSPZD (BH, KMID, KHID, E4, DFE) VALUES (9, 11, 1, 'T', 5000), (9, 12, 200, 'F', 500)")
+        Db.Exec("CALL spYspzPost(9, 1)")
+        Open()
+        Click("btnClsone")
+        ' 5000 posted of 管理部's 10000 and 500 of 张三's 1000: 600 and 100 more pass 55%.
+        Assert.Contains("下半年已过账报销:5000.0000 ", Line("0101", "1", "600", Dialogs.No).Single)
+        Assert.Contains("下半年已过账报销:500.0000 ", Line("0102", "E200", "100", Dialogs.No).Single)
     End Sub
 
     <Fact>

@@ -55,7 +55,13 @@ Public Class MainTests
         Ctl(Of ComboBox)(login, "cmbDataYear").SelectedIndex = 1
         Assert.Equal("2.本軟件爲正式授權版", Ctl(Of Label)(login, "lb_2").Text)
         Assert.Equal("網址:http://www.vendor.example", Ctl(Of Label)(login, "lb_9").Text)
-        Ctl(Of ComboBox)(login, "cmbDataYear").SelectedIndex = 0
+        ' Signed in with 繁体, the system menu is traditional too.
+        Try
+            Program.Start("SYS01", "", True)
+            Assert.Equal("系統(&S)", Program.Main.MainMenuStrip.Items.Cast(Of ToolStripItem).Last(Function(i) i.Name = "tsmSys").Text)
+        Finally
+            Ctl(Of ComboBox)(login, "cmbDataYear").SelectedIndex = 0
+        End Try
         Assert.Equal("登陆用户：", Ctl(Of Label)(login, "lbUser").Text)
         Assert.Equal("关闭退出", Ctl(Of Button)(login, "btnCancel").Text)
         Assert.Equal("登陆系统", login.Text)

@@ -192,7 +192,8 @@ Public Class ModuleTests
         OpenRow("0001")
         Click("Button5")
         Assert.Equal({"审核", "冻结信用"}, Member(Of ContextMenuStrip)("cmsPop").Items.Cast(Of ToolStripItem).Where(Function(i) i.Visible).Select(Function(i) i.Text))
-        Pop("A")
+        ' The step names no procedure: its message says the step is done.
+        Assert.Equal({"操作已经成功！"}, Pop("A"))
         Assert.Equal("已审核|管理员|SYS01", Scalar("SELECT CONCAT_WS('|', SH_CHKSTATE, SH_NAM1, SH_GH1) FROM Customers WHERE SYSBH=1"))
         Assert.Equal({"已审核", "管理员"}, {Box("TextBox30").Text, Box("TextBox31").Text})
         Assert.Equal("1", Scalar("SELECT COUNT(*) FROM tbsysevent WHERE SHTYP='[处理->审核]' AND SYSBH=1"))
@@ -268,6 +269,8 @@ Public Class ModuleTests
 
     <Fact>
     Public Sub TheLogListsTheRecordsEvents()
+        ' The module's first record.
+        Db.Exec("DELETE FROM Customers")
         Open()
         Fill("乙公司全称", "221")
         Run(Sub() Click("Button1"))

@@ -14,23 +14,25 @@ End Class
 Public Module Program
     Public Main As TestMain
 
-    ' Starts the main window and signs in; Nothing when the sign-in is refused (with its message).
-    Public Function Start(ByVal user As String, Optional ByVal pwd As String = "", Optional ByVal d As Dialogs = Nothing) As TestMain
+    ' Starts the main window and signs in (in 繁体 when traditional); Nothing when the sign-in is
+    ' refused (with its message).
+    Public Function Start(ByVal user As String, Optional ByVal pwd As String = "", Optional ByVal traditional As Boolean = False) As TestMain
         [Stop]()
         Main = New TestMain
         Dim forms = GetType(ufrmMain).Assembly.GetType("RALBETRA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         forms.GetType().GetField("m_ufrmMain", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(forms, Main)
         Main.Show()
         Pump()
-        If Not SignIn(user, pwd) Then Return Nothing
+        If Not SignIn(user, pwd, traditional) Then Return Nothing
         GetType(ufrmMain).GetMethod("AfterLogin", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing)
         Pump()
         Return Main
     End Function
 
-    ' Clicks 确定 on a login form with the user and password typed in.
-    Public Function SignIn(ByVal user As String, ByVal pwd As String) As Boolean
+    ' Clicks 确定 on a login form with the user and password typed in (and 繁体 chosen).
+    Public Function SignIn(ByVal user As String, ByVal pwd As String, Optional ByVal traditional As Boolean = False) As Boolean
         Dim login As New ufrmLogin
+        Ctl(Of ComboBox)(login, "cmbDataYear").SelectedIndex = If(traditional, 1, 0)
         Ctl(Of TextBox)(login, "txtUser").Text = user
         Ctl(Of TextBox)(login, "txtPwd").Text = pwd
         Raise(Ctl(Of Button)(login, "btnSure"), "OnClick", EventArgs.Empty)

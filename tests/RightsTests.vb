@@ -143,6 +143,15 @@ Public Class RightsTests
             Click(frm, "Button5")
         End Using
         Assert.Equal("E201", Db.Scalar("select group_concat(yhgh) from tbsysuser where grpid=5"))
+        ' The only member's 组权限, cleared in the list read again, is saved with 存储.
+        Pick(frm, "系统管理员")
+        Pick(frm, "出纳")
+        users.CurrentCell = users.Rows(0).Cells("ISGRPTRT")
+        users.BeginEdit(False)
+        CType(users.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = False
+        users.EndEdit()
+        Click(frm, "Button6")
+        Assert.Equal(False, Db.Scalar("select isgrptrt from tbsysuser where grpid=5"))
 
         Pick(frm, "系统管理员")
         Ctl(Of DataGridView)(frm, "dgvUser").Rows(0).Cells("tempCheck").Value = True

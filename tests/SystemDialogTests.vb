@@ -108,13 +108,17 @@ Public Class SystemDialogTests
     <Fact>
     Public Sub InitialiseClearsTheTransactionsAfterThePasswordCheck()
         Db.Exec("INSERT INTO tbsysevent (BH, EMPNO) VALUES (0, 'SYS01'); INSERT INTO TBYSFLOW (MODH, SYSH) VALUES (250021, 1); " &
-                "INSERT INTO TBYSFLOWDET (MODH, SYSH) VALUES (250021, 1); INSERT INTO tbsyssmslog (SMSBH, EMPID) VALUES (1, 102)")
-        Const count = "select (select count(*) from tbsysevent) + (select count(*) from TBYSFLOW) + (select count(*) from TBYSFLOWDET) + (select count(*) from tbsyssmslog)"
+                "INSERT INTO TBYSFLOWDET (MODH, SYSH) VALUES (250021, 1); INSERT INTO tbsyssmslog (SMSBH, EMPID) VALUES (1, 102); " &
+                "INSERT INTO TBYSSYSPZ (SYSBH, PZBH, PZZ) VALUES (2, '000001', 'Z'); INSERT INTO TBRSQJD (SYSBH) VALUES (2); INSERT INTO TBCWFKD (SYSBH) VALUES (2)")
+        Const count = "select (select count(*) from tbsysevent) + (select count(*) from TBYSFLOW) + (select count(*) from TBYSFLOWDET) + (select count(*) from tbsyssmslog)" &
+                      " + (select count(*) from TBYSSYSPZ) + (select count(*) from TBRSQJD) + (select count(*) from TBCWFKD)"
+        Dim setup = Db.Scalar("select concat((select count(*) from tbsystyp), '|', (select count(*) from TBSYSTRANT), '|', (select count(*) from tbsysmenusub))")
         Dim before = CLng(Db.Scalar(count))
         Assert.Contains("密码验证错误!", Run("数据初始化", Steps(Sub(f) Click(f, "btnInit")), Dialogs.Yes, Check("x")))
         Assert.Equal(before, CLng(Db.Scalar(count)))
         Assert.Contains("初始化成功！", Run("数据初始化", Steps(Sub(f) Click(f, "btnInit")), Dialogs.Yes, Check("")))
         Assert.Equal(0L, CLng(Db.Scalar(count)))
+        Assert.Equal(setup, Db.Scalar("select concat((select count(*) from tbsystyp), '|', (select count(*) from TBSYSTRANT), '|', (select count(*) from tbsysmenusub))"))
         Assert.Equal("2012.01.01", Db.Scalar("select pval from tbsysparam where pnam='version'"))
         Assert.Equal("管理员", Db.Scalar("select 員工姓名 from employees where 員工編號='SYS01'"))
     End Sub

@@ -146,15 +146,16 @@ Public Module sysUtils
         pubComm1.ExecuteNonQuery()
     End Sub
 
-    ' Runs a processing step's procedure for a record and returns its message ("" when none).
+    ' Runs a processing step's procedure for a record and returns its message (a plain completion
+    ' message when it names no procedure or the procedure leaves its message empty).
     Public Function ExeCheck(ByVal procName As String, ByVal sysbh As String, ByVal strbh As String, Optional ByVal strTmp As String = "") As String
-        If readValue(procName, "").Trim = "" Then Return ""
+        If readValue(procName, "").Trim = "" Then Return readValue("操作已经成功！", ShowTyp)
         Dim outStr As New OleDbParameter("@str", OleDbType.VarChar, 200)
         outStr.Direction = ParameterDirection.Output
         exeProc(procName.Trim, False, New OleDbParameter("@sysbh", OleDbType.BigInt) With {.Value = IIf(sysbh = "", "0", sysbh)}, _
                 New OleDbParameter("@strbh", OleDbType.VarChar, 50) With {.Value = strbh}, _
                 New OleDbParameter("@tmp", OleDbType.VarChar, 50) With {.Value = strTmp}, outStr)
-        Return readValue(outStr.Value, "")
+        Return If(readValue(outStr.Value, "") = "", readValue("操作已经成功！", ShowTyp), readValue(outStr.Value, ""))
     End Function
 
     ' Fills the module's hashtable: every column of its tbsysmenusub row, its tbsysmenuext row,

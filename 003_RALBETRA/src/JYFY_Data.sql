@@ -406,7 +406,10 @@ INSERT INTO groups (sysid, 群組編號, 群組名稱, PREID, ISCK, AVAID, TMPHA
 INSERT INTO TBSYSUSER (GRPID, YHID, YHGH, YHNAM, YHBM, ISUSRTRT, ISGRPTRT) VALUES
   (1, 102, 'SYS01', '管理员', '1', 1, 1);
 
--- Initialise data (ufrmXCsh): clears the transaction data, leaving the setup tables and seeds.
+-- Initialise data (ufrmXCsh): clears the logs and the documents the modules' screens write
+-- (customers, advance receipts, BOM lines, budget subjects with their lines, standards and month
+-- closings, claims and adjustments, loans and settlement slips, petty-cash accounts and books,
+-- notices), leaving the setup tables and seeds.
 DELIMITER $$
 CREATE PROCEDURE spYsinit()
 BEGIN
@@ -414,6 +417,24 @@ BEGIN
   TRUNCATE TABLE TBYSFLOW;
   TRUNCATE TABLE TBYSFLOWDET;
   TRUNCATE TABLE tbsyssmslog;
+  TRUNCATE TABLE Customers;
+  TRUNCATE TABLE CUSTDET1;
+  TRUNCATE TABLE CUSTDET2;
+  TRUNCATE TABLE TBCWFKD;
+  TRUNCATE TABLE TBSYSBOM;
+  TRUNCATE TABLE TBYSSYSKM;
+  TRUNCATE TABLE TBYSSYSXM;
+  TRUNCATE TABLE TBYSSYSBZ;
+  TRUNCATE TABLE TBYSSYSXMJZ_Y;
+  TRUNCATE TABLE tbyssysxmjz;
+  TRUNCATE TABLE TBYSSYSXMTMP;
+  TRUNCATE TABLE TBYSSYSPZ;
+  TRUNCATE TABLE TBYSSYSPZD;
+  TRUNCATE TABLE TBRSQJD;
+  TRUNCATE TABLE TBYSMONEY;
+  TRUNCATE TABLE TBYSDET;
+  TRUNCATE TABLE tbsyssms;
+  TRUNCATE TABLE TBSYSSMSD;
 END$$
 DELIMITER ;
 
@@ -533,13 +554,14 @@ CREATE TABLE CUSTDET2 (
   BH BIGINT, NAM VARCHAR(50), YS VARCHAR(150), CL VARCHAR(150), QZ BOOLEAN, MEMO VARCHAR(150)
 );
 
--- A new number for table pTab: mode 0 the largest pKey + 1; mode n the largest number in the
--- last n characters of pKey + 1, n digits long; over the rows of condition pCond.
+-- A new number for table pTab: mode 0 the largest pKey + 1, from 2 (keys 0 and 1 are no records
+-- to the program's log); mode n the largest number in the last n characters of pKey + 1, n
+-- digits long; over the rows of condition pCond.
 DELIMITER $$
 CREATE PROCEDURE getNumber(IN pTab VARCHAR(20), IN pKey VARCHAR(20), IN pMode INT, IN pCond VARCHAR(500), OUT pNum VARCHAR(20))
 BEGIN
   SET @gnSql = CONCAT('SELECT IFNULL(MAX(', IF(pMode = 0, pKey, CONCAT('CAST(RIGHT(', pKey, ',', pMode, ') AS UNSIGNED)')),
-    '),0)+1 INTO @gnNum FROM ', pTab, ' WHERE ', IF(IFNULL(TRIM(pCond), '') = '', '(1=1)', pCond));
+    '),', IF(pMode = 0, 1, 0), ')+1 INTO @gnNum FROM ', pTab, ' WHERE ', IF(IFNULL(TRIM(pCond), '') = '', '(1=1)', pCond));
   PREPARE gnStmt FROM @gnSql;
   EXECUTE gnStmt;
   DEALLOCATE PREPARE gnStmt;
@@ -869,7 +891,8 @@ INSERT INTO tbsystyp (BH, KIND, VAL, MEMO) VALUES
   ('CJ001', '财务结算', '现金', ''), ('CJ002', '财务结算', '转账支票', ''),
   ('BZ001', '报销摘要', '差旅费', ''), ('BZ002', '报销摘要', '办公用品', ''), ('BZ003', '报销摘要', '业务招待费', ''),
   ('TZ001', '调整摘要', '追加预算', ''), ('TZ002', '调整摘要', '调减预算', ''),
-  ('GS001', '公司名称', '试用单位', ''), ('GS002', '公司地址', '', '');
+  ('GS001', '公司名称', '试用单位', ''), ('GS002', '公司地址', '', ''),
+  ('CK001', '仓库', '总仓库', '');
 
 -- Reports.
 -- The opening budget of the detail report (BudgetDetailForm writes one row; EXP3/DAT07N -2 = any

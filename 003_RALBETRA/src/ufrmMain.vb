@@ -77,6 +77,7 @@ Public Class ufrmMain
             Next
             If top.DropDownItems.Count > 0 Then MenuStrip1.Items.Add(top)
         Next
+        tsmSys.Text = readValue(tsmSys.Text, ShowTyp)
         For Each item As ToolStripMenuItem In tsmSys.DropDownItems
             item.Text = readValue(item.Text, ShowTyp)
         Next

@@ -176,6 +176,7 @@ Public Class ufrmMytrant
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Me.DsMain.Tables(myhashTab("MASTTAB")).GetChanges()
+        Me.BindingContext(Me.DsMain, myhashTab("MASTTAB")).EndCurrentEdit()
         adtMain.Update(Me.DsMain, CType(myhashTab("MASTTAB"), String))
         Me.dgvUser.Refresh()
         Me.dgvUser.Update()
@@ -246,6 +247,7 @@ Public Class ufrmMytrant
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         showCursor(Me)    '显示忙等待Cursor
         Me.DsMain.Tables("tbsysusr").GetChanges()
+        Me.BindingContext(Me.DsMain, "tbsysusr").EndCurrentEdit()
         adpMain.Update(Me.DsMain, "tbsysusr")
         MsgBox(readValue("成功分配成员权限！", ""))
         closeAll(Me)

@@ -48,14 +48,14 @@ Partial Public Class ufrmYssyspz
                 ' Applies only to yearly budgets (period of 4 characters), from July on, when the
                 ' usage rule is 遵守55%原则.
                 If txt1YSQJ.Text.Length = 4 And CInt(txtYUE.Text) > 6 And sysUtils.readValue(txt1SYYZ.Text.Trim, sysUtils.ShowTyp) = sysUtils.readValue("遵守55%原则", sysUtils.ShowTyp) Then
-                    ' A department object matches TYPID on rows with ISQMTH=1, and any other
-                    ' object matches DAT07N on rows without it. Posted rows come from both tables.
+                    ' An object matches DAT07N, the department's or the person's id, on rows with
+                    ' ISQMTH=1 for a department and without it otherwise. Posted rows come from both tables.
                     ' YER is compared as text, for example '202307' to '202312' when the period is
                     ' 2023.
                     If sysUtils.readValue(txt1KHBH.Tag, "") = "T" Then
                         zzjemHasOth = sysUtils.readValue(sysUtils.getFieldValue("(select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXMJZ_Y union all select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXM) A", _
                             "sum(isnull(DAT31,0))", _
-                            "where isnull((case when isnull(ISQMTH,0)=1 then TYPID else -1 end),0)=0" & Val(txt1KHID.Text.Trim) & " and (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and YER>='" & (txt1YSQJ.Text & "07").Replace(" ", "").Replace("'", "''") & "' and YER<='" & (txt1YSQJ.Text & "12").Replace(" ", "").Replace("'", "''") & "'"), "")
+                            "where isnull((case when isnull(ISQMTH,0)=1 then DAT07N else -1 end),0)=0" & Val(txt1KHID.Text.Trim) & " and (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and YER>='" & (txt1YSQJ.Text & "07").Replace(" ", "").Replace("'", "''") & "' and YER<='" & (txt1YSQJ.Text & "12").Replace(" ", "").Replace("'", "''") & "'"), "")
                     Else
                         zzjemHasOth = sysUtils.readValue(sysUtils.getFieldValue("(select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXMJZ_Y union all select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXM) A", _
                             "sum(isnull(DAT31,0))", _
@@ -76,7 +76,7 @@ Partial Public Class ufrmYssyspz
                     If sysUtils.readValue(txt1KHBH.Tag, "") = "T" Then
                         zzjemHasOth = sysUtils.readValue(sysUtils.getFieldValue("(select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXMJZ_Y union all select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXM) A", _
                             "sum(isnull(DAT31,0))", _
-                            "where isnull((case when isnull(ISQMTH,0)=1 then TYPID else -1 end),0)=0" & Val(txt1KHID.Text.Trim) & " and (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and YER='" & (txt1YSQJ.Text & txtYUE.Text).Replace(" ", "").Replace("'", "''") & "' "), "")
+                            "where isnull((case when isnull(ISQMTH,0)=1 then DAT07N else -1 end),0)=0" & Val(txt1KHID.Text.Trim) & " and (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and YER='" & (txt1YSQJ.Text & txtYUE.Text).Replace(" ", "").Replace("'", "''") & "' "), "")
                     Else
                         zzjemHasOth = sysUtils.readValue(sysUtils.getFieldValue("(select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXMJZ_Y union all select ISQMTH,TYPID,DAT07N,EXP3,YER,DAT31 from TBYSSYSXM) A", _
                             "sum(isnull(DAT31,0))", _

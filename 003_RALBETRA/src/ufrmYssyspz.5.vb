@@ -6,7 +6,8 @@ Partial Public Class ufrmYssyspz
 #Region "表格行录入"
     ' Adds the line entered in pnlIns to the detail table tabNam, numbered after the last line: the
     ' subject, the object (E4 'T' a department, 'F' a person), the amount (DFE on a claim, JFE on
-    ' an adjustment), the summary, settlement method, settlement number and note.
+    ' an adjustment), the summary, settlement method, settlement number and note, the period,
+    ' its name and rate, and the line's department, person, company and warehouse.
     Friend Sub insData(ByVal tabNam As String)
         Dim dt As DataTable = edtForm.Mainds.Tables(tabNam)
         Dim row As DataRow = dt.NewRow()
@@ -27,6 +28,21 @@ Partial Public Class ufrmYssyspz
         row("JSFS") = cmb1JSFS.Text.Trim
         row("JSH") = txt1JSH.Text.Trim
         row("SM") = txt1MEMO.Text.Trim
+        row("BB") = cmbBB.Text.Trim
+        row("BBMC") = cmb1BBMC.Text.Trim
+        row("HL") = Val(cmb1HL.Text)
+        row("BMID") = Val(txt1BMID.Text)
+        row("BMBH") = txt1BMBH.Text.Trim
+        row("BMMC") = txt1BMMC.Text.Trim
+        row("EMPID") = Val(txt1EMPID.Text)
+        row("EMPNO") = txt1EMPNO.Text.Trim
+        row("EMPNAM") = txt1EMPNAM.Text.Trim
+        row("GSID") = Val(txt1GSID.Text)
+        row("GSBH") = txt1GSBH.Text.Trim
+        row("GSJC") = txt1GSMC.Text.Trim
+        row("CKID") = Val(txt1CKID.Text)
+        row("CKBH") = txt1CKBH.Text.Trim
+        row("CKJC") = txt1CKMC.Text.Trim
         dt.Rows.Add(row)
     End Sub
 
@@ -96,6 +112,57 @@ Partial Public Class ufrmYssyspz
         txt1YSJE.Text = "0"
         txt1YGZE.Text = "0"
         txt1SYYS.Text = "0"
+    End Sub
+
+    ' The line's department, person, company, warehouse and material (boxes hidden in the panel):
+    ' a double click, or Enter in a code box, picks; a changed code clears its id and name.
+    Private Sub txt1BMBH_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1BMBH.DoubleClick, txt1BMMC.DoubleClick
+        pickDept(txt1BMBH, txt1BMMC, txt1BMID)
+    End Sub
+
+    Private Sub txt1EMPNO_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1EMPNO.DoubleClick
+        pickRow("employees", "員工編號 编号,員工姓名 名称,部門 部门,職務 职务,SYSBH", "(部門<>N'away') and (zzzt=N'在职')", txt1EMPNO, txt1EMPNAM, txt1EMPID, Me.Tag)
+    End Sub
+
+    Private Sub txt1GSBH_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1GSBH.DoubleClick
+        pickRow("tbsystyp", "BH 编号,VAL 名称,0 SYSBH", "(KIND=N'公司名称')", txt1GSBH, txt1GSMC, txt1GSID, Me.Tag)
+    End Sub
+
+    Private Sub txt1CKBH_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1CKBH.DoubleClick, txt1CKMC.DoubleClick
+        pickRow("tbsystyp", "BH 编号,VAL 名称,0 SYSBH", "(KIND=N'仓库')", txt1CKBH, txt1CKMC, txt1CKID, Me.Tag)
+    End Sub
+
+    Private Sub txt1WLNO_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1WLNO.DoubleClick
+        pickRow("products", "料品編號 编号,料品名稱 名称,產品類型 产品类型,sysbh SYSBH", "", txt1WLNO, txt1WLNAM, txt1WLID, Me.Tag)
+    End Sub
+
+    Private Sub txt1GSBH_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txt1GSBH.KeyDown
+        If e.KeyCode = Keys.Enter Then txt1GSBH_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub txt1WLNO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txt1WLNO.KeyDown
+        If e.KeyCode = Keys.Enter Then txt1WLNO_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub txt1EMPNO_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt1EMPNO.TextChanged
+        txt1EMPNAM.Text = ""
+        txt1EMPID.Text = "0"
+    End Sub
+
+    Private Sub txt1GSBH_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt1GSBH.TextChanged
+        txt1GSMC.Text = ""
+        txt1GSID.Text = "0"
+    End Sub
+
+    ' The line's department or person is the budget object's (E4 'T' a department, 'F' a person).
+    Private Sub txt1KHID_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt1KHID.TextChanged
+        Dim kind As String = IIf(Val(txt1KHID.Text) = 0, "", readValue(txt1KHBH.Tag, ""))
+        txt1BMBH.Text = IIf(kind = "T", txt1KHBH.Text, "")
+        txt1BMMC.Text = IIf(kind = "T", txt1KHMC.Text, "")
+        txt1BMID.Text = IIf(kind = "T", txt1KHID.Text, "0")
+        txt1EMPNO.Text = IIf(kind = "F", txt1KHBH.Text, "")
+        txt1EMPNAM.Text = IIf(kind = "F", txt1KHMC.Text, "")
+        txt1EMPID.Text = IIf(kind = "F", txt1KHID.Text, "0")
     End Sub
 
     ' Amounts take digits, one decimal point and one minus sign: ufrmBill's filter.
@@ -247,6 +314,39 @@ Partial Public Class ufrmYssyspz
             code.Text = row.Cells("编号").Value.ToString
             code.Tag = row.Cells("部门对象").Value.ToString
             nam.Text = row.Cells("预算对象").Value.ToString
+            id.Text = row.Cells("SYSBH").Value.ToString
+        Next
+    End Sub
+
+    ' Picks a department of the department tree (ufrmTreedlg, as the loan screen's) into the code,
+    ' name and id boxes; closed without a choice, they are emptied.
+    Friend Shared Sub pickDept(ByVal code As TextBox, ByVal nam As TextBox, ByVal id As TextBox)
+        pubStrTmp1 = "" : pubStrTmp2 = "" : pubStrTmp3 = "vdepartments"
+        Call New ufrmTreedlg().ShowDialog()
+        code.Text = pubStrTmp1
+        nam.Text = IIf(pubStrTmp1 = "", "", pubStrTmp3)
+        id.Text = IIf(pubStrTmp1 = "", "0", pubStrTmp2)
+    End Sub
+
+    ' Picks a row of a list (columns 编号, 名称, ..., SYSBH) into the code, name and id boxes; closed
+    ' without a choice, they are emptied.
+    Friend Shared Sub pickRow(ByVal table As String, ByVal fields As String, ByVal where As String, ByVal code As TextBox, ByVal nam As TextBox, ByVal id As TextBox, ByVal modTag As Object)
+        Dim frm As New ufrmShowtip
+        frm.thisCheck = False
+        frm.thisImport = True
+        frm.thisCondition = True
+        frm.thisFilter = ""
+        frm.thisSql(fields, where, " order by 1") = table
+        frm.Tag = modTag
+        pubTempHash2.Clear()
+        frm.ShowDialog()
+        code.Text = ""
+        nam.Text = ""
+        id.Text = "0"
+        For i As Integer = 1 To pubTempHash2.Count
+            Dim row As DataGridViewRow = pubTempHash2(i)
+            code.Text = row.Cells("编号").Value.ToString
+            nam.Text = row.Cells("名称").Value.ToString
             id.Text = row.Cells("SYSBH").Value.ToString
         Next
     End Sub

@@ -6,7 +6,8 @@ Partial Public Class ufrmYssystz
 #Region "表格行录入"
     ' Adds the line entered in pnlIns to the detail table tabNam, numbered after the last line: the
     ' subject, the object (E4 'T' a department, 'F' a person), the amount (DFE on a claim, JFE on
-    ' an adjustment), the summary, settlement method, settlement number and note.
+    ' an adjustment), the summary, settlement method, settlement number and note, the period,
+    ' its name and rate, and the line's department, person, company and warehouse.
     Friend Sub insData(ByVal tabNam As String)
         Dim dt As DataTable = edtForm.Mainds.Tables(tabNam)
         Dim row As DataRow = dt.NewRow()
@@ -27,6 +28,21 @@ Partial Public Class ufrmYssystz
         row("JSFS") = cmb1JSFS.Text.Trim
         row("JSH") = txt1JSH.Text.Trim
         row("SM") = txt1MEMO.Text.Trim
+        row("BB") = cmbBB.Text.Trim
+        row("BBMC") = cmb1BBMC.Text.Trim
+        row("HL") = Val(cmb1HL.Text)
+        row("BMID") = Val(txt1BMID.Text)
+        row("BMBH") = txt1BMBH.Text.Trim
+        row("BMMC") = txt1BMMC.Text.Trim
+        row("EMPID") = Val(txt1EMPID.Text)
+        row("EMPNO") = txt1EMPNO.Text.Trim
+        row("EMPNAM") = txt1EMPNAM.Text.Trim
+        row("GSID") = Val(txt1GSID.Text)
+        row("GSBH") = txt1GSBH.Text.Trim
+        row("GSJC") = txt1GSMC.Text.Trim
+        row("CKID") = Val(txt1CKID.Text)
+        row("CKBH") = txt1CKBH.Text.Trim
+        row("CKJC") = txt1CKMC.Text.Trim
         dt.Rows.Add(row)
     End Sub
 
@@ -96,6 +112,46 @@ Partial Public Class ufrmYssystz
         txt1YSJE.Text = "0"
         txt1YGZE.Text = "0"
         txt1SYYS.Text = "0"
+    End Sub
+
+    ' The line's department, person, company, warehouse and material (boxes hidden in the panel):
+    ' a double click, or Enter in a code box, picks; a changed code clears its id and name.
+    Private Sub txt1BMBH_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1BMBH.DoubleClick, txt1BMMC.DoubleClick
+        ufrmYssyspz.pickDept(txt1BMBH, txt1BMMC, txt1BMID)
+    End Sub
+
+    Private Sub txt1EMPNO_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1EMPNO.DoubleClick
+        ufrmYssyspz.pickRow("employees", "員工編號 编号,員工姓名 名称,部門 部门,職務 职务,SYSBH", "(部門<>N'away') and (zzzt=N'在职')", txt1EMPNO, txt1EMPNAM, txt1EMPID, Me.Tag)
+    End Sub
+
+    Private Sub txt1GSBH_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1GSBH.DoubleClick
+        ufrmYssyspz.pickRow("tbsystyp", "BH 编号,VAL 名称,0 SYSBH", "(KIND=N'公司名称')", txt1GSBH, txt1GSMC, txt1GSID, Me.Tag)
+    End Sub
+
+    Private Sub txt1CKBH_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1CKBH.DoubleClick, txt1CKMC.DoubleClick
+        ufrmYssyspz.pickRow("tbsystyp", "BH 编号,VAL 名称,0 SYSBH", "(KIND=N'仓库')", txt1CKBH, txt1CKMC, txt1CKID, Me.Tag)
+    End Sub
+
+    Private Sub txt1WLNO_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txt1WLNO.DoubleClick
+        ufrmYssyspz.pickRow("products", "料品編號 编号,料品名稱 名称,產品類型 产品类型,sysbh SYSBH", "", txt1WLNO, txt1WLNAM, txt1WLID, Me.Tag)
+    End Sub
+
+    Private Sub txt1GSBH_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txt1GSBH.KeyDown
+        If e.KeyCode = Keys.Enter Then txt1GSBH_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub txt1WLNO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txt1WLNO.KeyDown
+        If e.KeyCode = Keys.Enter Then txt1WLNO_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub txt1EMPNO_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt1EMPNO.TextChanged
+        txt1EMPNAM.Text = ""
+        txt1EMPID.Text = "0"
+    End Sub
+
+    Private Sub txt1GSBH_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt1GSBH.TextChanged
+        txt1GSMC.Text = ""
+        txt1GSID.Text = "0"
     End Sub
 
     ' Amounts take digits, one decimal point and one minus sign: ufrmBill's filter.
