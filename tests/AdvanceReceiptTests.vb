@@ -96,6 +96,12 @@ Public Class AdvanceReceiptTests
         Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
         Pop("A")
         Assert.Equal("客户|1|USD|100.0000|625.0000|已审核", Scalar("SELECT CONCAT_WS('|', HSLB, HSID, BB, WBJE, BBJE, SHZT) FROM TBCWFKD"))
+        ' Confirmed, the advance is the customer's remaining balance in the next receipt's picker.
+        Pop("B")
+        Click("btnAdd")
+        Kind("客户")
+        Run(Sub() Raise(Box("txtHSNAM"), "OnDoubleClick", EventArgs.Empty), Pick("编号", "0001"))
+        Assert.Equal(100.0, Val(Box("txtTZJE").Text))
     End Sub
 
     <Fact>
@@ -141,6 +147,18 @@ Public Class AdvanceReceiptTests
         Assert.Equal("M01:桌面板:1.00000,M02:螺丝:8.00000", Scalar("SELECT GROUP_CONCAT(CONCAT_WS(':', BH, NAM, NUM) ORDER BY BH) FROM vTbsysbom_ WHERE PID=1 AND GRPUSRID=1"))
         Assert.Equal({"确定要删除？", "操作违规:删除操作未能完成!"}, Run(Sub() Click("Button2"), Dialogs.Yes))
         Assert.Equal("1|2", Scalar("SELECT CONCAT_WS('|', (SELECT COUNT(*) FROM products WHERE SYSBH=1), (SELECT COUNT(*) FROM vTbsysbom_))"))
+        ' A line's quantity typed anew and another line deleted are saved.
+        Dim lines = Ctl(Of DataGridView)(frm, "dgvMain")
+        lines.CurrentCell = lines.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("BH").Value) = "M02").Cells("NUM")
+        lines.BeginEdit(True)
+        lines.EditingControl.Text = "6"
+        lines.EndEdit()
+        Dim m01 = lines.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("BH").Value) = "M01")
+        lines.CurrentCell = m01.Cells("BH")
+        m01.Selected = True
+        lines.GetType.GetMethod("ProcessDeleteKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lines, {Keys.Delete})
+        Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
+        Assert.Equal("M02:6.00000:8.00000", Scalar("SELECT GROUP_CONCAT(CONCAT_WS(':', BH, NUM, NUMP38)) FROM vTbsysbom_"))
     End Sub
 
     <Fact>

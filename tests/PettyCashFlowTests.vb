@@ -121,7 +121,8 @@ Public Class PettyCashFlowTests
                                                    Raise(Ctl(Of Button)(f, "Button1"), "OnClick", EventArgs.Empty)
                                                    f.Close()
                                                End Sub)))
-        Assert.Equal({"0|0", "100|0", "100|0"}, Values("dgvView", "DAT11234", "DAT21234"))
+        ' The cashier's account takes the 300 in.
+        Assert.Equal({"300|0", "100|0", "100|0"}, Values("dgvView", "DAT11234", "DAT21234"))
         Open("出纳账簿")
         ClickRow("张三")
         Assert.Equal({"300|0|600"}, Values("dgvJSD", "收", "支", "抵"))

@@ -178,6 +178,20 @@ Public Class PettyCashTests
     End Sub
 
     <Fact>
+    Public Sub TheCashierAccountTakesItsWithdrawalsInAndTheClaimsTheSlipsPayOut()
+        Db.Exec("INSERT INTO TBYSMONEY (YER, BMID, BMNAM, EMPID, EMPNAM, HSTYP, HSTYPNAM, E3, E3ITEM) VALUES ('201407', 1, N'管理部', 202, N'李四', 'A', N'出纳备用金账户', 2, 2)")
+        Db.Exec("INSERT INTO TBRSQJD (SYSBH, YER, DJNO, DAT, EMPID, ISJ, FK, DG, CFGH, LEFTDAY, CFNAM, SHZT, SHJG) VALUES " &
+                "(2, '201407', 'JK14070002', '2014-07-01', 202, 1000, 0, 0, 0, 0, N'出纳备用金提款', N'已审核', 0), " &
+                "(3, '201407', 'JS14070001', '2014-07-30', 201, 100, 150, 0, 1, 1, N'报销结算单', N'已审核', 1)")
+        Open("出纳账簿")
+        ' 月初借款余额 = 月初提款余额 0 + 本月提款 1000 - 本月支付报销款 150; the 100 repaid comes in.
+        ClickRow(Grid("dgvView"), "EMPNAM", "李四")
+        Assert.Equal("850|1000|100|950|150", Values(Grid("dgvView"), "DAT11", "DAT12", "DAT13", "DAT11234", "DAT23")(0))
+        Assert.Equal({"100|150|0"}, Values(Grid("dgvJSD"), "收", "支", "抵"))
+        Assert.Equal({"1000|0|1000"}, Values(Grid("dgvJKD"), "借", "还", "余额"))
+    End Sub
+
+    <Fact>
     Public Sub PrintPreviewsTheChosenListWithTheAccounts()
         Open("还款结算")
         Run(Sub() Click(frm, "Button4"), Loaded(Sub(f)

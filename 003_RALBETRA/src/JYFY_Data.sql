@@ -1192,46 +1192,53 @@ CREATE TABLE TBYSMONEY (
 
 -- What moves an employee's petty cash, by month YER: approved loans (JK), approved settlement
 -- slips (HK repaid, DK a claim set against the loan, ZF a claim paid) and approved claims that
--- need settling (BX).
+-- need settling (BX); KD 'J' a loan, 'S' a slip, 'B' a claim.
 CREATE VIEW vTbysmove AS
-SELECT EMPID, YER, DAT, DJNO, CFNAM ZY, IFNULL(ISJ, 0) JK, 0 HK, 0 DK, 0 BX, 0 ZF FROM TBRSQJD
+SELECT EMPID, YER, DAT, DJNO, CFNAM ZY, IFNULL(ISJ, 0) JK, 0 HK, 0 DK, 0 BX, 0 ZF, 'J' KD FROM TBRSQJD
 WHERE IFNULL(LEFTDAY, 0) <> 1 AND SHZT = '已审核'
 UNION ALL
-SELECT EMPID, YER, DAT, DJNO, CFNAM, 0, IFNULL(ISJ, 0), IFNULL(DG, 0), 0, IFNULL(FK, 0) FROM TBRSQJD
+SELECT EMPID, YER, DAT, DJNO, CFNAM, 0, IFNULL(ISJ, 0), IFNULL(DG, 0), 0, IFNULL(FK, 0), 'S' FROM TBRSQJD
 WHERE LEFTDAY = 1 AND SHZT = '已审核'
 UNION ALL
-SELECT p.EXP01, p.MONQJ, p.PZRQ, p.PZBH, '费用报销单', 0, 0, 0, IFNULL((SELECT SUM(d.DFE) FROM TBYSSYSPZD d WHERE d.BH = p.SYSBH), 0), 0
+SELECT p.EXP01, p.MONQJ, p.PZRQ, p.PZBH, '费用报销单', 0, 0, 0, IFNULL((SELECT SUM(d.DFE) FROM TBYSSYSPZD d WHERE d.BH = p.SYSBH), 0), 0, 'B'
 FROM TBYSSYSPZ p WHERE p.PZZ = 'Z' AND p.JSFS = '需要还款结算' AND p.SHZT = '已审核';
 
 -- The accounts with their balances in their month: loans DAT11 at the month's start, DAT12
 -- lent, DAT13 repaid, DAT14 set against claims, DAT11234 left; DAT15..DAT15678 the same from
 -- the year's start; claims DAT21..DAT21234 (start, claimed, paid, set against loans, unpaid) and
--- DAT25..DAT25678 for the year.
+-- DAT25..DAT25678 for the year. The cashier's account [A] (the screens' hints) has its
+-- withdrawals (its loans, 出纳备用金提款) as DAT12 and takes every account's slips: their
+-- repayments come in (DAT13) and the claims they pay go out (DAT23); its DAT11 is the balance
+-- before the month + the month's withdrawals - the claims paid in it, DAT11234 that + the
+-- month's repayments. Loans and claims name no account: a holder's accounts share them.
 CREATE VIEW vTbysmoneyye1 AS
 SELECT m.BMNAM, m.EMPNAM, m.HSTYPNAM, m.YER,
-  SUM(CASE WHEN v.YER < m.YER THEN v.JK - v.HK - v.DK ELSE 0 END) DAT11,
+  SUM(CASE WHEN v.YER < m.YER THEN v.LB WHEN v.YER = m.YER THEN v.LM ELSE 0 END) DAT11,
   SUM(CASE WHEN v.YER = m.YER THEN v.JK ELSE 0 END) DAT12,
   SUM(CASE WHEN v.YER = m.YER THEN v.HK ELSE 0 END) DAT13,
   SUM(CASE WHEN v.YER = m.YER THEN v.DK ELSE 0 END) DAT14,
-  SUM(CASE WHEN v.YER <= m.YER THEN v.JK - v.HK - v.DK ELSE 0 END) DAT11234,
-  SUM(CASE WHEN v.YER < CONCAT(LEFT(m.YER, 4), '01') THEN v.JK - v.HK - v.DK ELSE 0 END) DAT15,
+  SUM(CASE WHEN v.YER <= m.YER THEN v.LB ELSE 0 END) DAT11234,
+  SUM(CASE WHEN v.YER < CONCAT(LEFT(m.YER, 4), '01') THEN v.LB ELSE 0 END) DAT15,
   SUM(CASE WHEN v.YER BETWEEN CONCAT(LEFT(m.YER, 4), '01') AND m.YER THEN v.JK ELSE 0 END) DAT16,
   SUM(CASE WHEN v.YER BETWEEN CONCAT(LEFT(m.YER, 4), '01') AND m.YER THEN v.HK ELSE 0 END) DAT17,
   SUM(CASE WHEN v.YER BETWEEN CONCAT(LEFT(m.YER, 4), '01') AND m.YER THEN v.DK ELSE 0 END) DAT18,
-  SUM(CASE WHEN v.YER <= m.YER THEN v.JK - v.HK - v.DK ELSE 0 END) DAT15678,
-  SUM(CASE WHEN v.YER < m.YER THEN v.BX - v.ZF - v.DK ELSE 0 END) DAT21,
+  SUM(CASE WHEN v.YER <= m.YER THEN v.LB ELSE 0 END) DAT15678,
+  SUM(CASE WHEN v.YER < m.YER THEN v.UB ELSE 0 END) DAT21,
   SUM(CASE WHEN v.YER = m.YER THEN v.BX ELSE 0 END) DAT22,
   SUM(CASE WHEN v.YER = m.YER THEN v.ZF ELSE 0 END) DAT23,
   SUM(CASE WHEN v.YER = m.YER THEN v.DK ELSE 0 END) DAT24,
-  SUM(CASE WHEN v.YER <= m.YER THEN v.BX - v.ZF - v.DK ELSE 0 END) DAT21234,
-  SUM(CASE WHEN v.YER < CONCAT(LEFT(m.YER, 4), '01') THEN v.BX - v.ZF - v.DK ELSE 0 END) DAT25,
+  SUM(CASE WHEN v.YER <= m.YER THEN v.UB ELSE 0 END) DAT21234,
+  SUM(CASE WHEN v.YER < CONCAT(LEFT(m.YER, 4), '01') THEN v.UB ELSE 0 END) DAT25,
   SUM(CASE WHEN v.YER BETWEEN CONCAT(LEFT(m.YER, 4), '01') AND m.YER THEN v.BX ELSE 0 END) DAT26,
   SUM(CASE WHEN v.YER BETWEEN CONCAT(LEFT(m.YER, 4), '01') AND m.YER THEN v.ZF ELSE 0 END) DAT27,
   SUM(CASE WHEN v.YER BETWEEN CONCAT(LEFT(m.YER, 4), '01') AND m.YER THEN v.DK ELSE 0 END) DAT28,
-  SUM(CASE WHEN v.YER <= m.YER THEN v.BX - v.ZF - v.DK ELSE 0 END) DAT25678,
+  SUM(CASE WHEN v.YER <= m.YER THEN v.UB ELSE 0 END) DAT25678,
   m.DAT31, m.DAT32, m.DAT33, m.DAT34, m.DAT35, m.DAT36, m.DAT37, m.DAT38, m.FREOK,
   m.ITEMID, m.BMID, m.EMPID, m.HSTYP, m.PYER, m.NYER, m.N, m.Y, m.E1, m.E2, m.E3, m.E4, m.E5, m.E3ITEM
-FROM TBYSMONEY m LEFT JOIN vTbysmove v ON v.EMPID = m.EMPID
+FROM TBYSMONEY m LEFT JOIN (SELECT a.ITEMID, v.YER, v.JK, v.HK, IF(a.HSTYP = 'A', 0, v.DK) DK, v.BX, v.ZF,
+    IF(a.HSTYP = 'A', v.JK + v.HK - v.ZF, v.JK - v.HK - v.DK) LB, IF(a.HSTYP = 'A', v.JK - v.ZF, 0) LM,
+    IF(a.HSTYP = 'A', v.BX, v.BX - v.ZF - v.DK) UB
+  FROM TBYSMONEY a JOIN vTbysmove v ON v.EMPID = a.EMPID OR (a.HSTYP = 'A' AND v.KD = 'S')) v ON v.ITEMID = m.ITEMID
 GROUP BY m.ITEMID;
 
 -- The open accounts of the current month (tbcwparam ysnownian + ysnowyue).
@@ -1440,13 +1447,24 @@ INSERT INTO tbsysmenusub (BH, DIRBH, MODNAM, MASTTAB, MASTKEY, MASTKEYSTR, MGRDT
   HJ1_HJNAM, HJ1_CZNAM, HJ1_CZNAM_F, HJ1_KSZT, HJ1_JSZT, HJ1_FDZT, HJ1_COND, HJ1_COND_F,
   HJ1_INSSTAFIED, HJ1_INSNAMFIED, HJ1_INSGHFIED, HJ1_INSDATFIED, HJ1_XGLIMIT, HJ1_DELLIMIT,
   HJ2_HJNAM, HJ2_CZNAM, HJ2_CZNAM_F, HJ2_KSZT, HJ2_JSZT, HJ2_FDZT, HJ2_COND, HJ2_COND_F,
-  HJ2_INSSTAFIED, HJ2_INSNAMFIED, HJ2_INSGHFIED, HJ2_INSDATFIED) VALUES
+  HJ2_INSSTAFIED, HJ2_INSNAMFIED, HJ2_INSGHFIED, HJ2_INSDATFIED, HJ2_PROC, HJ2_PROC_F) VALUES
   (110200, 10, '预收单', 'TBCWFKD', 'SYSBH', 'BH', 'TBCWFKD', 'SYSBH', 'RZRQ', '(1=1)',
   1, 0, 'BH', '(DB=2)', 'BH', 'HSNAM', 'YFLB', 'MEMO', 'vTbcwysye',
   '审核', '审核', '反审核', '未审核', '已审核', '未审核', 'SHZT<>N''已审核''', 'SHZT=N''已审核'' and QRZT<>N''已确认''',
   'SHZT', 'SHNAM', 'SHGH', 'SHDAT', 'SHZT=N''已审核''', 'SHZT=N''已审核''',
   '确认', '确认', '反确认', '未确认', '已确认', '未确认', 'SHZT=N''已审核'' and QRZT<>N''已确认''', 'QRZT=N''已确认''',
-  'QRZT', 'QRNAM', 'QRGH', 'QRDAT');
+  'QRZT', 'QRNAM', 'QRGH', 'QRDAT', 'spCwysYfke', 'spCwysYfke');
+
+-- Confirming an advance receipt (确认) or undoing it keeps its customer's remaining confirmed
+-- advances, as vTbcwysye computes them, in Customers.YFKE (the receipt's customer picker shows it).
+DELIMITER $$
+CREATE PROCEDURE spCwysYfke(IN pSysbh BIGINT, IN pStrbh VARCHAR(50), IN pTmp VARCHAR(50), OUT pStr VARCHAR(200))
+BEGIN
+  UPDATE Customers c SET c.YFKE = (SELECT IFNULL(SUM(y.YFKE), 0) FROM vTbcwysye y WHERE y.HSLB = '客户' AND y.HSID = c.SYSBH)
+  WHERE c.SYSBH = (SELECT HSID FROM TBCWFKD WHERE SYSBH = pSysbh AND HSLB = '客户');
+  SET pStr = '';
+END$$
+DELIMITER ;
 
 INSERT INTO tbsysmenusub (BH, DIRBH, MODNAM, MASTTAB, MASTKEY, MASTKEYSTR, MGRDTAB, CODENAM, MASTDAT, DEFWHERE,
   AUTOBH, MODBH, ZD1, ZD2, ZD3, ZD4, DETTAB1, DGRDDET1, DETKEY1, TAB1_ACT) VALUES
