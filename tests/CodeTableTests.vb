@@ -36,6 +36,19 @@ Public Class CodeTableTests
             Raise(Ctl(Of Button)(frm, "Button2"), "OnClick", EventArgs.Empty)
         End Using
         Assert.Equal(0L, Db.Scalar("SELECT COUNT(*) FROM tbsystyp WHERE BH='KL003'"))
+        ' Codes typed into the new row one after the other are saved; one without its 编号 gets
+        ' the screen's message and is not saved.
+        For Each code In {"ZZ001", "ZZ002"}
+            TypeCell(grid, grid.NewRowIndex, 0, code)
+            TypeCell(grid, grid.CurrentRow.Index, "colVAL", "值" & code)
+            TypeCell(grid, grid.CurrentRow.Index, "MEMODataGridViewTextBoxColumn", "注" & code)
+            Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)
+        Next
+        Assert.Equal("ZZ001|值ZZ001|注ZZ001,ZZ002|值ZZ002|注ZZ002", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', BH, VAL, MEMO) ORDER BY BH) FROM tbsystyp WHERE BH LIKE 'ZZ%'"))
+        Dim count = Db.Scalar("SELECT COUNT(*) FROM tbsystyp")
+        Assert.Equal({"错误:第一列[编号]是必填列,不能为空!"}, Run(Sub() TypeCell(grid, grid.NewRowIndex, "colVAL", "无编号")))
+        Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)
+        Assert.Equal(count, Db.Scalar("SELECT COUNT(*) FROM tbsystyp"))
     End Sub
 
     ' Clicks a button of the customer screen that opens the editor, with steps run on the editor
@@ -68,11 +81,8 @@ Public Class CodeTableTests
                                                     Dim grid = Ctl(Of DataGridView)(f, "dgvData")
                                                     kinds = Codes(grid)
                                                     title = f.Text
-                                                    Dim typ = CType(grid.DataSource, DataSet).Tables("TBSYSTYP")
-                                                    Dim row = typ.NewRow
-                                                    row("BH") = "LY001"
-                                                    row("VAL") = "展会"
-                                                    typ.Rows.Add(row)
+                                                    TypeCell(grid, grid.NewRowIndex, 0, "LY001")
+                                                    TypeCell(grid, grid.CurrentRow.Index, "colVAL", "展会")
                                                     Raise(Ctl(Of Button)(f, "Button1"), "OnClick", EventArgs.Empty)
                                                 End Sub))
         Assert.Empty(kinds)

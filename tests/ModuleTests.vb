@@ -143,26 +143,27 @@ Public Class ModuleTests
     <Fact>
     Public Sub ContactAndCompetitorRowsAreSavedWithTheCustomerAndDropped()
         Open()
-        OpenRow("0001")
-        ' A contact typed into the grid's new row.
+        Fill("乙公司全称", "221")
+        ' Two contacts and a competitor typed into the new customer's empty grids.
         Dim lxr = Ctl(Of DataGridView)(frm, "dgvLXR")
-        lxr.CurrentCell = lxr.Rows(lxr.Rows.Count - 1).Cells("NAM")
-        lxr.BeginEdit(True)
-        lxr.EditingControl.Text = "钱七"
-        lxr.EndEdit()
-        lxr.CurrentCell = lxr.Rows(0).Cells("NAM")
-        Dim rivals = CType(Ctl(Of DataGridView)(frm, "dgvDS").DataSource, DataSet).Tables("CUSTDET2")
-        Dim rival = rivals.NewRow
-        rival("NAM") = "丁公司"
-        rivals.Rows.Add(rival)
+        For Each nam In {"钱七", "孙八"}
+            TypeCell(lxr, lxr.NewRowIndex, "NAM", nam)
+        Next
+        Member(Of TabControl)("tabDet1").SelectedIndex = 1
+        Dim rivals = Ctl(Of DataGridView)(frm, "dgvDS")
+        Assert.NotEqual(IntPtr.Zero, rivals.Handle)
+        TypeCell(rivals, rivals.NewRowIndex, "NAM", "丁公司")
+        Member(Of TabControl)("tabDet1").SelectedIndex = 0
         Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
-        Assert.Equal("赵六,钱七", Scalar("SELECT GROUP_CONCAT(NAM ORDER BY SYSBH) FROM CUSTDET1 WHERE BH=1"))
-        Assert.Equal("丁公司", Scalar("SELECT GROUP_CONCAT(NAM) FROM CUSTDET2 WHERE BH=1"))
-        ' 删除当前表格行 drops the current row of the contacts tab; the save deletes it.
+        Assert.Equal("钱七,孙八|丁公司|3|1", Scalar("SELECT CONCAT_WS('|', (SELECT GROUP_CONCAT(NAM ORDER BY SYSBH) FROM CUSTDET1 WHERE BH=2), (SELECT GROUP_CONCAT(NAM) FROM CUSTDET2 WHERE BH=2), (SELECT COUNT(*) FROM CUSTDET1), (SELECT COUNT(*) FROM CUSTDET2))"))
+        ' Opened again, the customer shows them; 删除当前表格行 drops the current contact and the
+        ' save deletes it.
+        OpenRow("0002")
+        Assert.Equal({"钱七", "孙八"}, Rows(lxr, "NAM"))
         lxr.CurrentCell = lxr.Rows(0).Cells("NAM")
         Click("btnDelnow")
         Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
-        Assert.Equal("钱七", Scalar("SELECT GROUP_CONCAT(NAM) FROM CUSTDET1"))
+        Assert.Equal("孙八", Scalar("SELECT GROUP_CONCAT(NAM) FROM CUSTDET1 WHERE BH=2"))
     End Sub
 
     <Fact>

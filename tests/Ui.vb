@@ -75,6 +75,15 @@ Public Module Ui
         target.GetType.GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(target, {e})
     End Sub
 
+    ' Types text into a grid's cell as the user does: the cell made current (a cell of the new
+    ' row gives the row the grid adds there), its edit begun with the text and ended.
+    Public Sub TypeCell(grid As DataGridView, row As Integer, col As Object, text As String)
+        grid.CurrentCell = grid.Rows(row).Cells(col)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.EndEdit()
+    End Sub
+
     ' The exception of an answer's steps (Loaded), thrown again by Run.
     Public failure As Exception
 

@@ -380,6 +380,66 @@ Public Module sysUtils
         ExecSQL(strSql, False, Nothing, True, Nothing)
     End Sub
 
+    ' A grid bound to a table takes rows typed into its new row. Mono's grid adds a row of the
+    ' data there only the first time and then loses or doubles what is typed, so here entering
+    ' the new row adds a pending row of the data (one at a time), an ended edit commits its row,
+    ' and a pending row left untyped (or refused) is dropped when the user goes to a row above it
+    ' or leaves the grid.
+    Public Sub typeNewRows(ByVal grid As DataGridView)
+        Dim pending As Func(Of DataRowView) = Function() If(gridData(grid).Count = 0, Nothing, TryCast(gridData(grid).List(gridData(grid).Count - 1), DataRowView))
+        Dim drop As Action = Sub()
+                                 If pending() Is Nothing OrElse Not pending().IsNew Then Return
+                                 grid.CurrentCell = Nothing
+                                 If pending() IsNot Nothing AndAlso pending().IsNew Then pending().CancelEdit()
+                             End Sub
+        AddHandler grid.CellEnter, Sub(sender As Object, e As DataGridViewCellEventArgs)
+                                       If e.RowIndex <> grid.NewRowIndex OrElse grid.Rows(e.RowIndex).DataBoundItem IsNot Nothing Then Return
+                                       grid.AllowUserToAddRows = False
+                                       If pending() Is Nothing OrElse Not pending().IsNew Then gridData(grid).AddNew()
+                                       grid.AllowUserToAddRows = True
+                                       grid.CurrentCell = grid.Rows(grid.NewRowIndex - 1).Cells(e.ColumnIndex)
+                                       grid.Focus()
+                                   End Sub
+        AddHandler grid.MouseDown, Sub(sender As Object, e As MouseEventArgs)
+                                       Dim row As Integer = grid.HitTest(e.X, e.Y).RowIndex
+                                       If row >= 0 AndAlso row < grid.NewRowIndex - 1 Then drop()
+                                   End Sub
+        AddHandler grid.KeyDown, Sub(sender As Object, e As KeyEventArgs)
+                                     If e.KeyCode = Keys.Up Or e.KeyCode = Keys.PageUp Or e.KeyCode = Keys.Home Then drop()
+                                 End Sub
+        AddHandler grid.Leave, Sub(sender As Object, e As EventArgs) drop()
+        ' Tab in the cell being typed moves on to the next cell that takes typing (Mono's editing
+        ' box keeps the key to itself).
+        Dim tabKey As KeyEventHandler = Sub(sender As Object, e As KeyEventArgs)
+                                            If e.KeyCode <> Keys.Tab OrElse e.Modifiers <> Keys.None OrElse grid.CurrentCell Is Nothing Then Return
+                                            Dim col As DataGridViewColumn = grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso Not c.ReadOnly AndAlso c.DisplayIndex > grid.CurrentCell.OwningColumn.DisplayIndex).OrderBy(Function(c) c.DisplayIndex).FirstOrDefault
+                                            If col IsNot Nothing Then grid.CurrentCell = grid.CurrentRow.Cells(col.Index)
+                                        End Sub
+        AddHandler grid.EditingControlShowing, Sub(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+                                                   RemoveHandler e.Control.KeyDown, tabKey
+                                                   AddHandler e.Control.KeyDown, tabKey
+                                               End Sub
+        AddHandler grid.CellEndEdit, Sub(sender As Object, e As DataGridViewCellEventArgs) commitRow(grid)
+    End Sub
+
+    ' Commits the row of the grid's ended edit (Mono's grid shows a committed new row a second
+    ' time, before its new row: that copy goes). Returns what the data refuses (the row stays
+    ' pending), else Nothing.
+    Public Function commitRow(ByVal grid As DataGridView) As Exception
+        If grid.CurrentRow Is Nothing OrElse TypeOf grid.CurrentRow.DataBoundItem IsNot DataRowView Then Return Nothing
+        Try
+            gridData(grid).EndCurrentEdit()
+        Catch ex As Exception
+            Return ex
+        End Try
+        If grid.Rows.Count > gridData(grid).Count + 1 Then grid.Rows.RemoveAt(grid.Rows.Count - 2)
+        Return Nothing
+    End Function
+
+    Private Function gridData(ByVal grid As DataGridView) As CurrencyManager
+        Return CType(grid.BindingContext(grid.DataSource, grid.DataMember), CurrencyManager)
+    End Function
+
     ' Asks where to export a grid: an Excel 2003 file name, "" when cancelled.
     Public Function expFileDialog() As String
         Dim dlg As New SaveFileDialog

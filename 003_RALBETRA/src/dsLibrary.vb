@@ -61,6 +61,8 @@ Partial Public Class dsLibrary
         Public Sub New()
             TableName = "TBSYSTYP"
             AddColumns(Me, New Dictionary(Of String, Type))
+            ' The code is required: its row class reads it without a null check.
+            BHColumn.AllowDBNull = False
         End Sub
 
         Protected Overrides Function CreateInstance() As DataTable

@@ -221,6 +221,7 @@ Partial Public Class ufrmClient
         adpDet2.Fill(DsMain, myhashTab.Item("DETTAB2"))
         dgvDS.DataMember = myhashTab.Item("DETTAB2")
         dgvDS.ContextMenuStrip = cmsMenu
+        typeNewRows(dgvLXR) : typeNewRows(dgvDS)
 
         ComboBox2.SelectedIndex = IIf(ComboBox2.Items.Count > 0, 0, ComboBox2.SelectedIndex)
         ComboBox4.SelectedIndex = IIf(ComboBox4.Items.Count > 0, 0, ComboBox4.SelectedIndex)

@@ -44,6 +44,7 @@ Public Class ufrmType
         dgvData.AllowUserToAddRows = False
         adtMain.Fill(DsLibrary1, "TBSYSTYP")
         dgvData.AllowUserToAddRows = True
+        typeNewRows(dgvData)
         AddHandler DsLibrary1.Tables("TBSYSTYP").RowDeleting, Sub() dgvData.CurrentCell = Nothing
 
         Me.Refresh()
@@ -133,10 +134,11 @@ Public Class ufrmType
         Dim NewID As String = ""
         Dim MaxID As String = ""
         '** 以下就是存储时的编号问题
-        If dgvData.Focused Then
-        Else
-            dgvData.CurrentCell = Nothing
-        End If
+        ' The row of the ended edit is committed before the next number is worked out, as clearing
+        ' the current cell did (Mono's grid goes on using the current cell after this event); a
+        ' row without its 编号 gets the data-error message and is not kept.
+        Dim refused As Exception = commitRow(dgvData)
+        If refused IsNot Nothing Then dgvData_DataError(dgvData, New DataGridViewDataErrorEventArgs(refused, e.ColumnIndex, e.RowIndex, DataGridViewDataErrorContexts.Commit))
 
         ' The default is recomputed after each edit so the next new row gets the next code.
         If LBM <> "" Then
