@@ -149,10 +149,7 @@ Public Class AdvanceReceiptTests
         Assert.Equal("1|2", Scalar("SELECT CONCAT_WS('|', (SELECT COUNT(*) FROM products WHERE SYSBH=1), (SELECT COUNT(*) FROM vTbsysbom_))"))
         ' A line's quantity typed anew and another line deleted are saved.
         Dim lines = Ctl(Of DataGridView)(frm, "dgvMain")
-        lines.CurrentCell = lines.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("BH").Value) = "M02").Cells("NUM")
-        lines.BeginEdit(True)
-        lines.EditingControl.Text = "6"
-        lines.EndEdit()
+        TypeCell(lines, lines.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("BH").Value) = "M02").Index, "NUM", "6")
         Dim m01 = lines.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("BH").Value) = "M01")
         lines.CurrentCell = m01.Cells("BH")
         m01.Selected = True

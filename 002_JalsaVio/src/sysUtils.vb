@@ -149,13 +149,16 @@ Public Module sysUtils
     ' Runs a processing step's procedure for a record and returns its message (a plain completion
     ' message when it names no procedure or the procedure leaves its message empty).
     Public Function ExeCheck(ByVal procName As String, ByVal sysbh As String, ByVal strbh As String, Optional ByVal strTmp As String = "") As String
-        If readValue(procName, "").Trim = "" Then Return readValue("操作已经成功！", ShowTyp)
-        Dim outStr As New OleDbParameter("@str", OleDbType.VarChar, 200)
-        outStr.Direction = ParameterDirection.Output
-        exeProc(procName.Trim, False, New OleDbParameter("@sysbh", OleDbType.BigInt) With {.Value = IIf(sysbh = "", "0", sysbh)}, _
-                New OleDbParameter("@strbh", OleDbType.VarChar, 50) With {.Value = strbh}, _
-                New OleDbParameter("@tmp", OleDbType.VarChar, 50) With {.Value = strTmp}, outStr)
-        Return If(readValue(outStr.Value, "") = "", readValue("操作已经成功！", ShowTyp), readValue(outStr.Value, ""))
+        Dim answer As String = ""
+        If readValue(procName, "").Trim <> "" Then
+            Dim outStr As New OleDbParameter("@str", OleDbType.VarChar, 200)
+            outStr.Direction = ParameterDirection.Output
+            exeProc(procName.Trim, False, New OleDbParameter("@sysbh", OleDbType.BigInt) With {.Value = IIf(sysbh = "", "0", sysbh)}, _
+                    New OleDbParameter("@strbh", OleDbType.VarChar, 50) With {.Value = strbh}, _
+                    New OleDbParameter("@tmp", OleDbType.VarChar, 50) With {.Value = strTmp}, outStr)
+            answer = readValue(outStr.Value, "")
+        End If
+        Return If(answer = "", readValue("操作已经成功！", ShowTyp), answer)
     End Function
 
     ' Fills the module's hashtable: every column of its tbsysmenusub row, its tbsysmenuext row,
@@ -386,16 +389,22 @@ Public Module sysUtils
     ' and a pending row left untyped (or refused) is dropped when the user goes to a row above it
     ' or leaves the grid.
     Public Sub typeNewRows(ByVal grid As DataGridView)
-        Dim pending As Func(Of DataRowView) = Function() If(gridData(grid).Count = 0, Nothing, TryCast(gridData(grid).List(gridData(grid).Count - 1), DataRowView))
+        ' The data's pending row (the last, not yet committed), Nothing when there is none.
+        Dim pending As Func(Of DataRowView) = Function()
+                                                  Dim list As IList = gridData(grid).List
+                                                  Dim row As DataRowView = If(list.Count = 0, Nothing, TryCast(list(list.Count - 1), DataRowView))
+                                                  Return If(row IsNot Nothing AndAlso row.IsNew, row, Nothing)
+                                              End Function
+        ' Ending an edit in the pending row (the current cell cleared) may commit it first.
         Dim drop As Action = Sub()
-                                 If pending() Is Nothing OrElse Not pending().IsNew Then Return
+                                 If pending() Is Nothing Then Return
                                  grid.CurrentCell = Nothing
-                                 If pending() IsNot Nothing AndAlso pending().IsNew Then pending().CancelEdit()
+                                 If pending() IsNot Nothing Then pending().CancelEdit()
                              End Sub
         AddHandler grid.CellEnter, Sub(sender As Object, e As DataGridViewCellEventArgs)
                                        If e.RowIndex <> grid.NewRowIndex OrElse grid.Rows(e.RowIndex).DataBoundItem IsNot Nothing Then Return
                                        grid.AllowUserToAddRows = False
-                                       If pending() Is Nothing OrElse Not pending().IsNew Then gridData(grid).AddNew()
+                                       If pending() Is Nothing Then gridData(grid).AddNew()
                                        grid.AllowUserToAddRows = True
                                        grid.CurrentCell = grid.Rows(grid.NewRowIndex - 1).Cells(e.ColumnIndex)
                                        grid.Focus()
