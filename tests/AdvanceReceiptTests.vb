@@ -102,6 +102,12 @@ Public Class AdvanceReceiptTests
         Kind("客户")
         Run(Sub() Raise(Box("txtHSNAM"), "OnDoubleClick", EventArgs.Empty), Pick("编号", "0001"))
         Assert.Equal(100.0, Val(Box("txtTZJE").Text))
+        Box("txtWBJE").Text = "50"
+        Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
+        ' A double click on the first receipt's row in the list opens it.
+        Dim list = Ctl(Of DataGridView)(frm, "dgvView")
+        DoubleClickCell(list, list.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("WBJE").Value) = "100").Cells("HSNAM"))
+        Assert.Equal({Today.ToString("yyyyMM") & "0001", "100"}, {Box("txtBH").Text, CDec(Box("txtWBJE").Text).ToString("0")})
     End Sub
 
     <Fact>
@@ -136,9 +142,7 @@ Public Class AdvanceReceiptTests
         Open("BOM材料清单")
         Assert.Equal("BOM材料清单", frm.Text)
         Dim grid = Ctl(Of DataGridView)(frm, "dgvView")
-        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("料品編號").Value) = "P01").Cells("料品編號")
-        Raise(grid, "OnDoubleClick", EventArgs.Empty)
-        Pump(100)
+        DoubleClickCell(grid, grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("料品編號").Value) = "P01").Cells("料品名稱"))
         Assert.Empty(AddMaterial("M01", "1"))
         ' The code looks the material up; each line already there is shown, a repeated one refused.
         Assert.Equal({"2"}, AddMaterial("M02", "8"))

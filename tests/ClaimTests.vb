@@ -74,6 +74,7 @@ Public Class ClaimTests
 
     <Fact>
     Public Sub AClaimWithTwoLinesIsSavedApprovedAndPostedIntoTheBudget()
+        Db.Exec("INSERT INTO products (SYSBH, 料品編號, 料品名稱) VALUES (5, 'P1', '钢材')")
         Open()
         Assert.Equal({"000001", "1", "2014", "07", "未审核"}, {Box("txtBH").Text, Box("txtPZXH").Text, Box("txtYER").Text, Box("txtYUE").Text, Box("txtSHZT").Text})
         Run(Sub() Click("btnXbxr"), Pick("工号", "E200"))
@@ -86,9 +87,10 @@ Public Class ClaimTests
         Assert.Equal({"管理部", "1", "10000", "超预算拒绝", "2014年度预算"}, {Box("txt1KHMC").Text, Box("txt1KHID").Text, Box("txt1SYYS").Text, Box("txt1JBR").Text, Box("txt1YSQJ1").Text})
         Box("txt1DF").Text = "1500"
         Box("cmb1ZY").Text = "差旅费"
-        ' The line's period and company, and its department following the department object.
+        ' The line's period, company and material, and its department following the department object.
         CType(Box("cmbBB"), ComboBox).SelectedIndex = 0
         Run(Sub() Raise(Box("txt1GSBH"), "OnDoubleClick", EventArgs.Empty), Pick("编号", "GS001"))
+        Run(Sub() Raise(Box("txt1WLNO"), "OnDoubleClick", EventArgs.Empty), Pick("编号", "P1"))
         Assert.Empty(Run(Sub() Click("btnIns")))
         ' The entry is ready for the next line; 张三's 办公费 is over his 1000 and only warned.
         Assert.Equal({"", "0", ""}, {Box("txt1KMBH").Text, Box("txt1KMID").Text, Box("txt1KHMC").Text})
@@ -96,7 +98,7 @@ Public Class ClaimTests
         Assert.Equal({"0101:管理部:1500", "0102:张三:1201"}, Lines)
         Assert.Equal({"2700.5", "贰仟柒佰元伍角"}, {Box("txtXX").Text, Box("txtDX").Text})
         Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
-        Assert.Equal("N|年度预算|1.0000000000|1|管理部||试用单位,N|年度预算|1.0000000000|0||E200|试用单位", Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', BB, BBMC, HL, BMID, BMMC, EMPNO, GSJC) ORDER BY XC) FROM TBYSSYSPZD"))
+        Assert.Equal("N|年度预算|1.0000000000|1|管理部||试用单位|5|P1|钢材,N|年度预算|1.0000000000|0||E200|试用单位|5|P1|钢材", Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', BB, BBMC, HL, BMID, BMMC, EMPNO, GSJC, LPID, LPBH, LPJC) ORDER BY XC) FROM TBYSSYSPZD"))
         Assert.Equal("000001|Z|1|张三|2", Scalar("SELECT CONCAT_WS('|', PZBH, PZZ, PZXH, EMPNAM, (SELECT COUNT(*) FROM TBYSSYSPZD d WHERE d.BH = p.SYSBH)) FROM TBYSSYSPZ p"))
         ' Unposted, the claim counts against what remains; posting moves it into the budget.
         Assert.Equal("1500.0000", Scalar("SELECT DGZ FROM vtbyssysxmye WHERE SYSBH = 1"))

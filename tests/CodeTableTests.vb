@@ -44,7 +44,13 @@ Public Class CodeTableTests
             TypeCell(grid, grid.CurrentRow.Index, "MEMODataGridViewTextBoxColumn", "注" & code)
             Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)
         Next
-        Assert.Equal("ZZ001|值ZZ001|注ZZ001,ZZ002|值ZZ002|注ZZ002", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', BH, VAL, MEMO) ORDER BY BH) FROM tbsystyp WHERE BH LIKE 'ZZ%'"))
+        ' Down twice from a typed code: the row below is left untyped, then dropped; the code is saved.
+        TypeCell(grid, grid.NewRowIndex, 0, "ZZ003")
+        Raise(grid, "OnKeyDown", New KeyEventArgs(Keys.Down))
+        Raise(grid, "OnKeyDown", New KeyEventArgs(Keys.Down))
+        Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)
+        Assert.DoesNotContain("", Codes(grid))
+        Assert.Equal("ZZ001|值ZZ001|注ZZ001,ZZ002|值ZZ002|注ZZ002,ZZ003", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', BH, VAL, MEMO) ORDER BY BH) FROM tbsystyp WHERE BH LIKE 'ZZ%'"))
         Dim count = Db.Scalar("SELECT COUNT(*) FROM tbsystyp")
         Assert.Equal({"错误:第一列[编号]是必填列,不能为空!"}, Run(Sub() TypeCell(grid, grid.NewRowIndex, "colVAL", "无编号")))
         Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)

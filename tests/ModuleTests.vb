@@ -57,9 +57,7 @@ Public Class ModuleTests
     ' Double-clicks the grid row of the customer with this code.
     Private Sub OpenRow(code As String)
         Dim row = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("客戶編號").Value) = code)
-        Grid.CurrentCell = row.Cells("客戶編號")
-        Raise(Grid, "OnDoubleClick", EventArgs.Empty)
-        Pump(100)
+        DoubleClickCell(Grid, row.Cells("客戶簡稱"))
     End Sub
 
     Private Function Rows(grid As DataGridView, col As String) As String()
@@ -149,6 +147,9 @@ Public Class ModuleTests
         For Each nam In {"钱七", "孙八"}
             TypeCell(lxr, lxr.NewRowIndex, "NAM", nam)
         Next
+        ' Down twice from the last: the row below is left untyped and not kept.
+        Raise(lxr, "OnKeyDown", New KeyEventArgs(Keys.Down))
+        Raise(lxr, "OnKeyDown", New KeyEventArgs(Keys.Down))
         Member(Of TabControl)("tabDet1").SelectedIndex = 1
         Dim rivals = Ctl(Of DataGridView)(frm, "dgvDS")
         Assert.NotEqual(IntPtr.Zero, rivals.Handle)

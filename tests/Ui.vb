@@ -84,6 +84,18 @@ Public Module Ui
         grid.EndEdit()
     End Sub
 
+    ' Double-clicks a grid's cell as the user does: the first click on the cell (which may begin
+    ' its edit), the double click on what then lies under the mouse, the cell's editing box or
+    ' the grid.
+    Public Sub DoubleClickCell(grid As DataGridView, cell As DataGridViewCell)
+        Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, cell.RowIndex, False)
+        Dim pt As New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+        Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, pt.X, pt.Y, 0))
+        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, pt.X, pt.Y, 0))
+        Raise(If(grid.GetChildAtPoint(pt), grid), "OnDoubleClick", EventArgs.Empty)
+        Pump(100)
+    End Sub
+
     ' The exception of an answer's steps (Loaded), thrown again by Run.
     Public failure As Exception
 

@@ -386,8 +386,8 @@ Public Module sysUtils
     ' A grid bound to a table takes rows typed into its new row. Mono's grid adds a row of the
     ' data there only the first time and then loses or doubles what is typed, so here entering
     ' the new row adds a pending row of the data (one at a time), an ended edit commits its row,
-    ' and a pending row left untyped (or refused) is dropped when the user goes to a row above it
-    ' or leaves the grid.
+    ' and a pending row left untyped (or refused) is dropped when the user goes to another row
+    ' (the grid's new row below it too) or leaves the grid.
     Public Sub typeNewRows(ByVal grid As DataGridView)
         ' The data's pending row (the last, not yet committed), Nothing when there is none.
         Dim pending As Func(Of DataRowView) = Function()
@@ -411,10 +411,10 @@ Public Module sysUtils
                                    End Sub
         AddHandler grid.MouseDown, Sub(sender As Object, e As MouseEventArgs)
                                        Dim row As Integer = grid.HitTest(e.X, e.Y).RowIndex
-                                       If row >= 0 AndAlso row < grid.NewRowIndex - 1 Then drop()
+                                       If row >= 0 AndAlso row <> grid.NewRowIndex - 1 Then drop()
                                    End Sub
         AddHandler grid.KeyDown, Sub(sender As Object, e As KeyEventArgs)
-                                     If e.KeyCode = Keys.Up Or e.KeyCode = Keys.PageUp Or e.KeyCode = Keys.Home Then drop()
+                                     If e.KeyCode = Keys.Up Or e.KeyCode = Keys.PageUp Or e.KeyCode = Keys.Home Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown Then drop()
                                  End Sub
         AddHandler grid.Leave, Sub(sender As Object, e As EventArgs) drop()
         ' Tab in the cell being typed moves on to the next cell that takes typing (Mono's editing

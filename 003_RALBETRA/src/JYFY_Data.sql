@@ -624,6 +624,13 @@ INSERT INTO tbsysmenuext (BH, ISFLOW) VALUES (100100, 'N'), (110100, 'N');
 -- The administrator runs both customer steps.
 INSERT INTO tbsysfindyh (BH, GH, XM, FINDNAM, GHID) VALUES (110100, 'SYS01', '管理员', 'A', 102), (110100, 'SYS01', '管理员', 'B', 102);
 
+-- The list's columns, read-only, so that a double click opens the record (the others hidden).
+INSERT INTO TBSYSFORMAT (MODBH, TABNAM, GRDNAM, EMPNO, COLNAM, COLHEAD, COLDISPLAYXH, COLWIDTH, ISREAD) VALUES
+  (110100, 'Customers', 'dgvView', '', '客戶編號', '客户编号', 0, 80, 1), (110100, 'Customers', 'dgvView', '', '客戶簡稱', '客户简称', 1, 100, 1),
+  (110100, 'Customers', 'dgvView', '', '客戶全稱', '客户全称', 2, 160, 1), (110100, 'Customers', 'dgvView', '', '聯絡人', '联络人', 3, 80, 1),
+  (110100, 'Customers', 'dgvView', '', '電話', '电话', 4, 100, 1), (110100, 'Customers', 'dgvView', '', '客戶類別', '客户类别', 5, 70, 1),
+  (110100, 'Customers', 'dgvView', '', 'SH_CHKSTATE', '审核状态', 6, 70, 1), (110100, 'Customers', 'dgvView', '', 'BLSTATE', '信用状态', 7, 70, 1);
+
 -- The customer categories (VAL the code, MEMO its description) and settlement terms the
 -- customer screen lists.
 INSERT INTO tbsystyp (BH, KIND, VAL, MEMO) VALUES
@@ -1475,6 +1482,18 @@ INSERT INTO tbsysmenuext (BH, ISFLOW) VALUES (110200, 'N'), (110300, 'N');
 
 -- The administrator runs both advance-receipt steps.
 INSERT INTO tbsysfindyh (BH, GH, XM, FINDNAM, GHID) VALUES (110200, 'SYS01', '管理员', 'A', 102), (110200, 'SYS01', '管理员', 'B', 102);
+
+-- The lists' columns, read-only, so that a double click opens the record (the others hidden).
+INSERT INTO TBSYSFORMAT (MODBH, TABNAM, GRDNAM, EMPNO, COLNAM, COLHEAD, COLDISPLAYXH, COLWIDTH, ISREAD) VALUES
+  (110200, 'TBCWFKD', 'dgvView', '', 'BH', '单号', 0, 100, 1), (110200, 'TBCWFKD', 'dgvView', '', 'RZRQ', '入帐日期', 1, 90, 1),
+  (110200, 'TBCWFKD', 'dgvView', '', 'HSLB', '核算类别', 2, 70, 1), (110200, 'TBCWFKD', 'dgvView', '', 'HSNAM', '核算项目', 3, 120, 1),
+  (110200, 'TBCWFKD', 'dgvView', '', 'YFLB', '预收分类', 4, 80, 1), (110200, 'TBCWFKD', 'dgvView', '', 'BB', '币别', 5, 50, 1),
+  (110200, 'TBCWFKD', 'dgvView', '', 'WBJE', '预付金额', 6, 90, 1), (110200, 'TBCWFKD', 'dgvView', '', 'BBJE', '本币折算', 7, 90, 1),
+  (110200, 'TBCWFKD', 'dgvView', '', 'SHZT', '审核状态', 8, 70, 1), (110200, 'TBCWFKD', 'dgvView', '', 'QRZT', '确认状态', 9, 70, 1),
+  (110200, 'TBCWFKD', 'dgvView', '', 'MEMO', '备注说明', 10, 150, 1),
+  (110300, 'products', 'dgvView', '', '料品編號', '料品编号', 0, 100, 1), (110300, 'products', 'dgvView', '', '料品名稱', '料品名称', 1, 150, 1),
+  (110300, 'products', 'dgvView', '', '產品類型', '产品类型', 2, 80, 1), (110300, 'products', 'dgvView', '', 'LPGG', '规格', 3, 100, 1),
+  (110300, 'products', 'dgvView', '', '交易單位', '单位', 4, 50, 1);
 
 -- Whom an advance is received from (客户, 部门 through the department tree, 个人) and its kinds.
 INSERT INTO tbsystyp (BH, KIND, VAL, MEMO) VALUES

@@ -43,6 +43,9 @@ Partial Public Class ufrmYssyspz
         row("CKID") = Val(txt1CKID.Text)
         row("CKBH") = txt1CKBH.Text.Trim
         row("CKJC") = txt1CKMC.Text.Trim
+        row("LPID") = Val(txt1WLID.Text)
+        row("LPBH") = txt1WLNO.Text.Trim
+        row("LPJC") = txt1WLNAM.Text.Trim
         dt.Rows.Add(row)
     End Sub
 
