@@ -7,7 +7,7 @@ Partial Public Class ufrmYssyspz
     ' Adds the line entered in pnlIns to the detail table tabNam, numbered after the last line: the
     ' subject, the object (E4 'T' a department, 'F' a person), the amount (DFE on a claim, JFE on
     ' an adjustment), the summary, settlement method, settlement number and note, the period,
-    ' its name and rate, and the line's department, person, company and warehouse.
+    ' its name and rate, and the line's department, person, company, warehouse and material.
     Friend Sub insData(ByVal tabNam As String)
         Dim dt As DataTable = edtForm.Mainds.Tables(tabNam)
         Dim row As DataRow = dt.NewRow()
@@ -279,46 +279,26 @@ Partial Public Class ufrmYssyspz
     ' name and level when given); closed without a choice, they are emptied. The adjustment screen
     ' picks with it too.
     Friend Shared Sub pickSubject(ByVal code As TextBox, ByVal nam As TextBox, ByVal id As TextBox, ByVal fullNam As TextBox, ByVal level As TextBox, ByVal modTag As Object)
-        Dim frm As New ufrmShowtip
-        frm.thisCheck = False
-        frm.thisImport = True
-        frm.thisCondition = True
-        frm.thisFilter = ""
-        frm.thisSql("KMBH 编号,KMMC 预算科目,MEMO 科目全称,TYPNAM 科目类别,TMP5 级别,SYSBH", "(SYSBH NOT IN (select isnull(EXP3,0) from tbyssyskm))", " order by KMBH") = "tbyssyskm"
-        frm.Tag = modTag
-        pubTempHash2.Clear()
-        frm.ShowDialog()
+        Dim row As DataGridViewRow = pickList("tbyssyskm", "KMBH 编号,KMMC 预算科目,MEMO 科目全称,TYPNAM 科目类别,TMP5 级别,SYSBH", "(SYSBH NOT IN (select isnull(EXP3,0) from tbyssyskm))", " order by KMBH", modTag)
         code.Text = ""
-        For i As Integer = 1 To pubTempHash2.Count
-            Dim row As DataGridViewRow = pubTempHash2(i)
-            code.Text = row.Cells("编号").Value.ToString
-            nam.Text = row.Cells("预算科目").Value.ToString
-            If fullNam IsNot Nothing Then fullNam.Text = row.Cells("科目全称").Value.ToString
-            If level IsNot Nothing Then level.Text = Val(readValue(row.Cells("级别").Value, ""))
-            id.Text = row.Cells("SYSBH").Value.ToString
-        Next
+        If row Is Nothing Then Return
+        code.Text = row.Cells("编号").Value.ToString
+        nam.Text = row.Cells("预算科目").Value.ToString
+        If fullNam IsNot Nothing Then fullNam.Text = row.Cells("科目全称").Value.ToString
+        If level IsNot Nothing Then level.Text = Val(readValue(row.Cells("级别").Value, ""))
+        id.Text = row.Cells("SYSBH").Value.ToString
     End Sub
 
     ' Picks a budget object, a department or a person, into the code, name and id boxes; the code's
     ' Tag is 'T' or 'F' as the lines' E4. The adjustment screen picks with it too.
     Friend Shared Sub pickObject(ByVal code As TextBox, ByVal nam As TextBox, ByVal id As TextBox, ByVal modTag As Object)
-        Dim frm As New ufrmShowtip
-        frm.thisCheck = False
-        frm.thisImport = True
-        frm.thisCondition = True
-        frm.thisFilter = ""
-        frm.thisSql("empbh 编号,empmc 预算对象,(case when isnull(xz,'')='部门预算' then 'T' else 'F' end) 部门对象,BMMC 所属部门,empid SYSBH", "", " order by bmid,bmbh,empbh") = "vTbysdeptandemp"
-        frm.Tag = modTag
-        pubTempHash2.Clear()
-        frm.ShowDialog()
+        Dim row As DataGridViewRow = pickList("vTbysdeptandemp", "empbh 编号,empmc 预算对象,(case when isnull(xz,'')='部门预算' then 'T' else 'F' end) 部门对象,BMMC 所属部门,empid SYSBH", "", " order by bmid,bmbh,empbh", modTag)
         code.Text = ""
-        For i As Integer = 1 To pubTempHash2.Count
-            Dim row As DataGridViewRow = pubTempHash2(i)
-            code.Text = row.Cells("编号").Value.ToString
-            code.Tag = row.Cells("部门对象").Value.ToString
-            nam.Text = row.Cells("预算对象").Value.ToString
-            id.Text = row.Cells("SYSBH").Value.ToString
-        Next
+        If row Is Nothing Then Return
+        code.Text = row.Cells("编号").Value.ToString
+        code.Tag = row.Cells("部门对象").Value.ToString
+        nam.Text = row.Cells("预算对象").Value.ToString
+        id.Text = row.Cells("SYSBH").Value.ToString
     End Sub
 
     ' Picks a department of the department tree (ufrmTreedlg, as the loan screen's) into the code,
@@ -334,25 +314,30 @@ Partial Public Class ufrmYssyspz
     ' Picks a row of a list (columns 编号, 名称, ..., SYSBH) into the code, name and id boxes; closed
     ' without a choice, they are emptied.
     Friend Shared Sub pickRow(ByVal table As String, ByVal fields As String, ByVal where As String, ByVal code As TextBox, ByVal nam As TextBox, ByVal id As TextBox, ByVal modTag As Object)
+        Dim row As DataGridViewRow = pickList(table, fields, where, " order by 1", modTag)
+        code.Text = ""
+        nam.Text = ""
+        id.Text = "0"
+        If row Is Nothing Then Return
+        code.Text = row.Cells("编号").Value.ToString
+        nam.Text = row.Cells("名称").Value.ToString
+        id.Text = row.Cells("SYSBH").Value.ToString
+    End Sub
+
+    ' Shows the list picker ufrmShowtip over table (its fields, condition and order) and returns
+    ' the row picked last, Nothing when it is closed without a choice.
+    Private Shared Function pickList(ByVal table As String, ByVal fields As String, ByVal where As String, ByVal order As String, ByVal modTag As Object) As DataGridViewRow
         Dim frm As New ufrmShowtip
         frm.thisCheck = False
         frm.thisImport = True
         frm.thisCondition = True
         frm.thisFilter = ""
-        frm.thisSql(fields, where, " order by 1") = table
+        frm.thisSql(fields, where, order) = table
         frm.Tag = modTag
         pubTempHash2.Clear()
         frm.ShowDialog()
-        code.Text = ""
-        nam.Text = ""
-        id.Text = "0"
-        For i As Integer = 1 To pubTempHash2.Count
-            Dim row As DataGridViewRow = pubTempHash2(i)
-            code.Text = row.Cells("编号").Value.ToString
-            nam.Text = row.Cells("名称").Value.ToString
-            id.Text = row.Cells("SYSBH").Value.ToString
-        Next
-    End Sub
+        Return If(pubTempHash2.Count = 0, Nothing, CType(pubTempHash2(pubTempHash2.Count), DataGridViewRow))
+    End Function
 #End Region
 
 End Class

@@ -7,7 +7,7 @@ Partial Public Class ufrmYssystz
     ' Adds the line entered in pnlIns to the detail table tabNam, numbered after the last line: the
     ' subject, the object (E4 'T' a department, 'F' a person), the amount (DFE on a claim, JFE on
     ' an adjustment), the summary, settlement method, settlement number and note, the period,
-    ' its name and rate, and the line's department, person, company and warehouse.
+    ' its name and rate, and the line's department, person, company, warehouse and material.
     Friend Sub insData(ByVal tabNam As String)
         Dim dt As DataTable = edtForm.Mainds.Tables(tabNam)
         Dim row As DataRow = dt.NewRow()
