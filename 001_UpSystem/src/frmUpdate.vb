@@ -52,6 +52,8 @@ Public Class frmUpdate
             If MessageBox.Show(sysUtils.readValue("即可开始执行升级文件?", sysUtils.ShowTyp), sysUtils.readValue("提醒", sysUtils.ShowTyp), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then
                 Exit Sub
             End If
+        Else
+            Exit Sub
         End If
 StartUpdate:
         Try
@@ -102,6 +104,7 @@ StartUpdate:
                 Application.Exit()
             End If
         End If
+        key1.Close()
     End Sub
 
 
