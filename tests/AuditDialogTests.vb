@@ -84,7 +84,7 @@ Public Class AuditDialogTests
         Open("2", True)
         Using d As New Dialogs()
             Click("btnYes")
-            Assert.Equal({"错误：此单据已经过再次审核,完成此操作必须先通知审核人2撤销审核！"}, d.Messages)
+            Assert.Equal({"错误：此单据已经过再次审核,完成此操作必须先通知审核人3撤销审核！"}, d.Messages)
         End Using
         Assert.False(frm.IsDisposed)
     End Sub

@@ -114,7 +114,7 @@ Public Class ufrmAuditDlg
                 End If
                 ' Takes the name of whichever of CHK_A, CHK_B or CHK_C equals CHK, tested in that
                 ' order, and is empty when none match.
-                pubStrTmp1 = readValue(getFieldValue("TBYSFLOW", "CASE WHEN (ISNULL(CHK,0)=ISNULL(CHK_A,0)) THEN CHK_A_NAM WHEN (ISNULL(CHK,0)=ISNULL(CHK_B,0)) THEN CHK_B_NAM WHEN ISNULL(CHK,0)=ISNULL(CHK_C,0) THEN CHK_C_NAM ELSE N'' END", "WHERE ITEMID=0" & SqlId(FLOWID)), "")
+                pubStrTmp1 = readValue(getFieldValue("TBYSFLOW", "CASE WHEN (ISNULL(CHK,0)=ISNULL(CHK_A,0)) THEN CHK_A_NAM WHEN (ISNULL(CHK,0)=ISNULL(CHK_B,0)) THEN CHK_B_NAM WHEN ISNULL(CHK,0)=ISNULL(CHK_C,0) THEN CHK_C_NAM ELSE N'' END", "WHERE ITEMID=0" & SqlId(pubStrTmp1)), "")
                 MsgBox(readValue("错误：此单据已经过再次审核,完成此操作必须先通知" & pubStrTmp1 & "撤销审核！", ShowTyp))
                 Exit Sub
             End If
@@ -176,7 +176,7 @@ Public Class ufrmAuditDlg
         intDIV = CType(readValue(getFieldValue("TBYSFLOW", "COUNT(ITEMID)", "WHERE MODH=0" & SqlId(MODID) & " AND SYSH=0" & SqlId(BILLID) & " AND ISNULL(ISFLAG,0)=1 AND ISNULL(ISHOT,0)=1 " & IIf(ISFCHK, "", " AND ISNULL(ISOK,0)=0")), ""), Integer)
         btnYes.Enabled = FLOWID <> "0" And intHJS = 1 And intHJE = 1 And intDIV = 1
         rbYes.Enabled = FLOWID <> "0" And intHJS = 1 And intHJE = 1 And intDIV = 1
-        rbNo.Enabled = FLOWID <> "0" And intHJS = 1 And intHJE = 1 And intDIV = 1
+        rbNo.Enabled = rbNo.Enabled And FLOWID <> "0" And intHJS = 1 And intHJE = 1 And intDIV = 1
         txtMemo.Enabled = FLOWID <> "0" And intHJS = 1 And intHJE = 1 And intDIV = 1
         If btnYes.Enabled = True Then
             Me.Height = 190
@@ -416,7 +416,7 @@ Public Class ufrmAuditDlg
             rtbCheck.AppendText(System.Environment.NewLine)
             rtbCheck.SelectionFont = fntDW
             ' A blank memo is shown as a placeholder word.
-            rtbCheck.AppendText(CType(IIf(readValue(pubRead1.GetValue(3), "").Trim = "", IIf(readValue(pubRead1.GetValue(3), "") = "0", "启动审核", "空"), readValue(pubRead1.GetValue(3), "")), String))
+            rtbCheck.AppendText(CType(IIf(readValue(pubRead1.GetValue(3), "").Trim = "", "空", IIf(readValue(pubRead1.GetValue(3), "") = "0", "启动审核", readValue(pubRead1.GetValue(3), ""))), String))
             rtbCheck.AppendText(System.Environment.NewLine)
 
             intRowView += 1
