@@ -302,7 +302,7 @@ Public Class ufrmFormat
         If DsMain.Tables.Item("tbsysusr") IsNot Nothing Then DsMain.Tables.Item("tbsysusr").Clear()
 
         Dim pr(0) As DataColumn
-        pr(0) = DsMain.Tables("tbsysuser").Columns("SYSBH")
+        pr(0) = DsMain.Tables("tbsysuser").Columns("YHID")
         DsMain.Tables("tbsysuser").PrimaryKey = pr
 
         dgvUser.Refresh()
@@ -456,7 +456,7 @@ THEREISMODIFY:
         Dim tmp As String
 
         If DataGridView2.CurrentRow Is Nothing Or DataGridView2.CurrentCell Is Nothing Then Exit Sub
-        If e.ColumnIndex > 1 Then Exit Sub
+        If e.ColumnIndex < 0 Or e.ColumnIndex > 1 Or e.RowIndex < 0 Then Exit Sub
         chgRowidx = DataGridView2.CurrentRow.Index
         tmp = readValue(DataGridView2.CurrentRow.Cells("coldisplayxh").Value, "")
         If e.ColumnIndex = 0 Then
