@@ -53,10 +53,11 @@ Public Class ufrmPrtkind
         rb_Prt5.Text = strfileNam5
         ' If no name matches pubStrTmp3, every button ends unchecked, rb_Prt1 included; if two
         ' match, the later one wins.
-        rb_Prt1.Checked = (strNam1.Trim = pubStrTmp3)
-        rb_Prt2.Checked = (strNam2.Trim = pubStrTmp3)
-        rb_Prt3.Checked = (strNam3.Trim = pubStrTmp3)
-        rb_Prt4.Checked = (strNam4.Trim = pubStrTmp3)
-        rb_Prt5.Checked = (strNam5.Trim = pubStrTmp3)
+        rb_Prt1.Checked = (strNam1.Trim <> "" AndAlso strNam1.Trim = pubStrTmp3)
+        rb_Prt2.Checked = (strNam2.Trim <> "" AndAlso strNam2.Trim = pubStrTmp3)
+        rb_Prt3.Checked = (strNam3.Trim <> "" AndAlso strNam3.Trim = pubStrTmp3)
+        rb_Prt4.Checked = (strNam4.Trim <> "" AndAlso strNam4.Trim = pubStrTmp3)
+        rb_Prt5.Checked = (strNam5.Trim <> "" AndAlso strNam5.Trim = pubStrTmp3)
+        pubStrTmp3 = ""
     End Sub
 End Class
