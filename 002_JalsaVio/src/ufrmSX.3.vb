@@ -33,7 +33,7 @@ Partial Public Class ufrmSX
             lvTmp.SubItems.Add(int2.ToString.Trim)
         ElseIf bExis = False And strGHTmp <> "" Then
             For int1 = 0 To lv.CheckedItems.Count - 1
-                ExecSQL("insert into tbsysfindyh (bh,gh,xm,findnam,ghid) values(" & Tag.ToString.Trim & "," & AddYh(strGHTmp, 3) & ",N" & AddYh(strYHNAME, 3) & ",N" & AddYh(lv.CheckedItems(int1).SubItems(1).Text.ToString, 3) & ",0" & int2.ToString.Trim & ")", False, Nothing, True, Nothing)
+                ExecSQL("insert into tbsysfindyh (bh,gh,xm,findnam,ghid) values(" & Tag.ToString.Trim & ",N" & AddYh(strGHTmp, 3) & ",N" & AddYh(strYHNAME, 3) & ",N" & AddYh(lv.CheckedItems(int1).SubItems(1).Text.ToString, 3) & ",0" & int2.ToString.Trim & ")", False, Nothing, True, Nothing)
                 If int1 = 0 Then
                     lvTmp = lvYH.Items.Add((lvYH.Items.Count + 1).ToString)
                     lvTmp.SubItems.Add(strGHTmp)
