@@ -74,8 +74,11 @@ NextStep:
             Exit Sub
         End If
 
+        Dim qryNames As System.Collections.Generic.List(Of String) = getQryNames(lvLimit1)
         For thisData As Short = 0 To ListView5.Items.Count - 1
-            delRepInfo(Me.Tag, lvLimit1.SelectedItems(0).SubItems(1).Text.Trim, ListView5.Items(thisData).SubItems(1).Text.Trim)
+            For Each qryName As String In qryNames
+                delRepInfo(Me.Tag, qryName, ListView5.Items(thisData).SubItems(1).Text.Trim)
+            Next
         Next
 
         Button26.Enabled = lvLimit1.SelectedItems.Count > 0 And TextBox65.Visible
@@ -282,8 +285,11 @@ NextStep:
             Exit Sub
         End If
 
+        Dim qryNames As System.Collections.Generic.List(Of String) = getQryNames(lvShow)
         For thisData As Short = 0 To ListView7.Items.Count - 1
-            delRepInfo(Me.Tag, lvShow.SelectedItems(0).SubItems(1).Text.Trim, ListView7.Items(thisData).SubItems(1).Text.Trim)
+            For Each qryName As String In qryNames
+                delRepInfo(Me.Tag, qryName, ListView7.Items(thisData).SubItems(1).Text.Trim)
+            Next
         Next
 
         ListView7.Items.Clear()
@@ -294,9 +300,12 @@ NextStep:
             Exit Sub
         End If
 
+        Dim qryNames As System.Collections.Generic.List(Of String) = getQryNames(lvLimit1)
         For thisData As Short = 0 To ListView5.Items.Count - 1
             If ListView5.Items(thisData).Checked Then
-                delRepInfo(Me.Tag, lvLimit1.SelectedItems(0).SubItems(1).Text.Trim, ListView5.Items(thisData).SubItems(1).Text.Trim)
+                For Each qryName As String In qryNames
+                    delRepInfo(Me.Tag, qryName, ListView5.Items(thisData).SubItems(1).Text.Trim)
+                Next
             End If
         Next
 
@@ -467,6 +476,18 @@ NextStep:
         Next
         ListView2.Items.Clear()
     End Sub
+
+    Private Function getQryNames(ByVal lv As System.Windows.Forms.ListView) As System.Collections.Generic.List(Of String)
+        Dim names As New System.Collections.Generic.List(Of String)
+        If lv.SelectedItems.Count > 0 Then
+            names.Add(lv.SelectedItems(0).SubItems(1).Text.Trim)
+        Else
+            For Each item As System.Windows.Forms.ListViewItem In lv.CheckedItems
+                names.Add(item.SubItems(1).Text.Trim)
+            Next
+        End If
+        Return names
+    End Function
 
 #End Region
 
