@@ -69,9 +69,9 @@ Partial Public Class ufrmSX
         ' The sign flag goes in as a bare 1 or 0 taken from the checkbox, not as a string.
         tmpSrt = tmpSrt & ",HJ1_INSGHFIED=N" & AddYh(Me.txtGH1.Text.Trim.Replace("'", "''"), 3) & ",HJ1_QM=" & IIf(Me.chkSign1.Checked, "1", "0")
         tmpSrt = tmpSrt & ",HJ1_INSNAMFIED=N" & AddYh(Me.TextBox10.Text.Trim.Replace("'", "''"), 3) & ",HJ1_INSDATFIED=N" & AddYh(Me.TextBox11.Text.Trim.Replace("'", "''"), 3)
-        tmpSrt = tmpSrt & ",HJ1_INSSTAFIED=N" & AddYh(Me.TextBox12.Text.Trim.Replace("'", "''"), 3) & ",HJ1_PROC=" & AddYh(Me.TextBox13.Text.Trim.Replace("'", "''"), 3)
+        tmpSrt = tmpSrt & ",HJ1_INSSTAFIED=N" & AddYh(Me.TextBox12.Text.Trim.Replace("'", "''"), 3) & ",HJ1_PROC=N" & AddYh(Me.TextBox13.Text.Trim.Replace("'", "''"), 3)
         tmpSrt = tmpSrt & ",HJ1_CZNAM_F=N" & AddYh(Me.TextBox3.Text.Trim.Replace("'", "''"), 3) & ",HJ1_COND_F=N" & AddYh(Me.TextBox7.Text.Trim.Replace("'", "''"), 3)
-        tmpSrt = tmpSrt & ",HJ1_PIC_F=N" & AddYh(Me.txtCLYJ1.Text.Trim.Replace("'", "''"), 3) & ",HJ1_PROC_F=" & AddYh(Me.TextBox9.Text.Trim.Replace("'", "''"), 3)
+        tmpSrt = tmpSrt & ",HJ1_PIC_F=N" & AddYh(Me.txtCLYJ1.Text.Trim.Replace("'", "''"), 3) & ",HJ1_PROC_F=N" & AddYh(Me.TextBox9.Text.Trim.Replace("'", "''"), 3)
         tmpSrt = tmpSrt & ",HJ1_FDZT=N" & AddYh(Me.txtFD1.Text.Trim.Replace("'", "''"), 3)
         ' Me.Tag is appended without quotes, so it must hold text that stands as a bare SQL value.
         ' It picks the settings row being edited.
