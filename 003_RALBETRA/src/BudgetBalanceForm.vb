@@ -158,7 +158,7 @@ Public Class BudgetBalanceForm
             End If
             ' Totals are refreshed after any cell change, not just changes to the three columns
             ' above.
-            Me.DebitTotalBox.Text = DsMain.Tables(myhashTab("MASTTAB").ToString()).Compute("sum(DAT02)", "JDBH=0 and PSYSBH=0")
+            Me.DebitTotalBox.Text = DsMain.Tables(myhashTab("MASTTAB").ToString()).Compute("sum(DAT02)", "JDBH=0 and PSYSBH=0 and isnull(KMBH,'')<>'合计:'")
             Me.CreditTotalBox.Text = DsMain.Tables(myhashTab("MASTTAB").ToString()).Compute("sum(DAT02)", "JDBH=1 and PSYSBH=0")
         Catch ex As Exception
             Me.dgvView.CancelEdit()
@@ -326,7 +326,7 @@ Public Class BudgetBalanceForm
                              " from " & myhashTab("MGRDTAB")
                 pubStrTmp2 = pubStrTmp2 + returnStr(Me.edtForm.Limitwhe = "", "", " and " + edtForm.Limitwhe)
                 pubStrTmp2 = pubStrTmp2 + returnStr(Me.edtForm.Buildwhe.ToString().Trim = "", "", " and (" + Me.edtForm.Buildwhe.ToString().Trim() + ")")
-                pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString().Trim() = "", _
+                pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString().Trim() <> "", _
                                                     " where (1=1) and " + myhashTab("MASTKEY").ToString().Trim(), " where (1=1) and " & IIf(myhashTab("MASTKEY").ToString().Trim() = "", "sysbh", myhashTab("MASTKEY").ToString().Trim())) & _
                                                     " in (select " & myhashTab("CODENAM") & _
                                                     " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
