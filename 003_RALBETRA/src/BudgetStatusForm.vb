@@ -193,7 +193,7 @@ Public Class BudgetStatusForm
         Me.dat1.CustomFormat = "yyyy"
         Me.dat2.CustomFormat = "yyyy"
         ' A blank operator means no budget-amount filter.
-        Me.cmbBB.Items.Add("")
+        If Not Me.cmbBB.Items.Contains("") Then Me.cmbBB.Items.Add("")
         Me.dgvView.isMergeModel = True
         Me.cmbFZHS.Items.Clear()
         Me.cmbFZHS1.Items.Clear()
@@ -257,6 +257,7 @@ Public Class BudgetStatusForm
         NewRow("DAT06") = IIf(readValue(Me.edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim()).Compute("sum(DAT06)", "")) = "", "0", readValue(Me.edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim()).Compute("sum(DAT06)", "")))
         NewRow("WGZJE") = IIf(readValue(Me.edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim()).Compute("sum(WGZJE)", "")) = "", "0", readValue(Me.edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim()).Compute("sum(WGZJE)", "")))
         Me.edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim()).Rows.Add(NewRow)
+        NewRow.AcceptChanges()
     End Sub
 #End Region
 
@@ -282,11 +283,16 @@ Public Class BudgetStatusForm
             ' A row is over budget when DAT12 exceeds DAT02 + DAT11. For example, 130 > 100 + 20
             ' turns it pink, matching the Label3 legend. Because every cell is formatted, the
             ' whole row is coloured.
-            If dgvView.Rows(e.RowIndex).Cells("DAT12").Value > (dgvView.Rows(e.RowIndex).Cells("DAT02").Value + dgvView.Rows(e.RowIndex).Cells("DAT11").Value) Then
+            If cellNum(dgvView.Rows(e.RowIndex).Cells("DAT12").Value) > (cellNum(dgvView.Rows(e.RowIndex).Cells("DAT02").Value) + cellNum(dgvView.Rows(e.RowIndex).Cells("DAT11").Value)) Then
                 e.CellStyle.BackColor = Color.Pink  '行背景色突出：超预算。
             End If
         End If
     End Sub
+
+    Private Function cellNum(ByVal v As Object) As Decimal
+        If v Is Nothing OrElse IsDBNull(v) Then Return 0D
+        Return CDec(v)
+    End Function
 
     Private Sub chkHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHide.Click
         Me.pnlTree.Visible = Me.chkHide.Checked
@@ -336,7 +342,7 @@ Public Class BudgetStatusForm
                     pubStrTmp1 = "select " & returnStr(edtForm.Mainsel.Trim = "", "*", edtForm.Mainsel.Trim) & " from " & myhashTab("MGRDTAB")
                     pubStrTmp2 += returnStr(edtForm.Limitwhe = "", "", " and (" & edtForm.Limitwhe & ")")
                     pubStrTmp2 += returnStr(edtForm.Buildwhe.ToString.Trim = "", "", " and (" & edtForm.Buildwhe.ToString.Trim & ")")
-                    pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString.Trim = "", " where (1=1) and " & myhashTab("MASTKEY").ToString.Trim, " where (1=1) and " & IIf(myhashTab("MASTKEY").ToString.Trim = "", "sysbh", myhashTab("MASTKEY").ToString.Trim)) & " in (select " & myhashTab("CODENAM") & " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
+                    pubStrTmp2 = " where (1=1) and " & IIf(myhashTab("MASTKEY").ToString.Trim = "", "sysbh", myhashTab("MASTKEY").ToString.Trim) & " in (select " & myhashTab("CODENAM") & " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
                     edtForm.MainAdpt.SelectCommand.CommandText = pubStrTmp1 + pubStrTmp2 + edtForm.Buildord
                     ' Replace is case-sensitive, so both the "@EmpNo" and "@EmpNO" spellings are
                     ' substituted with the current user's values.
@@ -472,6 +478,7 @@ Public Class BudgetStatusForm
         pubStrTmp2 = sql1
         Dim Frm As Form = New ufrmYsgroup()
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     Private Sub txtBWB_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtBWB.KeyPress
@@ -501,7 +508,7 @@ Public Class BudgetStatusForm
             Str = "delete from tbysdept"
             Str = Str + ";insert into tbysdept (SYSID,SUBID,LEV,ISUP,TMP,C0,C1,C2,C3,C4,C5) select SYSID A,SYSID B,isnull(部門級別,0) LEV,0,0,0,0,0,0,0,0 from departments"
             ExecSQL(Str, False, pubRead2, True, pubComm2)
-            Str = "select SYSID,SUBID,LEV,ISUP from tbysdept"
+            Str = "select SYSID,SUBID,LEV,ISUP from tbysdept order by isnull(LEV,0)"
             pubComm2.CommandText = Str
             Dim adt As SqlOleDb.OleDbCommand
             adt = adtMain.SelectCommand
@@ -510,6 +517,7 @@ Public Class BudgetStatusForm
                 Me.DsMain.Tables.Item("tbDept").Clear()
             End If
             adtMain.Fill(DsMain, "tbDept")
+            adtMain.SelectCommand = adt
             ' Each pass walks down from one seeded department. TMP marks the generation found in
             ' this pass (1 is direct children, up to 6), and each insert reads the rows marked by
             ' the one before it. The whole chain is built from one snapshot taken before the loop,
