@@ -116,6 +116,21 @@ Public Class PettyCashTests
     End Sub
 
     <Fact>
+    Public Sub ASlipVoidedStraightAfterItIsSavedIsTheOneVoided()
+        Open("还款结算")
+        ClickRow(Grid("dgvView"), "EMPNAM", "张三")
+        Assert.Empty(Run(Sub() Click(frm, "Button10"), Loaded(Sub(f)
+                                                                Ctl(Of TextBox)(f, "txtISJ").Text = "300"
+                                                                Ctl(Of TextBox)(f, "txtFK").Text = "50"
+                                                                Ctl(Of TextBox)(f, "txtDG").Text = "100"
+                                                                Click(f, "Button1")
+                                                                Click(f, "Button2")
+                                                                f.Close()
+                                                            End Sub)))
+        Assert.Equal("已作废|0", Scalar("SELECT CONCAT_WS('|', SHZT, SHJG) FROM TBRSQJD WHERE LEFTDAY=1"))
+    End Sub
+
+    <Fact>
     Public Sub SettlementRefusesTheTotalsRowClosedAccountsOtherMonthsAndWarnsOnPayments()
         Db.Exec("INSERT INTO TBRSQJD (SYSBH, YER, DJNO, DAT, EMPID, ISJ, FK, DG, CFGH, LEFTDAY, SHZT, SHJG) VALUES (2, '201406', 'JS14060001', '2014-06-30', 201, 0, 0, 0, 1, 1, N'已审核', 1)")
         Open("还款结算")

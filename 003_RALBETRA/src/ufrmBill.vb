@@ -185,11 +185,11 @@ Public Class ufrmBill
         Dim intIDX As Integer
 
         '金额
-        If Convert.ToDouble(strHSJE) < (Convert.ToDouble(strYE) + Convert.ToDouble(strEmpno)) Then
+        If Convert.ToDouble(strHSJE) < (Val(strYE) + Val(strEmpno)) Then
             If MsgBox(readValue("(支付+抵扣)金额大于未支付报销金额!!是否继续?", ShowTyp), MsgBoxStyle.YesNo, readValue("警告", ShowTyp)) = MsgBoxResult.No Then
                 Exit Sub
             End If
-        ElseIf Convert.ToDouble(strHSJE) > (Convert.ToDouble(strYE) + Convert.ToDouble(strEmpno)) Then
+        ElseIf Convert.ToDouble(strHSJE) > (Val(strYE) + Val(strEmpno)) Then
             If MsgBox(readValue("(支付+抵扣)金额小于未支付报销金额!!是否继续?", ShowTyp), MsgBoxStyle.YesNo, readValue("警告", ShowTyp)) = MsgBoxResult.No Then
                 Exit Sub
             End If
@@ -243,6 +243,7 @@ Public Class ufrmBill
         ExecSQL(strHSJE, False, pubRead2, True, pubComm2)
 
         txtSYSBH.Text = strEmpno
+        vSYSBH = intIDX
 
         '审核
         parEmpno = New OleDbParameter
@@ -311,6 +312,10 @@ Public Class ufrmBill
 
         exeProc("spChk2_JSSQ", False, parEmpno, parPno, parStr)
         strEmpno = readValue(pubComm1.Parameters("@str").Value, "")
+        If strEmpno <> "" Then
+            MsgBox(strEmpno, MsgBoxStyle.Exclamation, readValue("警告", ShowTyp))
+            Exit Sub
+        End If
 
         '========================================================================
         Button1.Enabled = False
