@@ -59,7 +59,7 @@ Public Class ufrmCwys
         initGridColumns(myhashTab("BH"), myhashTab("DGRDDET5"), dgvYFK, pubEmpNo, edtForm.MultiChkBox, "(col5=1)", myhashTab("T19") <> "1", myhashTab("T20") <> "1", True)
         ' Filling with "top 0" creates the table's columns without rows, so the grid can bind by
         ' DataMember before the balance tab is ever opened.
-        adtMX.SelectCommand.CommandText = "select top 0 * from tb"
+        adtMX.SelectCommand.CommandText = "select top 0 * from " & myhashTab("DGRDDET5")
         adtMX.Fill(DsMain, myhashTab("DGRDDET5"))
         dgvYFK.DataMember = myhashTab("DGRDDET5")
         dgvYFK.ContextMenuStrip = cmsMenu
@@ -234,7 +234,7 @@ Public Class ufrmCwys
             ' BBJE = WBJE / HL, rounded to jejd decimals (0 when unset), with ties rounded to
             ' even. For example, 700 / 7 = 100, and 100 / 8 = 12.5 becomes 12. A non-numeric
             ' amount makes CDbl throw.
-            txtBBJE.Text = Math.Round(CDbl(IIf(txtWBJE.Text.Trim = "", "0", txtWBJE.Text.Trim)) / txtHL.Text.Trim, IIf(pubShareHash("jejd") Is Nothing, "0", CInt(pubShareHash("jejd").ToString.Trim)))
+            txtBBJE.Text = Math.Round(CDbl(IIf(txtWBJE.Text.Trim = "", "0", txtWBJE.Text.Trim)) / txtHL.Text.Trim, CInt(IIf(pubShareHash("jejd") Is Nothing, "0", pubShareHash("jejd")).ToString.Trim))
         End If
     End Sub
 
