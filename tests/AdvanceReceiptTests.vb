@@ -144,9 +144,9 @@ Public Class AdvanceReceiptTests
         Dim grid = Ctl(Of DataGridView)(frm, "dgvView")
         DoubleClickCell(grid, grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("料品編號").Value) = "P01").Cells("料品名稱"))
         Assert.Empty(AddMaterial("M01", "1"))
-        ' The code looks the material up; each line already there is shown, a repeated one refused.
-        Assert.Equal({"2"}, AddMaterial("M02", "8"))
-        Assert.Equal({"2", "3", "不要重复录入！"}, AddMaterial("M02", "8"))
+        ' The code looks the material up; a repeated one is refused.
+        Assert.Empty(AddMaterial("M02", "8"))
+        Assert.Equal({"不要重复录入！"}, AddMaterial("M02", "8"))
         Assert.Equal({"数据已经成功保存!"}, Run(Sub() Click("Button1")))
         Assert.Equal("M01:桌面板:1.00000,M02:螺丝:8.00000", Scalar("SELECT GROUP_CONCAT(CONCAT_WS(':', BH, NAM, NUM) ORDER BY BH) FROM vTbsysbom_ WHERE PID=1 AND GRPUSRID=1"))
         Assert.Equal({"确定要删除？", "操作违规:删除操作未能完成!"}, Run(Sub() Click("Button2"), Dialogs.Yes))

@@ -174,13 +174,19 @@ Public Class ufrmDefine
         showCursor(Me)
         If lbSysbh.Text = "0" Or lbSysbh.Text = "" Then
             MsgBox(readValue("先在浏览面板中选择成品！", ShowTyp))
+            Call closeAll(Me)
+            Exit Sub
+        End If
+        If lbPH.Text.Trim = "0" Or lbPH.Text.Trim = "" Then
+            MsgBox(readValue("先选择材料！", ShowTyp))
+            Call closeAll(Me)
             Exit Sub
         End If
 
         For Each tmprow In edtForm.Mainds.Tables("D1").Rows
-            MsgBox(tmprow.item("PH"))
             If tmprow.item("PH") = lbPH.Text Then
                 MsgBox(readValue("不要重复录入！", ShowTyp))
+                Call closeAll(Me)
                 Exit Sub
             End If
         Next
