@@ -222,7 +222,7 @@ Public Class ufrmDept
             MsgBox(sysUtils.readValue("操作不被允许！", sysUtils.ShowTyp))
             Exit Sub
         End If
-        If lbID.Text.Trim = "0" Then
+        If lbID.Text.Trim = "0" And tvData.GetNodeCount(True) > 0 Then
             MsgBox(sysUtils.readValue("根节点不允许修改！", sysUtils.ShowTyp))
             Exit Sub
         End If
