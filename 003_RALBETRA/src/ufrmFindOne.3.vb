@@ -212,14 +212,18 @@ Partial Public Class ufrmFindOne
 
     Private Sub tsmFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmFormat.Click
         Dim oRtn As Boolean
-        ' The cast fails unless the menu was opened on a DataGridView. A grid with no columns has
-        ' no layout to save.
-        If CType(cmsMenu.SourceControl, DataGridView).ColumnCount = 0 Then
+        ' When the menu was not opened on a DataGridView, the result grid is used. A grid with no
+        ' columns has no layout to save.
+        Dim grd As DataGridView = TryCast(cmsMenu.SourceControl, DataGridView)
+        If grd Is Nothing Then
+            grd = ResultGrid
+        End If
+        If grd.ColumnCount = 0 Then
             Exit Sub
         End If
         oRtn = MsgBox(readValue("要記住當前的表格格式？", ShowTyp), MsgBoxStyle.YesNo, readValue("確認", ShowTyp)) = MsgBoxResult.Yes
         If oRtn Then
-            edtForm.SavFormat(False, CType(cmsMenu.SourceControl, DataGridView))
+            edtForm.SavFormat(False, grd)
         End If
     End Sub
 
