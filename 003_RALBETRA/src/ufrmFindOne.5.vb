@@ -24,7 +24,7 @@ Partial Public Class ufrmFindOne
             sysUtils.pubStrTmp1 = sysUtils.pubStrTmp1 & sysUtils.readValue(sysUtils.pubRead1.GetValue(1))
         End While
         edtForm.Limitwhe = sysUtils.returnStr(sysUtils.pubStrTmp1.ToString.Trim = "", "(1=1)", "(" & sysUtils.pubStrTmp1 & ")")
-        edtForm.Limitwhe = edtForm.Limitwhe + " and " + myhashTab("DEFWHERE").ToString.Trim
+        edtForm.Limitwhe = edtForm.Limitwhe + sysUtils.returnStr(myhashTab("DEFWHERE").ToString.Trim = "", "", " and " + myhashTab("DEFWHERE").ToString.Trim)
         edtForm.Limitwhe = edtForm.Limitwhe.Replace("@EmpNo", sysUtils.pubEmpNo)	'加入限制查询
 
         sysUtils.pubStrTmp1 = ""
