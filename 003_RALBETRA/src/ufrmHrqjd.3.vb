@@ -143,8 +143,8 @@ Partial Public Class ufrmHrqjd
         tDataRow("SHDAT") = Me.txtSHDAT.Text.Trim
 
         tDataRow("LDGH") = Me.txtLDGH.Text.Trim
-        tDataRow("LDNAM") = Me.txtSHNAM.Text.Trim
-        tDataRow("LDDAT") = Me.txtSHDAT.Text.Trim
+        tDataRow("LDNAM") = Me.txtLDNAM.Text.Trim
+        tDataRow("LDDAT") = Me.txtLDDAT.Text.Trim
 
 
         tDataRow("QRGH") = Me.txtQRGH.Text.Trim
