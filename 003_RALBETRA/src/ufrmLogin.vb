@@ -44,6 +44,8 @@ Public Class ufrmLogin
             MsgBox(readValue("连接未能成功，请重新启动操作系统后再试！", sysUtils.ShowTyp))
             Application.Exit()
             Return
+        Finally
+            objectSoftInfo.Close()
         End Try
         Dim mySringArray As String() = Environment.GetCommandLineArgs
         Dim n As Integer
@@ -105,9 +107,10 @@ Public Class ufrmLogin
                 Dim objectSystemInfo As RegistryKey = My.Computer.Registry.CurrentUser
                 Dim objectSoftInfo As RegistryKey = objectSystemInfo.OpenSubKey("FYERP", True)
                 If objectSoftInfo Is Nothing Then
-                    objectSoftInfo = objectSystemInfo.CreateSubKey("LOGIN")
+                    objectSoftInfo = objectSystemInfo.CreateSubKey("FYERP")
                 End If
                 objectSoftInfo.SetValue("LOGIN", txtUser.Text.Trim)
+                objectSoftInfo.Close()
 
                 Dim istr As String = sysUtils.readValue(sysUtils.pubShareHash.Item("mpsdatstyle"), "")
                 istr = If(istr = "", "1", (CInt(istr) + 1).ToString)
@@ -218,6 +221,7 @@ Public Class ufrmLogin
             objectSoftInfo.SetValue("SERVERNAM", txtS1.Text.Trim)
             objectSoftInfo.SetValue("USER", txtS2.Text.Trim)
             objectSoftInfo.SetValue("PWD", txtS3.Text.Trim)
+            objectSoftInfo.Close()
             sysUtils.pubConn.Close()
             sysUtils.pubConn.ConnectionString = "Provider=SQLOLEDB;" & _
                         "Data Source=" & txtS1.Text.Trim & _
