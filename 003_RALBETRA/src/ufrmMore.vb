@@ -14,7 +14,7 @@ Public Class ufrmMore
         If Not rowMain Is Nothing Then
             If Not grdEdit1 Is Nothing And Not adtEdit1 Is Nothing Then
                 If Not adtEdit1.DeleteCommand Is Nothing Then
-                    For Each rowdet In edtForm.Mainds.Tables("D1").Rows
+                    For Each rowdet In edtForm.Mainds.Tables("D1").Select()
                         rowdet.Delete()
                     Next
                     adtEdit1.Update(edtForm.Mainds, "D1")
@@ -77,7 +77,7 @@ Public Class ufrmMore
             '从明细表，获取新增的记录
             For Each rowdet In edtForm.Mainds.Tables("D2").Rows
                 If (rowdet.RowState <> DataRowState.Deleted) Then
-                    rowdet.Item("BH") = lbSysbh.Text.Trim
+                    rowdet.Item(IIf(myhashTab("DETKEY2").ToString = "", "BH", myhashTab("DETKEY2").ToString)) = lbSysbh.Text.Trim
                 End If
             Next
             adtEdit2.Update(edtForm.Mainds, "D2")
@@ -86,7 +86,7 @@ Public Class ufrmMore
             '从明细表，获取新增的记录
             For Each rowdet In edtForm.Mainds.Tables("D3").Rows
                 If (rowdet.RowState <> DataRowState.Deleted) Then
-                    rowdet.Item("BH") = lbSysbh.Text.Trim
+                    rowdet.Item(IIf(myhashTab("DETKEY3").ToString = "", "BH", myhashTab("DETKEY3").ToString)) = lbSysbh.Text.Trim
                 End If
             Next
             adtEdit3.Update(edtForm.Mainds, "D3")
@@ -95,7 +95,7 @@ Public Class ufrmMore
             '从明细表，获取新增的记录
             For Each rowdet In edtForm.Mainds.Tables("D4").Rows
                 If (rowdet.RowState <> DataRowState.Deleted) Then
-                    rowdet.Item("BH") = lbSysbh.Text.Trim
+                    rowdet.Item(IIf(myhashTab("DETKEY4").ToString = "", "BH", myhashTab("DETKEY4").ToString)) = lbSysbh.Text.Trim
                 End If
             Next
             adtEdit4.Update(edtForm.Mainds, "D4")
@@ -104,7 +104,7 @@ Public Class ufrmMore
             '从明细表，获取新增的记录
             For Each rowdet In edtForm.Mainds.Tables("D5").Rows
                 If (rowdet.RowState <> DataRowState.Deleted) Then
-                    rowdet.Item("BH") = lbSysbh.Text.Trim
+                    rowdet.Item(IIf(myhashTab("DETKEY5").ToString = "", "BH", myhashTab("DETKEY5").ToString)) = lbSysbh.Text.Trim
                 End If
             Next
             adtEdit5.Update(edtForm.Mainds, "D5")
@@ -265,7 +265,7 @@ Public Class ufrmMore
                 srcdtSqe = getImpcond(2) : dstdtSqe = getImpcond(5) : srcFldNam = getImpcond(3) : dstFldNam = getImpcond(6)
                 ff.ShowDialog()
                 If pubStrTmp3 <> "T" And pubTempHash2.Count > 0 Then
-                    For Each rowNew In DsMain.Tables(dstTabnam).Rows
+                    For Each rowNew In DsMain.Tables(dstTabnam).Select()
                         rowNew.Delete()
                         If DsMain.Tables(dstTabnam).Rows.Count = 0 Then
                             Exit For
@@ -517,21 +517,21 @@ Public Class ufrmMore
         End If
         If Not grdEdit4 Is Nothing And myhashTab("TAB4_ACT").ToString.Trim.IndexOf("sel") >= 0 Then
             edtForm.Mainds.Tables("D4").Clear()
-            adtEdit3.SelectCommand.CommandText = "select " & selZD4 & " from " & myhashTab("DETTAB4") & " where " & IIf(myhashTab("DETKEY4").ToString = "", "BH", myhashTab("DETKEY4").ToString) & "=" & lbSysbh.Text.Trim & returnStr(myhashTab("SHOWDETWHE4").trim = "", "", " and " & myhashTab("SHOWDETWHE4").trim)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@EmpNo", pubEmpNo)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@EmpNam", pubEmpNam)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@DepNo", pubDepNo)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@DepNam", pubDepNam)
-            adtEdit3.Fill(edtForm.Mainds, "D4")
+            adtEdit4.SelectCommand.CommandText = "select " & selZD4 & " from " & myhashTab("DETTAB4") & " where " & IIf(myhashTab("DETKEY4").ToString = "", "BH", myhashTab("DETKEY4").ToString) & "=" & lbSysbh.Text.Trim & returnStr(myhashTab("SHOWDETWHE4").trim = "", "", " and " & myhashTab("SHOWDETWHE4").trim)
+            adtEdit4.SelectCommand.CommandText = adtEdit4.SelectCommand.CommandText.Replace("@EmpNo", pubEmpNo)
+            adtEdit4.SelectCommand.CommandText = adtEdit4.SelectCommand.CommandText.Replace("@EmpNam", pubEmpNam)
+            adtEdit4.SelectCommand.CommandText = adtEdit4.SelectCommand.CommandText.Replace("@DepNo", pubDepNo)
+            adtEdit4.SelectCommand.CommandText = adtEdit4.SelectCommand.CommandText.Replace("@DepNam", pubDepNam)
+            adtEdit4.Fill(edtForm.Mainds, "D4")
         End If
         If Not grdEdit5 Is Nothing And myhashTab("TAB5_ACT").ToString.Trim.IndexOf("sel") >= 0 Then
             edtForm.Mainds.Tables("D5").Clear()
-            adtEdit3.SelectCommand.CommandText = "select " & selZD5 & " from " & myhashTab("DETTAB5") & " where " & IIf(myhashTab("DETKEY5").ToString = "", "BH", myhashTab("DETKEY5").ToString) & "=" & lbSysbh.Text.Trim & returnStr(myhashTab("SHOWDETWHE5").trim = "", "", " and " & myhashTab("SHOWDETWHE5").trim)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@EmpNo", pubEmpNo)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@EmpNam", pubEmpNam)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@DepNo", pubDepNo)
-            adtEdit3.SelectCommand.CommandText = adtEdit3.SelectCommand.CommandText.Replace("@DepNam", pubDepNam)
-            adtEdit3.Fill(edtForm.Mainds, "D5")
+            adtEdit5.SelectCommand.CommandText = "select " & selZD5 & " from " & myhashTab("DETTAB5") & " where " & IIf(myhashTab("DETKEY5").ToString = "", "BH", myhashTab("DETKEY5").ToString) & "=" & lbSysbh.Text.Trim & returnStr(myhashTab("SHOWDETWHE5").trim = "", "", " and " & myhashTab("SHOWDETWHE5").trim)
+            adtEdit5.SelectCommand.CommandText = adtEdit5.SelectCommand.CommandText.Replace("@EmpNo", pubEmpNo)
+            adtEdit5.SelectCommand.CommandText = adtEdit5.SelectCommand.CommandText.Replace("@EmpNam", pubEmpNam)
+            adtEdit5.SelectCommand.CommandText = adtEdit5.SelectCommand.CommandText.Replace("@DepNo", pubDepNo)
+            adtEdit5.SelectCommand.CommandText = adtEdit5.SelectCommand.CommandText.Replace("@DepNam", pubDepNam)
+            adtEdit5.Fill(edtForm.Mainds, "D5")
 
         End If
     End Sub
@@ -653,7 +653,7 @@ Public Class ufrmMore
             pubStrTmp2 = " where " & IIf(edtForm.BuildwheDet = "", "(1=1)", edtForm.BuildwheDet)
             pubStrTmp1 = "select * from " & myhashTab("SEARCHTABNAM")
             pubStrTmp2 &= returnStr(edtForm.Limitwhe = "", "", " and " & edtForm.Limitwhe)
-            pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString = "" Or myhashTab("MGRDTAB").ToString = "" Or myhashTab("CODENAM").ToString = "", "", " where (" & myhashTab("CODENAM") & " in (select " & myhashTab("MASTKEY").ToString & " from " & myhashTab("MGRDTAB") & pubStrTmp2 & "))")
+            pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString = "" Or myhashTab("MGRDTAB").ToString = "" Or myhashTab("CODENAM").ToString = "", " where (1=1)", " where (" & myhashTab("CODENAM") & " in (select " & myhashTab("MASTKEY").ToString & " from " & myhashTab("MGRDTAB") & pubStrTmp2 & "))")
             edtForm.MainAdpt.SelectCommand.CommandText = pubStrTmp1 + pubStrTmp2 + IIf(stwher = "", "", " and " & stwher) + " " + myhashTab("ORDERDET")
             edtForm.Mainds.Tables.Item(myhashTab("SEARCHTABNAM")).Clear()
             If myhashTab("ISBILL") <> "T" Then
