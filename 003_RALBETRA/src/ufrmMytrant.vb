@@ -521,9 +521,9 @@ Public Class ufrmMytrant
     Private Sub tsmiFrozen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi12.Click
 
         If Me.tcMain.SelectedIndex = 0 Then
-            djGS(Me.DataGridView1, Me.DataGridView1.CurrentCell.ColumnIndex)
+            If Me.DataGridView1.CurrentCell IsNot Nothing Then djGS(Me.DataGridView1, Me.DataGridView1.CurrentCell.ColumnIndex)
         Else
-            djGS(Me.DataGridView2, Me.DataGridView2.CurrentCell.ColumnIndex)
+            If Me.DataGridView2.CurrentCell IsNot Nothing Then djGS(Me.DataGridView2, Me.DataGridView2.CurrentCell.ColumnIndex)
         End If
     End Sub
 
