@@ -201,8 +201,11 @@ Partial Public Class ufrmTabOne
         AddHandler dgvView.CellFormatting, AddressOf Me.CellFormatting
         AddHandler dgvView.DataError, AddressOf Me.grdDataError
         AddHandler dgvView.MouseUp, AddressOf Me.GridMouseUp
-        ' Close does not end this method; the rest of the setup still runs on the closing form.
-        If Not myhashTab("T17") = "1" And Not (pubEmpTrant = "1") Then Me.Close()
+        ' Close does not end this method, so it returns right after closing.
+        If Not myhashTab("T17") = "1" And Not (pubEmpTrant = "1") Then
+            Me.Close()
+            Exit Sub
+        End If
         ' Callers passing Nothing skip signature, date and menu setup; the grid handlers above are
         ' already added again on every call.
         If sender Is Nothing Then Exit Sub
