@@ -33,7 +33,7 @@ Partial Public Class ufrmTabOne
         ' With no restriction rows this becomes (1=1), so appending " and " still leaves a valid
         ' condition.
         edtForm.Limitwhe = returnStr(pubStrTmp1.ToString.Trim = "", "(1=1)", "(" & pubStrTmp1 & ")")
-        edtForm.Limitwhe = edtForm.Limitwhe & " and " & (myhashTab("DEFWHERE").ToString.Trim)
+        edtForm.Limitwhe = edtForm.Limitwhe & returnStr(myhashTab("DEFWHERE").ToString.Trim = "", "", " and " & (myhashTab("DEFWHERE").ToString.Trim))
         ' Placeholders are replaced after DEFWHERE is appended, so both parts get substituted.
         ' Replace is case-sensitive, so each spelling needs its own line.
         edtForm.Limitwhe = edtForm.Limitwhe.Replace("@EmpNo", SqlText(pubEmpNo))
