@@ -104,7 +104,7 @@ Partial Public Class ufrmTabOne
 
                 strSql = "UPDATE TBYSFLOW SET ISHOT=1,ISOK=0,CHK=0 "
 
-                strSql = strSql & " WHERE FLAG=1 AND ITEMID=0" & sysUtils.readValue(DirectCast(sender, System.Windows.Forms.ToolStripItem).Tag, "")
+                strSql = strSql & " WHERE ISFLAG=1 AND ITEMID=0" & sysUtils.readValue(DirectCast(sender, System.Windows.Forms.ToolStripItem).Tag, "")
 
                 strSql = strSql & ";UPDATE TBYSFLOW SET ISHOT=0 "
                 strSql = strSql & " WHERE MODH=0" & sysUtils.readValue(Me.Tag, "") & " AND SYSH=0" & IIf(lbSysbh.Text.Trim = "", "0", lbSysbh.Text.Trim)
