@@ -177,7 +177,7 @@ Partial Public Class ufrmTabOne
         pubStrTmp2 = pubStrTmp2 + returnStr(edtForm.Limitwhe = "", "", " and " + edtForm.Limitwhe)
         pubStrTmp2 = pubStrTmp2 + returnStr(edtForm.Buildwhe.ToString.Trim = "", "", " and (" + edtForm.Buildwhe.ToString.Trim + ")")
 
-        pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString.Trim = "", " where (1=1) and " + myhashTab("MASTKEY").ToString.Trim, " where (1=1) and sysbh ") & " in (select " & myhashTab("CODENAM") & " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
+        pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString.Trim <> "", " where (1=1) and " + myhashTab("MASTKEY").ToString.Trim, " where (1=1) and sysbh ") & " in (select " & myhashTab("CODENAM") & " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
 
 
         edtForm.MainAdpt.SelectCommand.CommandText = pubStrTmp1 + pubStrTmp2 + edtForm.Buildord
