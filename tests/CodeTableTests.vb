@@ -51,6 +51,13 @@ Public Class CodeTableTests
         Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)
         Assert.DoesNotContain("", Codes(grid))
         Assert.Equal("ZZ001|值ZZ001|注ZZ001,ZZ002|值ZZ002|注ZZ002,ZZ003", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', BH, VAL, MEMO) ORDER BY BH) FROM tbsystyp WHERE BH LIKE 'ZZ%'"))
+        ' Sorted by 编号 from the last, the row under the cursor is still the one deleted.
+        grid.Sort(grid.Columns(0), ComponentModel.ListSortDirection.Descending)
+        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "ZZ001").Cells(0)
+        Using d As New Dialogs(Dialogs.Yes)
+            Raise(Ctl(Of Button)(frm, "Button2"), "OnClick", EventArgs.Empty)
+        End Using
+        Assert.Equal("ZZ002,ZZ003", Db.Scalar("SELECT GROUP_CONCAT(BH ORDER BY BH) FROM tbsystyp WHERE BH LIKE 'ZZ%'"))
         Dim count = Db.Scalar("SELECT COUNT(*) FROM tbsystyp")
         Assert.Equal({"错误:第一列[编号]是必填列,不能为空!"}, Run(Sub() TypeCell(grid, grid.NewRowIndex, "colVAL", "无编号")))
         Raise(Ctl(Of Button)(frm, "Button1"), "OnClick", EventArgs.Empty)

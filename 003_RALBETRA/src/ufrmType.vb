@@ -104,6 +104,7 @@ Public Class ufrmType
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Updates and deletes match on the original BH, so a changed code updates the row that
         ' held the old code.
+        dgvData.EndEdit()
         adtMain.Update(DsLibrary1)
         dgvData.Refresh()
         dgvData.Update()
@@ -113,14 +114,14 @@ Public Class ufrmType
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         dgvData.EndEdit()
-        If dgvData.CurrentRow Is Nothing Then
+        If dgvData.CurrentRow Is Nothing OrElse dgvData.CurrentRow.IsNewRow Then
             MsgBox(sysUtils.readValue("请在表中点击选择需要删除的行", ShowTyp))
             Exit Sub
         End If
         If MsgBox(readValue("是否確證要刪除光標所在行？", ShowTyp), MsgBoxStyle.YesNo, sysUtils.readValue("提醒", ShowTyp)) = MsgBoxResult.No Then Exit Sub
-        ' The grid index is used as a table index, which holds only while the grid shows rows in
-        ' table order. Saving straight after the delete drops the row from Rows.
-        DsLibrary1.Tables("TBSYSTYP").Rows(dgvData.CurrentRow.Index).Delete()
+        ' The row bound to the current grid line is deleted, whatever the grid's sort order.
+        ' Saving straight after the delete drops the row from Rows.
+        CType(dgvData.CurrentRow.DataBoundItem, DataRowView).Row.Delete()
         Button1_Click(Nothing, Nothing)
         dgvData.CurrentCell = Nothing
     End Sub
@@ -184,7 +185,7 @@ Public Class ufrmType
         Dim NewID As String = ""
         Dim MaxID As String = ""
         ' This runs only when a row already holds the pending default code. The default then moves
-        ' on and is written into the current row's code.
+        ' on and is written into the current row's code only when that code is empty.
         If readValue(DsLibrary1.Tables("TBSYSTYP").Columns(0).DefaultValue, "") = readValue(DsLibrary1.Tables("TBSYSTYP").Compute("MAX(BH)", ""), "") Then '小于最大主键，我就不考虑了，NORMAL状况下不存在 除非强制输入，也不作为控制
             If dgvData.CurrentCell Is Nothing = False Then '可以。总之你输入主键点击最后一行，中间用tab的话会自动进行默认操作
                 If LBM <> "" Then '如果不输入编码前缀，系统自己判断否则用默认，用户不要输编号会加上之前
@@ -197,7 +198,9 @@ Public Class ufrmType
                         NewID = MaxID
                     End If
                     DsLibrary1.Tables("TBSYSTYP").Columns(0).DefaultValue = IIf(MaxID = "", (LBM + "001").Replace(" ", ""), NewID) '输入的最大编号，然后默认递增+1
-                    dgvData.CurrentRow.Cells(0).Value = DsLibrary1.Tables("TBSYSTYP").Columns(0).DefaultValue
+                    If readValue(dgvData.CurrentRow.Cells(0).Value, "") = "" Then
+                        dgvData.CurrentRow.Cells(0).Value = DsLibrary1.Tables("TBSYSTYP").Columns(0).DefaultValue
+                    End If
                 End If
             End If
         End If
