@@ -31,10 +31,11 @@ Public Class ufrmXBak
 
         ' Cleared first so a value left from an earlier check cannot match the stored password.
         pubStrTmp1 = ""
-        Dim frmX As ufrmXChk = New ufrmXChk()
-        If frmX.ShowDialog() <> Windows.Forms.DialogResult.OK Then
-            Return
-        End If
+        Using frmX As ufrmXChk = New ufrmXChk()
+            If frmX.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Return
+            End If
+        End Using
         If pubEmpPwd <> pubStrTmp1 Then
             MsgBox(readValue("密码验证错误!", ShowTyp), , Nothing)
             Return
