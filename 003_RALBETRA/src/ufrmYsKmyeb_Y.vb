@@ -213,6 +213,7 @@ Public Class ufrmYsKmyeb_Y
         newRow("DAT32") = IIf(readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim).Compute("sum(DAT32)", ""), "") = "", "0", readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim).Compute("sum(DAT32)", "(PSYSBH=0 or ((isnull(tmp5,0)+1)=" & LevelLimit.Value & ") and (PSYSBH>0))"), ""))
         newRow("DAT33") = IIf(readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim).Compute("sum(DAT33)", ""), "") = "", "0", readValue(edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim).Compute("sum(DAT33)", "(PSYSBH=0 or ((isnull(tmp5,0)+1)=" & LevelLimit.Value & ") and (PSYSBH>0))"), ""))
         edtForm.Mainds.Tables(myhashTab("MASTTAB").ToString.Trim).Rows.Add(newRow)
+        newRow.AcceptChanges()
     End Sub
 
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
@@ -290,7 +291,7 @@ Public Class ufrmYsKmyeb_Y
         pubStrTmp2 = pubStrTmp2 & returnStr(edtForm.Limitwhe = "", "", " and " & edtForm.Limitwhe)
         pubStrTmp2 = pubStrTmp2 & returnStr(edtForm.Buildwhe.ToString.Trim = "", _
                                      "", " and (" & edtForm.Buildwhe.ToString.Trim & ")")
-        pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString.Trim = "", _
+        pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString.Trim <> "", _
          " where (1=1) and " & myhashTab("MASTKEY").ToString.Trim, _
          " where (1=1) and " & IIf(myhashTab("MASTKEY").ToString.Trim = "", "sysbh", myhashTab("MASTKEY").ToString.Trim)) & _
                      " in (select " & myhashTab("CODENAM") & " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
