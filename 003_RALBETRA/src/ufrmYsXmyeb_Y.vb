@@ -192,7 +192,7 @@ Public Class ufrmYsXmyeb_Y
         Me.datM1.CustomFormat = "yyyy"
         Me.datM2.CustomFormat = "yyyy"
         ' The blank item lets the user switch the amount filter off.
-        Me.cmbBB.Items.Add("")
+        If Not Me.cmbBB.Items.Contains("") Then Me.cmbBB.Items.Add("")
         dgvView.isMergeModel = True
         Me.cmbFZHS.Items.Clear()
         Me.cmbFZHS1.Items.Clear()
@@ -264,9 +264,9 @@ Public Class ufrmYsXmyeb_Y
         If (Not dgvView.Rows(e.RowIndex).Cells("DAT31") Is Nothing) And (Not dgvView.Rows(e.RowIndex).Cells("DAT32") Is Nothing) And (Not dgvView.Rows(e.RowIndex).Cells("DAT33") Is Nothing) Then
             ' A row turns pink when DAT31 exceeds a positive DAT32 or a positive DAT33, for
             ' example 120 against 100. This is the same pink as the legend in Label3.
-            If (dgvView.Rows(e.RowIndex).Cells("DAT31").Value > dgvView.Rows(e.RowIndex).Cells("DAT32").Value) And (dgvView.Rows(e.RowIndex).Cells("DAT32").Value > 0) Then
+            If (Not IsDBNull(dgvView.Rows(e.RowIndex).Cells("DAT31").Value)) AndAlso (Not IsDBNull(dgvView.Rows(e.RowIndex).Cells("DAT32").Value)) AndAlso ((dgvView.Rows(e.RowIndex).Cells("DAT31").Value > dgvView.Rows(e.RowIndex).Cells("DAT32").Value) And (dgvView.Rows(e.RowIndex).Cells("DAT32").Value > 0)) Then
                 e.CellStyle.BackColor = Color.Pink
-            ElseIf (dgvView.Rows(e.RowIndex).Cells("DAT31").Value > dgvView.Rows(e.RowIndex).Cells("DAT33").Value) And (dgvView.Rows(e.RowIndex).Cells("DAT33").Value > 0) Then
+            ElseIf (Not IsDBNull(dgvView.Rows(e.RowIndex).Cells("DAT31").Value)) AndAlso (Not IsDBNull(dgvView.Rows(e.RowIndex).Cells("DAT33").Value)) AndAlso ((dgvView.Rows(e.RowIndex).Cells("DAT31").Value > dgvView.Rows(e.RowIndex).Cells("DAT33").Value) And (dgvView.Rows(e.RowIndex).Cells("DAT33").Value > 0)) Then
                 e.CellStyle.BackColor = Color.Pink
             End If
         End If
@@ -466,6 +466,7 @@ Public Class ufrmYsXmyeb_Y
 
         Dim frmShow As ufrmYsgroup_Y = New ufrmYsgroup_Y
         frmShow.ShowDialog()
+        frmShow.Dispose()
 
     End Sub
 
@@ -514,13 +515,14 @@ Public Class ufrmYsXmyeb_Y
             ' steps treat these self rows as the starting points.
             strSQL &= ";insert into tbysdept (SYSID,SUBID,LEV,ISUP,TMP,C0,C1,C2,C3,C4,C5) select SYSID A,SYSID B,isnull(部門級別,0) LEV,0,0,0,0,0,0,0,0 from departments"
             ExecSQL(strSQL, False, pubRead2, True, pubComm2)
-            strSQL = "select SYSID,SUBID,LEV,ISUP from tbysdept"
+            strSQL = "select SYSID,SUBID,LEV,ISUP from tbysdept order by isnull(LEV,0)"
             pubComm2.CommandText = strSQL
             Dim adtBk As SqlOleDb.OleDbCommand = adtMain.SelectCommand
             ' adtMain is pointed at pubComm2 so the department list can be filled into tbDept.
             adtMain.SelectCommand = pubComm2
             If Not DsMain.Tables("tbDept") Is Nothing Then DsMain.Tables("tbDept").Clear()
             adtMain.Fill(DsMain, "tbDept")
+            adtMain.SelectCommand = adtBk
             ' tbDept was filled before the loop, so only the seeded self rows are visited and not
             ' the rows inserted inside the loop.
             For Each rowDept As DataRow In DsMain.Tables("tbDept").Rows
