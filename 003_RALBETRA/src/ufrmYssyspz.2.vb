@@ -331,6 +331,7 @@ Partial Public Class ufrmYssyspz
             End If
 
         Next
+        frm.Dispose()
     End Sub
 
     Private Sub txtEmpno_KeyDown(sender As Object, e As KeyEventArgs) Handles txtEMPNO.KeyDown
