@@ -205,6 +205,7 @@ Partial Public Class ufrmYssystz
             txtEXP01.Text = dgvRow.Cells("SYSBH").Value.ToString
             txtJSBH.Text = "0"
         Next
+        frm.Dispose()
     End Sub
 
     Private Sub txtEmpno_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtEMPNO.KeyDown
