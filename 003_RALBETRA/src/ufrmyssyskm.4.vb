@@ -48,7 +48,7 @@ Partial Public Class ufrmyssyskm
             etmp5 = sysUtils.readValue(sysUtils.getFieldValue("tbyssyskm", "isnull(tmp5,0)", " where sysbh=" & parentSysbh.ToString()), "")
             ' The level is the parent's TMP5 plus one. With no parent, or a parent not found, it
             ' is 0, the root.
-            bh = IIf(etmp5 = "", 0, CInt(etmp5) + 1)
+            bh = If(etmp5 = "", 0, CInt(etmp5) + 1)
 
             curernam = sysUtils.readValue(sysUtils.getFieldValue("tbyssyskm", "memo", " where sysbh=" & parentSysbh.ToString()), "")
             men = IIf(curernam = "", "", curernam)
