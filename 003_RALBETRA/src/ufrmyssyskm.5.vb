@@ -205,7 +205,6 @@ Partial Public Class ufrmyssyskm
             Exit Sub
         End If
 
-        txtEXP1.Text = ""
         ustip = New ufrmShowtip()
         ustip.thisCheck = False
         ustip.thisImport = True
