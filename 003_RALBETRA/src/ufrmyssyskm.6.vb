@@ -177,7 +177,7 @@ Partial Public Class ufrmyssyskm
                 End If
                 dgvMain.Rows(e.RowIndex).Cells("SHGH").Value = pubEmpNo
                 dgvMain.Rows(e.RowIndex).Cells("SHNAM").Value = pubEmpNam
-                dgvMain.Rows(e.RowIndex).Cells("SHDAT").Value = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "hh:mm")
+                dgvMain.Rows(e.RowIndex).Cells("SHDAT").Value = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "HH:mm")
             End If
         Catch err As Exception
             ' Any failure while totalling or stamping cancels the cell edit.
@@ -195,7 +195,7 @@ Partial Public Class ufrmyssyskm
         If drow Is Nothing Then Exit Sub
         ' Locking applies only when the configured field names a master-table column.
         If Not readValue(myhashTab("HJ1_PIC"), "").Trim = "" Then
-            If edtForm.Mainds.Tables.Item(myhashTab("MASTTAB").ToString.Trim).Columns.Contains(readValue(myhashTab("HJ1_PIC"), "")) Then
+            If edtForm.Mainds.Tables.Item(myhashTab("MASTTAB").ToString.Trim).Columns.Contains(readValue(myhashTab("HJ1_INSSTAFIED"), "")) Then
                 ' Once the row's status field equals the settled value, every button that changes
                 ' detail rows is disabled.
                 btnXsj.Enabled = Not readValue(drow(readValue(myhashTab("HJ1_INSSTAFIED"), "")), "") = readValue(myhashTab("HJ1_JSZT"), "")
