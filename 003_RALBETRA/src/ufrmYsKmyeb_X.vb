@@ -338,7 +338,7 @@ Public Class ufrmYsKmyeb_X
 
                 ' The outer query keeps master rows whose key is in the filtered sub-select on
                 ' SEARCHTABNAM. IIf evaluates both of its branches.
-                pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString().Trim() = "", " where (1=1) and " & myhashTab("MASTKEY").ToString().Trim(), " where (1=1) and " & IIf(myhashTab("MASTKEY").ToString().Trim() = "", "sysbh", myhashTab("MASTKEY").ToString().Trim())) & " in (select " & myhashTab("CODENAM") & " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
+                pubStrTmp2 = IIf(myhashTab("MASTKEY").ToString().Trim() <> "", " where (1=1) and " & myhashTab("MASTKEY").ToString().Trim(), " where (1=1) and " & IIf(myhashTab("MASTKEY").ToString().Trim() = "", "sysbh", myhashTab("MASTKEY").ToString().Trim())) & " in (select " & myhashTab("CODENAM") & " from " & myhashTab("SEARCHTABNAM") & pubStrTmp2 & ")"
                 edtForm.MainAdpt.SelectCommand.CommandText = pubStrTmp1 & pubStrTmp2 & edtForm.Buildord
 
                 ' The table is cleared first so rows from the previous node do not remain.
