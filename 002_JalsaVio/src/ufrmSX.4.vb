@@ -74,7 +74,7 @@ NextStep:
             Exit Sub
         End If
 
-        Dim qryNames As System.Collections.Generic.List(Of String) = getQryNames(lvLimit1)
+        Dim qryNames As List(Of String) = getQryNames(lvLimit1)
         For thisData As Short = 0 To ListView5.Items.Count - 1
             For Each qryName As String In qryNames
                 delRepInfo(Me.Tag, qryName, ListView5.Items(thisData).SubItems(1).Text.Trim)
@@ -285,7 +285,7 @@ NextStep:
             Exit Sub
         End If
 
-        Dim qryNames As System.Collections.Generic.List(Of String) = getQryNames(lvShow)
+        Dim qryNames As List(Of String) = getQryNames(lvShow)
         For thisData As Short = 0 To ListView7.Items.Count - 1
             For Each qryName As String In qryNames
                 delRepInfo(Me.Tag, qryName, ListView7.Items(thisData).SubItems(1).Text.Trim)
@@ -300,7 +300,7 @@ NextStep:
             Exit Sub
         End If
 
-        Dim qryNames As System.Collections.Generic.List(Of String) = getQryNames(lvLimit1)
+        Dim qryNames As List(Of String) = getQryNames(lvLimit1)
         For thisData As Short = 0 To ListView5.Items.Count - 1
             If ListView5.Items(thisData).Checked Then
                 For Each qryName As String In qryNames
@@ -477,12 +477,12 @@ NextStep:
         ListView2.Items.Clear()
     End Sub
 
-    Private Function getQryNames(ByVal lv As System.Windows.Forms.ListView) As System.Collections.Generic.List(Of String)
-        Dim names As New System.Collections.Generic.List(Of String)
+    Private Function getQryNames(ByVal lv As ListView) As List(Of String)
+        Dim names As New List(Of String)
         If lv.SelectedItems.Count > 0 Then
             names.Add(lv.SelectedItems(0).SubItems(1).Text.Trim)
         Else
-            For Each item As System.Windows.Forms.ListViewItem In lv.CheckedItems
+            For Each item As ListViewItem In lv.CheckedItems
                 names.Add(item.SubItems(1).Text.Trim)
             Next
         End If
