@@ -1,5 +1,5 @@
 ' The approval dialog (ufrmAuditDlg), opened as the module screens' approve and withdraw menu items
-' open it (ufrmTabOne.6.vb, ufrmTabOne.7.vb), on a bill whose stage rows each test makes.
+' open it (ufrmTabOne.FlowSubmit.vb, ufrmTabOne.FlowAudit.vb), on a bill whose stage rows each test makes.
 Public Class AuditDialogTests
     Implements IDisposable
 

@@ -1,4 +1,0 @@
-Partial Class ufrmYssyspz
-    Inherits RALBETRA.ufrmMore
-
-End Class
