@@ -82,7 +82,7 @@ Public Class BudgetBalanceForm
     ''' current period selection.
     ''' </summary>
     Friend Overrides Function oRefresh() As Boolean
-        Me.ufrmYsKmyeb_Load(Nothing, Nothing)
+        Me.BudgetBalanceForm_Load(Nothing, Nothing)
         Return True
     End Function
 
@@ -168,7 +168,7 @@ Public Class BudgetBalanceForm
     ''' <summary>
     ''' Under On Error Resume Next, each failing statement is skipped and the rest still run.
     ''' </summary>
-    Private Sub ufrmYsKmyeb_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub BudgetBalanceForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.dgvView.MergeColumnNames.Add("YER")
         Me.dgvView.MergeColumnNames.Add("TYPBH")
         Me.dgvView.MergeColumnNames.Add("TYPNAM")
@@ -194,7 +194,7 @@ Public Class BudgetBalanceForm
     ''' dat1 is moved back to day 1 of the current month; on day 17 it goes back 16 days. Both date
     ''' pickers display only the year.
     ''' </summary>
-    Private Sub ufrmYsKmyeb_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BudgetBalanceForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.dat1.Value = Date.Today.AddDays(-(Today.Day - 1))
         Me.dat2.Value = Date.Today
         Me.dat1.CustomFormat = "yyyy"

@@ -76,7 +76,7 @@ Public Class BudgetDetailForm
 
     Friend Overrides Function oRefresh() As Boolean
 
-        Call ufrmYsXmmxb_Load(Nothing, Nothing)
+        Call BudgetDetailForm_Load(Nothing, Nothing)
 
         Return True
     End Function
@@ -128,7 +128,7 @@ Public Class BudgetDetailForm
 
     End Sub
 
-    Private Sub ufrmYsXmmxb_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub BudgetDetailForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         '打开预算对象树
         tvData.Nodes.Clear()
@@ -165,7 +165,7 @@ Public Class BudgetDetailForm
 
     End Sub
 
-    Private Sub ufrmYsXmmxb_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BudgetDetailForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.dat1.Value = Date.Today
         Me.dat2.Value = Date.Today
         Me.dat1.CustomFormat = "yyyy"

@@ -87,7 +87,7 @@ Public Class BudgetStatusForm
     End Function
     Friend Overrides Function oRefresh() As Boolean
         ' Refresh reruns the Load handler, which reloads the period lists.
-        ufrmYsXmyeb_Load(Nothing, Nothing)
+        BudgetStatusForm_Load(Nothing, Nothing)
         Return True
     End Function
     '打印部分，在此方法内不能有view相关实体
@@ -153,7 +153,7 @@ Public Class BudgetStatusForm
 
 #Region "按钮触发事件"
     '加载默认界面
-    Private Sub ufrmYsXmyeb_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+    Private Sub BudgetStatusForm_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         ReadNode(tvData.Nodes, 0, "vdepartments")
         If tvData.GetNodeCount(True) > 0 Then
             ReadChild(tvData.Nodes, 0, "vdepartments")
@@ -187,7 +187,7 @@ Public Class BudgetStatusForm
         Call addCount()
     End Sub
     '加载条件
-    Private Sub ufrmYsXmyeb_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub BudgetStatusForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Me.dat1.Value = Date.Today
         Me.dat2.Value = Date.Today
         Me.dat1.CustomFormat = "yyyy"

@@ -120,7 +120,7 @@ Public Class ufrmDefine
 
         Return MyBase.oSavData()
     End Function
-    Private Sub ufrmMjrepair_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ufrmDefine_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Call oInitData()
         TextBox6.Text = "1"
         chkRat.Visible = False

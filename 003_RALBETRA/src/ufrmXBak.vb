@@ -3,11 +3,11 @@ Imports JalsaVio.sysUtils
 
 Public Class ufrmXBak
 
-    Private Sub ufrmXPwd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ufrmXBak_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
-    Private Sub ufrmXPwd_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ufrmXBak_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
   
     End Sub
 

@@ -3,7 +3,7 @@ Imports JalsaVio
 
 Public Class ufrmXChk
 
-    Private Sub ufrmXAbt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ufrmXChk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.txtNam.Text = pubEmpNam
     End Sub
 

@@ -4,7 +4,7 @@ Imports JalsaVio
 
 Public Class ufrmXCsh
 
-    Private Sub ufrmXAbt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ufrmXCsh_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
     End Sub
 

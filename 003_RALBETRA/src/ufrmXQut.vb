@@ -2,7 +2,7 @@ Imports JalsaVio.sysUtils
 
 Public Class ufrmXQut
 
-    Private Sub ufrmXAbt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ufrmXQut_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub btnMore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMore.Click

@@ -151,7 +151,7 @@ Public Class ufrmYsKmyeb_X
         End Try
     End Sub
 
-    Private Sub ufrmYsKmyeb_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub ufrmYsKmyeb_X_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' These columns are merged because dgvView.isMergeModel is turned on in Load.
         dgvView.MergeColumnNames.Add("TYPBH")
         dgvView.MergeColumnNames.Add("TYPNAM")

@@ -139,7 +139,7 @@ Public Class ufrmYsKmyeb_Y
         End Try
     End Sub
 
-    Private Sub ufrmYsKmyeb_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ufrmYsKmyeb_Y_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         dgvView.MergeColumnNames.Add("TYPBH")
         dgvView.MergeColumnNames.Add("TYPNAM")
         ' Errors in the rest of this handler are ignored, so a missing table or an empty sum does

@@ -143,7 +143,7 @@ Public Class ufrmYsXmyeb_Y
         End Try
     End Sub
     '======显示窗体载入时先显示
-    Private Sub ufrmYsXmyeb_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub ufrmYsXmyeb_Y_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ReadNode(Me.tvData.Nodes, 0, "vdepartments", "")
         Dim icount As Integer
         icount = Me.tvData.GetNodeCount(True)

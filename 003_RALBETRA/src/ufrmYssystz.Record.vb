@@ -5,7 +5,7 @@ Imports JalsaVio.sysUtils
 Partial Public Class ufrmYssystz
     Inherits ufrmMore
 
-    Private Sub ufrmCwsyspz_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub ufrmYssystz_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Call MyBase.oInitData()
         For i As Integer = 0 To cmb1JSFS.Items.Count - 1
             DirectCast(dgvMain.Columns("JSFS"), DataGridViewComboBoxColumn).Items.Add(cmb1JSFS.Items(i).ToString)

@@ -71,7 +71,7 @@ Partial Public Class ufrmyssyskm
 
     End Sub
 
-    Private Sub ufrmYssyskm_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ufrmyssyskm_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         Dim i As Integer
         Dim oForeColor As Color
         Dim k As Integer
