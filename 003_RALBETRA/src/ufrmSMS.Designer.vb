@@ -288,7 +288,6 @@ Partial Class ufrmSMS
         'txtSMS
         '
         Me.txtSMS.Location = New System.Drawing.Point(13, 30)
-        Me.txtSMS.MaxLength = 32767
         Me.txtSMS.Multiline = True
         Me.txtSMS.Name = "txtSMS"
         Me.txtSMS.Size = New System.Drawing.Size(300, 77)
