@@ -7,7 +7,7 @@ Public Class ModuleSettingsTests
     Public Sub New()
         Db.Load("INSERT INTO tbsysmenusub (BH, MGRDTAB, AUTOBH, MODBH, PRINTROWS, SHOWDAYNUM, HJ1_HJNAM, HJ1_QM) VALUES (900100, 'employees', 1, 0, 2, 30, N'部门审核', 1)",
                 "INSERT INTO tbsysmenuext (BH, ISFLOW) VALUES (900100, 'Y')",
-                "INSERT INTO tbsysfind (MODBH, FINDNAM, FINDSQL, FINDTYP) VALUES (900100, N'在职', N'zzzt=N''在职''', N'常用')",
+                "INSERT INTO tbsysfind (MODBH, FINDNAM, FINDSQL, FINDTYP) VALUES (900100, N'在职', N'zzzt=N''在职''', N'常用'), (900100, N'本人', N'1=1', N'限制')",
                 "INSERT INTO tbsysfindyh (BH, GH, XM, FINDNAM, GHID) VALUES (900100, 'SYS01', N'管理员', 'B', 102)")
         sysUtils.pubEmpNo = "SYS01"
         ' As SysSetup: a copy of the module's settings, its grid table, the module number as Tag.
@@ -98,6 +98,23 @@ Public Class ModuleSettingsTests
         Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal(1, Ctl(Of ListView)(frm, "ListView1").Items.Count)
         Assert.Equal("SYS01 管理员 102", Db.Scalar("select group_concat(concat_ws(' ', gh, xm, ghid)) from tbsysfindyh where bh=900100 and findnam='A'"))
+    End Sub
+
+    ' Users added to the ticked limit queries while none is selected are cleared from them.
+    <Fact>
+    Public Sub ClearingTheUsersOfTickedQueriesWithNoneSelectedRemovesThem()
+        ShowTab("tab3")
+        Ctl(Of ListView)(frm, "lvLimit1").Items(0).Checked = True
+        Dim box = Txt("TextBox68")
+        box.Text = "SYS01"
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Dim users = Function() Db.Scalar("select count(*) from tbsysfindyh where findnam=N'本人'").ToString
+        Assert.Equal("1", users())
+        Using d As New Dialogs(Dialogs.Yes)
+            Ctl(Of Button)(frm, "Button25").PerformClick()
+            Pump()
+        End Using
+        Assert.Equal("0", users())
     End Sub
 
     <Fact>
