@@ -112,6 +112,16 @@ Public Class RightsTests
     End Sub
 
     <Fact>
+    Public Sub WithNoGroupsTheFirstOneSavedIsTheRoot()
+        Db.Exec("DELETE FROM groups")
+        Dim frm = Program.Open("用户分组")
+        ' Shown readies the root.
+        Save(frm, "全部群组")
+        Assert.Equal("0|0|全部群组", Db.Scalar("select group_concat(concat(sysid,'|',preid,'|',群組名稱)) from groups"))
+        Assert.Equal("[0]全部群组", Pick(frm, "全部群组").Text)
+    End Sub
+
+    <Fact>
     Public Sub MembersArePickedAndTheTickedOnesDeletedButNeverSYS01()
         Dim frm = Program.Open("用户权限")
         Pick(frm, "出纳")

@@ -163,7 +163,7 @@ Public Class ufrmTrant
         End If
         If txtNam.Text.Trim = "" Then MsgBox(sysUtils.readValue("分组名称不能为空!", sysUtils.ShowTyp)) : Exit Sub
         If lbID.Text.Trim = "" Or lbPREVID.Text.Trim = "" Then MsgBox(sysUtils.readValue("操作不被允许！", sysUtils.ShowTyp)) : Exit Sub
-        If lbID.Text.Trim = "0" Then MsgBox(sysUtils.readValue("根节点不允许修改！", sysUtils.ShowTyp)) : Exit Sub
+        If lbID.Text.Trim = "0" And tvData.GetNodeCount(True) > 0 Then MsgBox(sysUtils.readValue("根节点不允许修改！", sysUtils.ShowTyp)) : Exit Sub
 
         Select Case intEditFlag
             Case 1, 2
