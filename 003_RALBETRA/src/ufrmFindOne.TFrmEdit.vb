@@ -319,9 +319,10 @@ Partial Public Class ufrmFindOne
         Friend Function ModWidth(ByVal dgvTmp As DataGridView, ByVal intCol As Short)
             '修改列宽，是否可以增加一个对话，直接显示滑动条，鼠标滑动的时候列宽进行增宽或者减窄
             Dim strMod As String = InputBox(sysUtils.readValue("請輸入新列寬：", sysUtils.ShowTyp), sysUtils.readValue("輸入", sysUtils.ShowTyp), dgvTmp.Columns(intCol).Width.ToString)
-            If strMod.Trim <> "" Then
-                ' Blank input leaves the width unchanged. Any other text must convert with CInt.
-                dgvTmp.Columns(intCol).Width = CInt(strMod.Trim)
+            If IsNumeric(strMod) Then
+                ' Blank or non-numeric input leaves the width unchanged; a width below the column's
+                ' minimum gives the minimum.
+                dgvTmp.Columns(intCol).Width = Math.Max(CInt(strMod.Trim), dgvTmp.Columns(intCol).MinimumWidth)
                 ModWidth = True
             Else
                 ModWidth = False
@@ -345,10 +346,10 @@ Partial Public Class ufrmFindOne
         Friend Function ModShow(ByVal dgvTmp As DataGridView, ByVal intCol As Short)
             '设定显示顺序号
             Dim strMod As String = InputBox(sysUtils.readValue("請輸入列顯示的新順序號(比如想顯示為第3列，則在下面輸入數字3即可)：", sysUtils.ShowTyp), sysUtils.readValue("輸入", sysUtils.ShowTyp), (dgvTmp.Columns(intCol).DisplayIndex + 1).ToString)
-            If strMod.Trim <> "" Then
+            If IsNumeric(strMod) Then
                 ' The user enters a position counted from 1. Example: "3" gives DisplayIndex 2,
-                ' and "0" or below gives 0. Only the low end is clamped.
-                dgvTmp.Columns(intCol).DisplayIndex = Math.Max(CInt(strMod) - 1, 0)   '如果用户想移动到第1列，那么减去1
+                ' "0" or below gives 0, and a number past the last column gives the last place.
+                dgvTmp.Columns(intCol).DisplayIndex = Math.Min(Math.Max(CInt(strMod) - 1, 0), dgvTmp.Columns.Count - 1)   '如果用户想移动到第1列，那么减去1
                 ModShow = True
             Else
                 ModShow = False
